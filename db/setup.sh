@@ -7,7 +7,7 @@ db="${1:-hr}"
 here="$(cd "$(dirname "$0")" && pwd)"
 need=()
 for p in mono-runtime libmono-system-windows-forms4.0-cil libmono-system-windows-forms-datavisualization4.0a-cil \
-         libmono-system-data4.0-cil libgdiplus xvfb xauth postgresql; do
+         libmono-system-data4.0-cil libgdiplus xvfb xauth fonts-thai-tlwg postgresql; do
   dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done
 if [ ${#need[@]} -gt 0 ]; then

@@ -397,7 +397,7 @@ Public Class Form1
                 cExecute.ExecuteNonQuery()
             End If
         Next
-        msgBoxNew.msgSaveComplete()
+        App.msgBoxNew.msgSaveComplete()
     End Sub
 
     Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click

@@ -40,7 +40,7 @@ Public Class Frm8chk
         Try
             daf.Update(ds, "vt")
         Catch ex As Exception
-            msgBoxNew.msgSaveUnComplete()
+            App.msgBoxNew.msgSaveUnComplete()
         End Try
         ' Reloading after every save, failed or not, replaces the grid with database rows.
         getgrid()

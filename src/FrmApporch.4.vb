@@ -268,7 +268,7 @@ Partial Public Class FrmApporch
 
             End If
         Next
-        msgBoxNew.msgSaveComplete()
+        App.msgBoxNew.msgSaveComplete()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -308,7 +308,7 @@ Partial Public Class FrmApporch
                         If ds.Tables("ao333").Rows.Count <> 0 Then
                             sqlnone = ds.Tables("ao333").Rows.Count
                             Dim msg As Boolean
-                            msg = msgBoxNew.msgChkaddpatbang()
+                            msg = App.msgBoxNew.msgChkaddpatbang()
                             If msg = True Then
                                 cExecute = New connExecute
                                 Dim id As Integer = Me.GridEX1.GetValue(9)
@@ -350,7 +350,7 @@ Partial Public Class FrmApporch
                         If ds.Tables("ao333").Rows.Count <> 0 Then
                             sqlnone = ds.Tables("ao333").Rows.Count
                             Dim msg As Boolean
-                            msg = msgBoxNew.msgChkaddpatbang()
+                            msg = App.msgBoxNew.msgChkaddpatbang()
                             If msg = True Then
                                 cExecute = New connExecute
                                 Dim id As Integer = Me.GridEX1.GetValue(9)

@@ -158,7 +158,7 @@ Partial Public Class FrmApporch
                 End If
             End If
         Next
-        msgBoxNew.msgSaveComplete()
+        App.msgBoxNew.msgSaveComplete()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -190,7 +190,7 @@ Partial Public Class FrmApporch
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        If msgBoxNew.msgcopy Then
+        If App.msgBoxNew.msgcopy Then
             updatebang()
             getchk()
         End If
@@ -222,7 +222,7 @@ Partial Public Class FrmApporch
             cExecute.ExecuteNonQuery()
         Next
 
-        msgBoxNew.msgSaveComplete()
+        App.msgBoxNew.msgSaveComplete()
     End Sub
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         getcog()

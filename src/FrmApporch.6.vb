@@ -62,7 +62,7 @@ Partial Public Class FrmApporch
             Exit Sub
         End If
         CommitTransaction()
-        msgBoxNew.msgSaveComplete()
+        App.msgBoxNew.msgSaveComplete()
         Dim xprinid As Integer
         sql = "select Max(Patern_ID) from TN_Patern__Course where CompanyID = " & CompanyID & " "
         Try
@@ -78,7 +78,7 @@ Partial Public Class FrmApporch
         End Try
         daT2.GetDataset(ds, sql, "pppi")
         sqlnone = ds.Tables("pppi").Rows.Count
-        If msgBoxNew.msgChkaddpersonold = True Then
+        If App.msgBoxNew.msgChkaddpersonold = True Then
             cExecute = New connExecute
             For Each r2 As DataRow In ds.Tables("pppi").Rows
                 cmdsqlStr = " insert into TN_TrainPerson ( PersonID,Patern_ID,Tmp_status)   values (?,?,?)"

@@ -35,7 +35,7 @@ Public Class FrmCourseMaster
         Try
             da.Update(ds, "TN_Course")
         Catch ex As Exception
-            msgBoxNew.msgSaveUnComplete()
+            App.msgBoxNew.msgSaveUnComplete()
         End Try
         ' Reload even when saving failed, so the grid shows what the database holds.
         GetData()
@@ -108,7 +108,7 @@ Public Class FrmCourseMaster
         Dim dr() As DataRow = dt1.Tables("Check").Select("Course_ID='" & GridEX2.GetValue(0) & "'")
         ' Courses listed in TN_Patern__Course, and the course with ID 1, are never deleted.
         If dr.Length > 0 Or GridEX2.GetValue(0) = 1 Then
-            msgBoxNew.msgDataUse()
+            App.msgBoxNew.msgDataUse()
             Exit Sub
         End If
 
@@ -143,7 +143,7 @@ Public Class FrmCourseMaster
         da.GetDataset(dt1, stlSQL, "Check")
         Dim dr() As DataRow = dt1.Tables("Check").Select("course_ID='" & GridEX2.GetValue(0) & "'")
         If dr.Length > 0 Or GridEX2.GetValue(0) = 1 Then
-            msgBoxNew.msgDataUse()
+            App.msgBoxNew.msgDataUse()
             Exit Sub
         End If
 

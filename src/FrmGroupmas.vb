@@ -24,7 +24,7 @@ Public Class FrmGroupmas
         Try
             da.Update(ds, "TN_GroupCourse")
         Catch ex As Exception
-            msgSaveUnComplete()
+            App.msgBoxNew.msgSaveUnComplete()
         End Try
         ' Reloads even when the save failed, so the grid shows what the database holds and
         ' rejected edits are dropped.
@@ -62,7 +62,7 @@ Public Class FrmGroupmas
         Dim dr As DataRow() = ds.Tables("Check").Select("Group_ID='" & Me.GridEX1.GetValue(0) & "'")
         Dim dr1 As DataRow()
         If dr.Length > 0 Or Me.GridEX1.GetValue(0) = 1 Then
-            msgDataUse()
+            App.msgBoxNew.msgDataUse()
         Else
             setGridEx.DeleteRow(Me.GridEX1)
             Me.GridEX1.UpdateData()
@@ -94,7 +94,7 @@ Public Class FrmGroupmas
         Dim dr As DataRow() = ds.Tables("Check").Select("Group_ID='" & Me.GridEX1.GetValue(0) & "'")
         Dim dr1 As DataRow()
         If dr.Length > 0 Or Me.GridEX1.GetValue(0) = 1 Then
-            msgDataUse()
+            App.msgBoxNew.msgDataUse()
         Else
             ' The grid change reaches the table and the current edit is ended before saving, so
             ' the deleted row is part of the update.

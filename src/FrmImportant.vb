@@ -23,7 +23,7 @@ Public Class Frmimportant
         Try
             da.Update(ds, "TN_TrainImporttant")
         Catch ex As Exception
-            msgSaveUnComplete()
+            App.msgBoxNew.msgSaveUnComplete()
         End Try
         ' Runs even after a failed save, so rejected edits are discarded.
         GetData()
@@ -60,7 +60,7 @@ Public Class Frmimportant
         Dim dr As DataRow() = ds.Tables("Check").Select("importtantID='" & Me.GridEX1.GetValue(0) & "'")
         Dim dr1 As DataRow()
         If dr.Length > 0 Or Me.GridEX1.GetValue(0) = 1 Then
-            msgDataUse()
+            App.msgBoxNew.msgDataUse()
         Else
             setGridEx.DeleteRow(Me.GridEX1)
             Me.GridEX1.UpdateData()

@@ -5,7 +5,6 @@ Imports System.Text.RegularExpressions
 Imports System.Drawing.Imaging
 Imports System.math
 Imports System.DateTime
-Imports System.String
 Imports System.Decimal
 
 Partial Public Class FrmMain

@@ -259,7 +259,7 @@ Partial Public Class FrmMain
         MA.Visible = False
         d1 = True
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
         ' Both titles come from the menu text. The text is placed inside single quotes in the
         ' formula below, so it must not contain a single quote.
         rptTR = "รายงาน" & ตามกลมขอมลToolStripMenuItem.Text & " "
@@ -300,7 +300,7 @@ Partial Public Class FrmMain
         MA.Visible = False
         d1 = True
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
         cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW & ""
         cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\Rptgrade.rpt"
         cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
@@ -320,7 +320,7 @@ Partial Public Class FrmMain
 
         Dim ua As Integer
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
 
         ' Formulas 0 and 6 are not set here, so the report uses whatever name and language the
         ' previous cry1 run left in those slots.
@@ -336,7 +336,7 @@ Partial Public Class FrmMain
     Private Sub โจทยคำตอบทใชประเมนToolStripMenuItem_Click(Byval sender as System.Object, Byval e as System.EventArgs) Handles โจทยคำตอบทใชประเมนToolStripMenuItem.Click
         Dim ua As Integer
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
 
         cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW & ""
         cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\Rptproperjot.rpt"
@@ -360,7 +360,7 @@ Partial Public Class FrmMain
         MA.Visible = False
         d1 = True
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
         ' With LangRe "E", the layout whose name ends in 1 is loaded. Every other LangRe value
         ' gets the layout without the 1.
         If LangRe = "E" Then
@@ -381,7 +381,7 @@ Partial Public Class FrmMain
         MA.Visible = False
         d1 = True
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
         If LangRe = "E" Then
             a._ReportFile.Load(System.Windows.Forms.Application.StartupPath & "\Report\reporttraining\Rptorga1.rpt")
         Else
@@ -398,7 +398,7 @@ Partial Public Class FrmMain
         MA.Visible = False
         d1 = True
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
         If LangRe = "E" Then
             a._ReportFile.Load(System.Windows.Forms.Application.StartupPath & "\Report\reporttraining\Rptprofessor1.rpt")
         Else
@@ -416,7 +416,7 @@ Partial Public Class FrmMain
         MA.Visible = False
         d1 = True
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
         If LangRe = "E" Then
             a._ReportFile.Load(System.Windows.Forms.Application.StartupPath & "\Report\reporttraining\RptTp1.rpt")
         Else
@@ -434,7 +434,7 @@ Partial Public Class FrmMain
         MA.Visible = False
         d1 = True
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
         If LangRe = "E" Then
             a._ReportFile.Load(System.Windows.Forms.Application.StartupPath & "\Report\reporttraining\RptToT1.rpt")
         Else
@@ -452,7 +452,7 @@ Partial Public Class FrmMain
         MA.Visible = False
         d1 = True
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
         If LangRe = "E" Then
             a._ReportFile.Load(System.Windows.Forms.Application.StartupPath & "\Report\reporttraining\Rptgroup1.rpt")
         Else
@@ -619,7 +619,7 @@ Partial Public Class FrmMain
         MA.Visible = False
         d1 = True
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
         If LangRe = "E" Then
             a._ReportFile.Load(System.Windows.Forms.Application.StartupPath & "\Report\reporttraining\Rptcourse1.rpt")
         Else
@@ -636,7 +636,7 @@ Partial Public Class FrmMain
         MA.Visible = False
         d1 = True
         Dim a As New FrmReportView
-        a._ReportFile = New CrystalDecisions.CrystalReports.Engine.ReportClass
+        a._ReportFile = New ReportClass
         If LangRe = "E" Then
             a._ReportFile.Load(System.Windows.Forms.Application.StartupPath & "\Report\reporttraining\Patern1.rpt")
         Else

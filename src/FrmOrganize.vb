@@ -17,7 +17,7 @@ Public Class FrmOrganize
             da.Update(ds, "Organize")
 
         Catch ex As Exception
-            MsgBoxNew.msgSaveUnComplete()
+            App.MsgBoxNew.msgSaveUnComplete()
         End Try
         ' Reloading after a failed save drops the unsaved edits, so the grid always shows what the
         ' database holds.
@@ -73,7 +73,7 @@ Public Class FrmOrganize
         ' Deletion is refused while any course pattern uses the agency, and for ID 1, the built-in
         ' first entry.
         If dr.Length > 0 Or GridEX1.GetValue(0) = 1 Then
-            MsgBoxNew.msgDataUse()
+            App.MsgBoxNew.msgDataUse()
             Exit Sub
         Else
             ' The grid delete and both edit commits must come before saving, or the row is not yet

@@ -23,7 +23,7 @@ Public Class FrmTmpperson
 
             da.Update(ds, "TN_Tmppass")
         Catch ex As Exception
-            msgBoxNew.msgSaveUnComplete()
+            App.msgBoxNew.msgSaveUnComplete()
         End Try
         ' Reload even after a failed save, so the grid shows the database and unsaved edits are
         ' dropped.
@@ -65,7 +65,7 @@ Public Class FrmTmpperson
         Dim drw1() As DataRow = ds4.Tables("Check").Select("Tmp_PersonID='" & GridEX1.GetValue(1) & "'")
         If (drw1.Length > 0) Or (GridEX1.GetValue(1) = 1) Then
 
-            msgBoxNew.msgDataUse()
+            App.msgBoxNew.msgDataUse()
 
             Exit Sub
         End If

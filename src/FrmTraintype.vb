@@ -21,7 +21,7 @@ Public Class FrmTraintype
         Try
             da.Update(ds, "Type_Course")
         Catch ex As Exception
-            msgBoxNew.msgSaveUnComplete()
+            App.msgBoxNew.msgSaveUnComplete()
         End Try
         ' Reloads even after a failed save, so the grid drops unsaved edits and shows the stored
         ' rows.
@@ -64,7 +64,7 @@ Public Class FrmTraintype
         dr = ds.Tables("Check").Select("Type_CourseID='" & GridEX1.GetValue(0) & "'")
         ' Type 1 is refused even when no pattern uses it.
         If dr.Length > 0 Or GridEX1.GetValue(0) = 1 Then
-            msgBoxNew.msgDataUse()
+            App.msgBoxNew.msgDataUse()
         Else
             setGridEx.DeleteRow(GridEX1)
             GridEX1.UpdateData()

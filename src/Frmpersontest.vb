@@ -575,7 +575,7 @@ Public Class Frmpersontest
 
     Private Sub cmbLimit2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLimit2.Click
         If cmbLimit1.Text = "" Then
-            msgBoxNew.msgcmblimit()
+            App.msgBoxNew.msgcmblimit()
             cmbLimit1.Focus()
 
             Exit Sub
@@ -761,7 +761,7 @@ Public Class Frmpersontest
 
             End If
         Next
-        msgBoxNew.msgSaveComplete()
+        App.msgBoxNew.msgSaveComplete()
 
         ds.Tables("TrainPersongri4").RejectChanges()
 
@@ -1089,7 +1089,7 @@ Public Class Frmpersontest
                 For Each dr In ds.Tables("chkppp").Rows
                     sqlnone = "    " & sqlnone & "       ชื่อหลักสูตร " & dr("Patern_Name") & "  ครั้งที่  " & dr("Patern_N") & ""
                 Next
-                If msgBoxNew.msgChkaddpat() Then
+                If App.msgBoxNew.msgChkaddpat() Then
 
                     Try
                         GridEX4.SetValue(0, dt_temp1)

@@ -501,7 +501,7 @@ Public Class FrmreportF1
                 cExecute.ExecuteNonQuery()
             End If
         Next
-        msgBoxNew.msgSaveComplete()
+        App.msgBoxNew.msgSaveComplete()
     End Sub
 
     ''' <summary>

@@ -5,7 +5,7 @@
 Public Class GetMasterData
 
 
-    Function GettblLabel(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function GettblLabel(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
         Try
             dsName.Tables("tblLabel").Clear()
             ' If the table does not exist yet, Tables returns Nothing and Clear throws; the empty
@@ -54,7 +54,7 @@ Public Class GetMasterData
         Return ds_Table
     End Function
 
-    Function GettblLabelwhere(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function GettblLabelwhere(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
         Try
             ' Uses its own table name, so the three-row subset never replaces the full list kept
             ' in tblLabel.
@@ -69,7 +69,7 @@ Public Class GetMasterData
         daName.GetDataset(dsName, sql, "tblLabel13")
         Return dsName
     End Function
-    Function GetPosition(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function GetPosition(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
 
         Try
             dsName.Tables("Position").Clear()
@@ -83,7 +83,7 @@ Public Class GetMasterData
         Return dsName
     End Function
 
-    Function Gettypetest(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function Gettypetest(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
         Try
             dsName.Tables("typetest").Clear()
             FileSystem.Reset()
@@ -104,7 +104,7 @@ Public Class GetMasterData
         End Try
         Return dsName
     End Function
-    Function Getpersontr(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function Getpersontr(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
         Try
             dsName.Tables("personpp").Clear()
             FileSystem.Reset()
@@ -176,7 +176,7 @@ Public Class GetMasterData
         da_Table.GetDataset(ds_Table, sqlStr, "TN_Type_Course")
         Return ds_Table
     End Function
-    Function GetCmb1(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function GetCmb1(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
 
         Try
             dsName.Tables("Cmb1").Clear()
@@ -190,7 +190,7 @@ Public Class GetMasterData
         Return dsName
     End Function
 
-    Function GetCmb2(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function GetCmb2(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
 
         Try
             dsName.Tables("Cmb2").Clear()
@@ -204,7 +204,7 @@ Public Class GetMasterData
         Return dsName
     End Function
 
-    Function GetCmb3(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function GetCmb3(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
 
         Try
             dsName.Tables("Cmb3").Clear()
@@ -218,7 +218,7 @@ Public Class GetMasterData
         Return dsName
     End Function
 
-    Function GetCmb4(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function GetCmb4(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
 
         Try
             dsName.Tables("Cmb4").Clear()
@@ -233,7 +233,7 @@ Public Class GetMasterData
 
     End Function
 
-    Function GetCmb5(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function GetCmb5(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
 
         Try
             dsName.Tables("Cmb5").Clear()
@@ -247,7 +247,7 @@ Public Class GetMasterData
         Return dsName
     End Function
 
-    Function GetCmb6(ByVal dsName As DataSet, ByVal daName) As DataSet
+    Function GetCmb6(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
 
         Try
             dsName.Tables("Cmb6").Clear()

@@ -95,7 +95,7 @@ Module Module1
         System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("th-TH", False)
         ' Any value other than "E" makes getStr return the Thai labels.
         LangRe = "T"
-        LangPublicForm.SetArr()
+        App.LangPublicForm.SetArr()
 
         Try
             CkCountUser_ = New CkCountUser

@@ -233,14 +233,14 @@ Public Class frmTimeURU
                         ' follows the current culture's format.
                         cExecute = New connExecute
                         ' ประกาศ Connection
-                        cmdsqlStr = " update  TN_TrainPerson set Tmp_status = 1 ,Out_time =  '" & New Date(Year(Now()), Month(Now()), Day(Now), Hour(Now()), Minute(Now()), 0) & " แสกนนิ้วมือเข้าร่วมการอบรม'  where   personid   = " & dv(0)("PersonID") & " and patern_id =  " & MultiColumnCombo3.Value & "   "
+                        cmdsqlStr = " update  TN_TrainPerson set Tmp_status = 1 ,Out_time =  '" & New Date(Year(Now()), Month(Now()), DateAndTime.Day(Now), Hour(Now()), Minute(Now()), 0) & " แสกนนิ้วมือเข้าร่วมการอบรม'  where   personid   = " & dv(0)("PersonID") & " and patern_id =  " & MultiColumnCombo3.Value & "   "
 
                         cExecute.sqlStr = cmdsqlStr
                         cExecute.cmdConnection()      ' ประกาศ Connection Type เป็น Command
                         cExecute.sqlParameter_Value("@p1", "NM", dv(0)("PersonID"))
                         cExecute.sqlParameter_Value("@p2", "NM", MultiColumnCombo3.Value & "")
                         cExecute.sqlParameter_Value("@p3", "B", 1)
-                        cExecute.sqlParameter_Value("@p4", "NV", "" & New Date(Year(Now()), Month(Now()), Day(Now), Hour(Now()), Minute(Now), 0) & " แสกนนิ้วมือหลังการอบรม")
+                        cExecute.sqlParameter_Value("@p4", "NV", "" & New Date(Year(Now()), Month(Now()), DateAndTime.Day(Now), Hour(Now()), Minute(Now), 0) & " แสกนนิ้วมือหลังการอบรม")
                         cExecute.ExecuteNonQuery()
                         ' Shows the accepted time from Now with seconds, while the stored text has
                         ' seconds zeroed.
@@ -292,14 +292,14 @@ Public Class frmTimeURU
                         TextBox1.BackColor = Color.OldLace
                         TextBox2.BackColor = Color.OldLace
                         cExecute = New connExecute
-                        cmdsqlStr = " update  TN_TrainPerson set Tmp_status = 1 ,Reason =  '" & New Date(Year(Now()), Month(Now()), Day(Now), Hour(Now()), Minute(Now()), 0) & " แสกนนิ้วมือเข้าร่วมการอบรม'  where   personid   = " & dv(0)("PersonID") & " and patern_id =  " & MultiColumnCombo3.Value & "   "
+                        cmdsqlStr = " update  TN_TrainPerson set Tmp_status = 1 ,Reason =  '" & New Date(Year(Now()), Month(Now()), DateAndTime.Day(Now), Hour(Now()), Minute(Now()), 0) & " แสกนนิ้วมือเข้าร่วมการอบรม'  where   personid   = " & dv(0)("PersonID") & " and patern_id =  " & MultiColumnCombo3.Value & "   "
 
                         cExecute.sqlStr = cmdsqlStr
                         cExecute.cmdConnection()      ' ประกาศ Connection Type เป็น Command
                         cExecute.sqlParameter_Value("@p1", "NM", dv(0)("PersonID"))
                         cExecute.sqlParameter_Value("@p2", "NM", MultiColumnCombo3.Value & "")
                         cExecute.sqlParameter_Value("@p3", "B", 1)
-                        cExecute.sqlParameter_Value("@p4", "NV", "" & New Date(Year(Now()), Month(Now()), Day(Now), Hour(Now()), Minute(Now), 0) & " แสกนนิ้วมือเข้าร่วมการอบรม")
+                        cExecute.sqlParameter_Value("@p4", "NV", "" & New Date(Year(Now()), Month(Now()), DateAndTime.Day(Now), Hour(Now()), Minute(Now), 0) & " แสกนนิ้วมือเข้าร่วมการอบรม")
                         cExecute.ExecuteNonQuery()
                         Label7.Text = "ผ่าน" & Now()
                         Sound.PlayWaveFile(Application.StartupPath & "\Sound\pass.wav")
@@ -341,7 +341,7 @@ Public Class frmTimeURU
                         cExecute.sqlParameter_Value("@p1", "NM", dv(0)("PersonID"))
                         cExecute.sqlParameter_Value("@p2", "NM", MultiColumnCombo3.Value & "")
                         cExecute.sqlParameter_Value("@p3", "B", 1)
-                        cExecute.sqlParameter_Value("@p4", "NV", "" & New Date(Year(Now()), Month(Now()), Day(Now), Hour(Now()), Minute(Now), 0) & " แสกนนิ้วมือเข้าร่วมการอบรม")
+                        cExecute.sqlParameter_Value("@p4", "NV", "" & New Date(Year(Now()), Month(Now()), DateAndTime.Day(Now), Hour(Now()), Minute(Now), 0) & " แสกนนิ้วมือเข้าร่วมการอบรม")
                         cExecute.ExecuteNonQuery()
                         Label7.Text = "ผ่าน" & Now()
                         Sound.PlayWaveFile(Application.StartupPath & "\Sound\pass.wav")

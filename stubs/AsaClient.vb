@@ -43,14 +43,14 @@ Namespace iAnywhere.Data.AsaClient
             End Get
         End Property
 
-        ''' <summary>Opens the connection; the first time a database is reached, prelude.sql (beside this assembly) is applied to it.</summary>
+        ''' <summary>Opens the connection; the first time a database is reached, prelude.sql (embedded in this assembly) is applied to it.</summary>
         Public Sub Open()
             Npg.Open()
             Dim key As String = Npg.Host & "/" & Npg.Database
             SyncLock Prepared
                 If Prepared.Contains(key) Then Return
-                Dim file As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(AsaConnection).Assembly.Location), "prelude.sql")
-                Using c As New NpgsqlCommand(IO.File.ReadAllText(file), Npg)
+                Dim prelude As String = New IO.StreamReader(GetType(AsaConnection).Assembly.GetManifestResourceStream("prelude.sql")).ReadToEnd()
+                Using c As New NpgsqlCommand(prelude, Npg)
                     c.ExecuteNonQuery()
                 End Using
                 Using c As New NpgsqlCommand("set search_path = dba, public, dbo", Npg)
