@@ -335,6 +335,24 @@ Namespace Janus.Windows.GridEX
         End Property
     End Class
 
+    ''' <summary>A grid's drop-downs by index or key (ignoring case); one the code names but no layout defined is made on first use.</summary>
+    Public Class GridEXDropDownCollection
+        Inherits GridEXAutoList(Of GridEXDropDown)
+        Friend Sub New(ByVal grid As GridEX)
+            MyBase.New(Function(i) New GridEXDropDown With {.Key = "DropDown" & (i + 1), .ParentGrid = grid})
+        End Sub
+        Default Public Overloads ReadOnly Property Item(ByVal key As String) As GridEXDropDown
+            Get
+                For Each d As GridEXDropDown In Me
+                    If String.Equals(d.Key, key, StringComparison.OrdinalIgnoreCase) Then Return d
+                Next
+                Dim n As GridEXDropDown = MyBase.Item(Count)
+                n.Key = key
+                Return n
+            End Get
+        End Property
+    End Class
+
     Public Class GridEXTable
         Friend Grid As GridEX
         Private _addNew As InheritableBoolean, _delete As InheritableBoolean
@@ -450,8 +468,8 @@ Namespace Janus.Windows.GridEX
         Private _src As Object, _member As String = ""
         Private _cm As CurrencyManager
         Private _bl As IBindingList
-        Private _autoCols As Boolean = True
-        Private _dirty As Boolean, _atNew As Boolean, _building As Boolean
+        Friend AutoCols As Boolean = True
+        Private _dirty As Boolean, _atNew As Boolean, _building As Boolean, _quiet As Boolean
         Private _lastSel As Object = New Object, _lastPos As Integer = -2
         Private _post As Integer, _postItem As Object
         Private _bold As Font
@@ -472,7 +490,7 @@ Namespace Janus.Windows.GridEX
 
         Public Sub New()
             RootTable = New GridEXTable With {.Grid = Me}
-            DropDowns = New GridEXAutoList(Of GridEXDropDown)(Function(i) New GridEXDropDown With {.Key = "DropDown" & (i + 1), .ParentGrid = Me})
+            DropDowns = New GridEXDropDownCollection(Me)
             AutoGenerateColumns = False
             AllowUserToAddRows = False
             AllowUserToDeleteRows = False
@@ -484,7 +502,7 @@ Namespace Janus.Windows.GridEX
         End Sub
 
         Public ReadOnly Property RootTable As GridEXTable
-        Public ReadOnly Property DropDowns As GridEXAutoList(Of GridEXDropDown)
+        Public ReadOnly Property DropDowns As GridEXDropDownCollection
         Public ReadOnly Property Tables As List(Of GridEXTable)
             Get
                 Return New List(Of GridEXTable) From {RootTable}
@@ -587,7 +605,7 @@ Namespace Janus.Windows.GridEX
             Finally
                 _building = False
             End Try
-            _autoCols = RootTable.Columns.Count = 0
+            AutoCols = RootTable.Columns.Count = 0
             BuildGridColumns()
         End Sub
 #End Region
@@ -625,7 +643,7 @@ Namespace Janus.Windows.GridEX
                 _bl = TryCast(_cm.List, IBindingList)
                 AddHandler _cm.CurrentChanged, AddressOf CM_CurrentChanged
                 If _bl IsNot Nothing Then AddHandler _bl.ListChanged, AddressOf List_Changed
-                If RootTable.Columns.Count = 0 OrElse (_autoCols AndAlso Not SameFields()) Then RetrieveStructure() Else BuildGridColumns()
+                If RootTable.Columns.Count = 0 OrElse (AutoCols AndAlso Not SameFields()) Then RetrieveStructure() Else BuildGridColumns()
             End If
             If Not IsDropDown AndAlso Not (MyBase.DataSource Is _src AndAlso MyBase.DataMember = _member) Then
                 MyBase.DataSource = Nothing
@@ -666,13 +684,13 @@ Namespace Janus.Windows.GridEX
             Finally
                 _building = False
             End Try
-            _autoCols = True
+            AutoCols = True
             BuildGridColumns()
         End Sub
 
         Public Sub ClearStructure()
             RootTable.Columns.Clear()
-            _autoCols = True
+            AutoCols = True
         End Sub
 
         Friend Sub ColumnChanged(ByVal c As GridEXColumn, ByVal isStructure As Boolean)
@@ -924,7 +942,14 @@ Namespace Janus.Windows.GridEX
             Dim item As Object = CurrentItem()
             If item Is Nothing Then Return
             _dirty = False
-            If IsNewItem(item) Then _cm.CancelCurrentEdit() Else _cm.RemoveAt(_cm.Position)
+            Dim pos As Integer = _cm.Position
+            _quiet = True
+            Try
+                If IsNewItem(item) Then _cm.CancelCurrentEdit() Else _cm.RemoveAt(pos)
+                If _cm.Count > 0 Then _cm.Position = Math.Min(pos, _cm.Count - 1)
+            Finally
+                _quiet = False
+            End Try
             ReportSelection()
         End Sub
 
@@ -945,6 +970,7 @@ Namespace Janus.Windows.GridEX
 
         ''' <summary>Raises SelectionChanged once per change of the current record, and keeps the view's current row on it.</summary>
         Private Sub ReportSelection()
+            If _quiet Then Return
             Dim item As Object = CurrentItem()
             Dim pos As Integer = Row
             If RowKey(item) Is _lastSel AndAlso pos = _lastPos Then Return
@@ -1074,25 +1100,30 @@ Namespace Janus.Windows.GridEX
             If e.RowIndex >= 0 AndAlso c IsNot Nothing AndAlso c.ButtonStyle <> "" AndAlso c.ButtonStyle <> "NoButton" Then RaiseEvent ColumnButtonClick(Me, New ColumnActionEventArgs(c))
         End Sub
 
-        ''' <summary>The user leaving an edited row: the "before" event now (cancel keeps the user on the row).</summary>
-        Protected Overrides Sub OnRowValidating(ByVal e As DataGridViewCellCancelEventArgs)
-            MyBase.OnRowValidating(e)
-            Dim item As Object = CurrentItem()
-            If e.Cancel OrElse Not _dirty OrElse item Is Nothing Then Return
-            Dim ce As New CancelEventArgs
-            Dim isNew As Boolean = IsNewItem(item)
-            If isNew Then RaiseEvent AddingRecord(Me, ce) Else RaiseEvent UpdatingRecord(Me, ce)
-            If ce.Cancel Then e.Cancel = True : Return
-            _dirty = False
-            _post = If(isNew, 1, 2) : _postItem = item
-        End Sub
-
-        ''' <summary>...and the "after" event once the grid has finished moving (handlers reload the grid).</summary>
-        Protected Overrides Sub OnRowValidated(ByVal e As DataGridViewCellEventArgs)
-            MyBase.OnRowValidated(e)
-            If _post = 0 Then Return
-            If IsHandleCreated Then BeginInvoke(New Action(AddressOf RaisePost)) Else RaisePost()
-        End Sub
+        ''' <summary>
+        ''' The user moving to another row (also what moving the CurrencyManager does): an edited row
+        ''' being left gets its "before" event now (cancel keeps the user on it) and its "after" event
+        ''' once the grid has finished moving, since those handlers reload the grid.
+        ''' </summary>
+        Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+            If rowIndex <> CurrentCellAddress.Y AndAlso CurrentCellAddress.Y >= 0 AndAlso _post = 0 Then
+                If IsCurrentCellInEditMode Then MyBase.EndEdit()
+                Dim item As Object = CurrentItem()
+                If _dirty AndAlso item IsNot Nothing Then
+                    Dim ce As New CancelEventArgs
+                    Dim isNew As Boolean = IsNewItem(item)
+                    If isNew Then RaiseEvent AddingRecord(Me, ce) Else RaiseEvent UpdatingRecord(Me, ce)
+                    If ce.Cancel Then Return False
+                    _dirty = False
+                    _post = If(isNew, 1, 2) : _postItem = item
+                End If
+            End If
+            Dim ok As Boolean = MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            If _post <> 0 Then
+                If IsHandleCreated Then BeginInvoke(New Action(AddressOf RaisePost)) Else RaisePost()
+            End If
+            Return ok
+        End Function
 
         Private Sub RaisePost()
             Dim k As Integer = _post, item As Object = _postItem
@@ -1134,6 +1165,7 @@ Namespace Janus.Windows.GridEX
 
         Friend Sub LoadLayout(ByVal n As XmlNode)
             Util.LoadColumns(RootTable, n.SelectSingleNode("RootTable"))
+            AutoCols = RootTable.Columns.Count = 0
             If Util.Txt(n, "Key") IsNot Nothing Then Key = Util.Txt(n, "Key")
             DisplayMember = If(Util.Txt(n, "DisplayMember"), DisplayMember)
             ValueMember = If(Util.Txt(n, "ValueMember"), ValueMember)
