@@ -2,7 +2,8 @@ Imports WindowsApplication1
 
 ''' <summary>Points the program's globals at the test database that db/setup.sh makes, and runs SQL for a test's own rows.</summary>
 Public Module TestDb
-    Public Const Database As String = "hr_test"
+    ''' <summary>The database db/setup.sh made for the tests: HR_TEST_DB, else hr_test.</summary>
+    Public ReadOnly Database As String = If(Environment.GetEnvironmentVariable("HR_TEST_DB"), "hr_test")
 
     Public Sub Connect()
         Module1.adoConn = 2
