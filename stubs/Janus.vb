@@ -194,17 +194,10 @@ Namespace Janus.Windows.GridEX
         Friend ColumnType As String = ""
         Friend ButtonStyle As String = ""
         Friend DropDownIndex As Integer = -1
-        Private _key As String = "", _caption As String = "", _member As String = "", _format As String = ""
+        Private _caption As String = "", _member As String = "", _format As String = ""
         Private _width As Integer = -1, _visible As Boolean = True, _edit As EditType, _dd As GridEXDropDown
 
-        Public Property Key As String
-            Get
-                Return _key
-            End Get
-            Set(ByVal v As String)
-                _key = v
-            End Set
-        End Property
+        Public Property Key As String = ""
         Public Property Caption As String
             Get
                 Return _caption
@@ -297,6 +290,15 @@ Namespace Janus.Windows.GridEX
                 Dim n As New GridEXColumn With {.Key = key}
                 Add(n)
                 Return n
+            End Get
+        End Property
+        ''' <summary>By index; a grid whose columns come from its data (no layout) makes blank columns up to an index the code names before binding.</summary>
+        Default Public Overloads ReadOnly Property Item(ByVal index As Integer) As GridEXColumn
+            Get
+                While index >= Count AndAlso _table.Grid IsNot Nothing AndAlso _table.Grid.AutoCols
+                    Add(New GridEXColumn)
+                End While
+                Return MyBase.Item(index)
             End Get
         End Property
         Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As GridEXColumn)
@@ -453,13 +455,14 @@ Namespace Janus.Windows.GridEX
     ''' <summary>
     ''' The grid. It binds through the CurrencyManager that the form's BindingContext gives for
     ''' (DataSource, DataMember), so Row, GetValue and SetValue work on the same current record the
-    ''' form's own bindings see. Columns come from the layout (LayoutData, or DesignTimeLayout's
-    ''' LayoutString) or, without one, from the bound data; keys are matched ignoring case.
+    ''' form's own bindings see; edits go straight into the bound DataRow. Columns come from the
+    ''' layout (LayoutData, or DesignTimeLayout's LayoutString) or, without one, from the bound data;
+    ''' keys are matched ignoring case.
     ''' Events: SelectionChanged when the current record changes (also on binding); CellValueChanged
     ''' when the user changes a cell (check boxes at once); AddingRecord/UpdatingRecord then
-    ''' RecordAdded/RecordUpdated when an edited record is committed (UpdateData, Update, moving by code,
-    ''' or the user leaving the row; in the last case the "after" events run once the grid has
-    ''' finished moving, as handlers reload the grid); FormattingRow for every record loaded;
+    ''' RecordAdded/RecordUpdated when an edited record is committed (UpdateData, Update, moving by
+    ''' code, or the user leaving the row; in the last case the "after" event runs once the grid has
+    ''' finished moving, as the handlers reload the grid); FormattingRow for every record loaded;
     ''' DropDown when a drop-down cell is opened; ColumnButtonClick for button columns.
     ''' </summary>
     Public Class GridEX
@@ -469,7 +472,7 @@ Namespace Janus.Windows.GridEX
         Private _cm As CurrencyManager
         Private _bl As IBindingList
         Friend AutoCols As Boolean = True
-        Private _dirty As Boolean, _atNew As Boolean, _building As Boolean, _quiet As Boolean
+        Private _dirty As Boolean, _building As Boolean, _quiet As Boolean
         Private _lastSel As Object = New Object, _lastPos As Integer = -2
         Private _post As Integer, _postItem As Object
         Private _bold As Font
@@ -487,6 +490,9 @@ Namespace Janus.Windows.GridEX
         Public Event ColumnButtonClick As EventHandler(Of ColumnActionEventArgs)
         Public Event DropDown As EventHandler(Of ColumnActionEventArgs)
         Friend Event DataChanged As EventHandler
+        Friend Sub RaiseDataChanged()
+            RaiseEvent DataChanged(Me, EventArgs.Empty)
+        End Sub
 
         Public Sub New()
             RootTable = New GridEXTable With {.Grid = Me}
@@ -634,7 +640,7 @@ Namespace Janus.Windows.GridEX
         Private Sub Bind(ByVal src As Object, ByVal member As String)
             If _cm IsNot Nothing Then RemoveHandler _cm.CurrentChanged, AddressOf CM_CurrentChanged
             If _bl IsNot Nothing Then RemoveHandler _bl.ListChanged, AddressOf List_Changed
-            _cm = Nothing : _bl = Nothing : _dirty = False : _atNew = False : _rows.Clear()
+            _cm = Nothing : _bl = Nothing : _dirty = False : _rows.Clear()
             _member = If(member, "")
             If src IsNot Nothing AndAlso BindingContext Is Nothing Then BindingContext = New BindingContext()
             _src = src
@@ -646,12 +652,17 @@ Namespace Janus.Windows.GridEX
                 If RootTable.Columns.Count = 0 OrElse (AutoCols AndAlso Not SameFields()) Then RetrieveStructure() Else BuildGridColumns()
             End If
             If Not IsDropDown AndAlso Not (MyBase.DataSource Is _src AndAlso MyBase.DataMember = _member) Then
-                MyBase.DataSource = Nothing
-                MyBase.DataMember = _member
-                MyBase.DataSource = _src
+                _quiet = True
+                Try
+                    MyBase.DataSource = Nothing
+                    MyBase.DataSource = _src
+                    MyBase.DataMember = _member
+                Finally
+                    _quiet = False
+                End Try
             End If
             ApplyAllow()
-            RaiseEvent DataChanged(Me, EventArgs.Empty)
+            RaiseDataChanged()
             RaiseRows()
             ReportSelection()
         End Sub
@@ -707,11 +718,13 @@ Namespace Janus.Windows.GridEX
             Return ItemProps().Find(c.DataMember, True)
         End Function
 
-        ''' <summary>Makes the DataGridView's columns from RootTable.Columns (the view only; values live in the bound list).</summary>
+        ''' <summary>Makes the DataGridView's columns from RootTable.Columns, in layout Position order (the view only; values live in the bound list).</summary>
         Private Sub BuildGridColumns()
             If IsDropDown Then Return
             MyBase.Columns.Clear()
-            For Each c As GridEXColumn In RootTable.Columns
+            Dim ordered As New List(Of GridEXColumn)(RootTable.Columns)
+            ordered.Sort(Function(a, b) If(a.Position < 0 OrElse b.Position < 0, a.Index.CompareTo(b.Index), a.Position.CompareTo(b.Position)))
+            For Each c As GridEXColumn In ordered
                 Dim pd As PropertyDescriptor = PropOf(c)
                 Dim isCheck As Boolean = c.IsCheck OrElse (pd IsNot Nothing AndAlso pd.PropertyType Is GetType(Boolean))
                 Dim dc As DataGridViewColumn = If(isCheck, CType(New DataGridViewCheckBoxColumn, DataGridViewColumn), New DataGridViewTextBoxColumn)
@@ -721,11 +734,6 @@ Namespace Janus.Windows.GridEX
                 c.GridCol = dc
                 MyBase.Columns.Add(dc)
                 ShowColumn(c)
-            Next
-            Dim ordered As New List(Of GridEXColumn)(RootTable.Columns)
-            ordered.Sort(Function(a, b) If(a.Position < 0 OrElse b.Position < 0, a.Index.CompareTo(b.Index), a.Position.CompareTo(b.Position)))
-            For i As Integer = 0 To ordered.Count - 1
-                ordered(i).GridCol.DisplayIndex = i
             Next
         End Sub
 
@@ -777,11 +785,13 @@ Namespace Janus.Windows.GridEX
 
         Friend Sub ApplyAllow()
             If IsDropDown Then Return
-            Dim canAdd As Boolean = Eff(RootTable.AllowAddNew, _addNew) AndAlso _bl IsNot Nothing AndAlso _bl.AllowNew
-            If AllowUserToAddRows <> canAdd Then AllowUserToAddRows = canAdd
             AllowUserToDeleteRows = Eff(RootTable.AllowDelete, _delete)
             [ReadOnly] = (_edit = InheritableBoolean.False)
         End Sub
+
+        Private Function CanAddNew() As Boolean
+            Return Eff(RootTable.AllowAddNew, _addNew) AndAlso _bl IsNot Nothing AndAlso _bl.AllowNew
+        End Function
 
         Public Shadows ReadOnly Property RowCount As Integer
             Get
@@ -797,7 +807,7 @@ Namespace Janus.Windows.GridEX
         ''' <summary>The current record's position in the bound list (-1 when there is none); setting it commits the record being left.</summary>
         Public Property Row As Integer
             Get
-                If _cm Is Nothing OrElse _cm.Count = 0 OrElse (_atNew AndAlso Not IsNewItem(_cm.Current)) Then Return -1
+                If _cm Is Nothing OrElse _cm.Count = 0 Then Return -1
                 Return _cm.Position
             End Get
             Set(ByVal v As Integer)
@@ -807,9 +817,7 @@ Namespace Janus.Windows.GridEX
 
         Private Function CurrentItem() As Object
             If _cm Is Nothing OrElse _cm.Count = 0 OrElse _cm.Position < 0 Then Return Nothing
-            Dim it As Object = _cm.Current
-            If _atNew AndAlso Not IsNewItem(it) Then Return Nothing
-            Return it
+            Return _cm.Current
         End Function
 
         Private Shared Function IsNewItem(ByVal item As Object) As Boolean
@@ -822,9 +830,7 @@ Namespace Janus.Windows.GridEX
 
         Private Sub MoveTo(ByVal i As Integer)
             If _cm Is Nothing OrElse i < 0 OrElse i >= _cm.Count Then Return
-            If i = _cm.Position AndAlso Not _atNew Then Return
-            If Not CommitRow() Then Return
-            _atNew = False
+            If i = _cm.Position OrElse Not CommitRow(True) OrElse i >= _cm.Count Then Return
             _cm.Position = i
             ReportSelection()
         End Sub
@@ -836,17 +842,30 @@ Namespace Janus.Windows.GridEX
             MoveTo(Row + 1)
         End Sub
 
-        ''' <summary>Goes to the grid's new-record row; the record is created by the first value put in it.</summary>
+        ''' <summary>
+        ''' Starts a new record at the end of the grid (when adding is allowed). It is added by
+        ''' UpdateData or by leaving it once a value is in it; left empty, it is dropped. (The
+        ''' DataGridView's own new-row line is not used: it does not work under Mono.)
+        ''' </summary>
         Public Sub MoveToNewRecord()
-            If Not CommitRow() OrElse _cm Is Nothing OrElse Not (_bl IsNot Nothing AndAlso _bl.AllowNew) Then Return
-            If AllowUserToAddRows AndAlso IsHandleCreated AndAlso MyBase.Rows.Count > 0 AndAlso FirstVisibleColumn() >= 0 Then
-                Try
-                    MyBase.CurrentCell = MyBase.Rows(MyBase.NewRowIndex).Cells(FirstVisibleColumn())
-                Catch ex As InvalidOperationException
-                End Try
-            End If
-            If Not IsNewItem(_cm.Current) Then _atNew = True
+            If Not CanAddNew() OrElse IsNewItem(CurrentItem()) OrElse Not CommitRow(True) Then Return
+            _bl.AddNew()
+            _cm.Position = _cm.Count - 1
             ReportSelection()
+        End Sub
+
+        ''' <summary>In place of the new-record line: Insert, or a click below the last row, starts a new record.</summary>
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If e.KeyCode = Keys.Insert AndAlso CanAddNew() Then
+                MoveToNewRecord()
+                e.Handled = True
+            Else
+                MyBase.OnKeyDown(e)
+            End If
+        End Sub
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            If CanAddNew() AndAlso HitTest(e.X, e.Y).Type = DataGridViewHitTestType.None Then MoveToNewRecord()
         End Sub
 
         Private Function FirstVisibleColumn() As Integer
@@ -893,15 +912,10 @@ Namespace Janus.Windows.GridEX
             Return ValueOf(CurrentItem(), ColumnOf(column))
         End Function
 
-        ''' <summary>Puts a value into the current record's field (on the new-record row this starts the new record); UpdateData or leaving the record commits it.</summary>
+        ''' <summary>Puts a value into the current record's field at once; UpdateData, Update or leaving the record then raises the record events.</summary>
         Public Sub SetValue(ByVal column As Object, ByVal value As Object)
             Dim c As GridEXColumn = ColumnOf(column)
             Dim item As Object = CurrentItem()
-            If item Is Nothing AndAlso _atNew Then
-                _cm.AddNew()
-                _atNew = False
-                item = _cm.Current
-            End If
             Dim pd As PropertyDescriptor = PropOf(c)
             If item Is Nothing OrElse pd Is Nothing Then Return
             pd.SetValue(item, If(value Is Nothing AndAlso TypeOf item Is DataRowView, DBNull.Value, value))
@@ -909,15 +923,22 @@ Namespace Janus.Windows.GridEX
             If CurrentCellAddress.Y >= 0 Then InvalidateRow(CurrentCellAddress.Y)
         End Sub
 
-        ''' <summary>Commits the current record: raises AddingRecord/UpdatingRecord (cancelable), ends the edit, raises RecordAdded/RecordUpdated.</summary>
-        Private Function CommitRow() As Boolean
+        ''' <summary>
+        ''' Commits the current record: raises AddingRecord/UpdatingRecord (cancelable), ends the
+        ''' edit, raises RecordAdded/RecordUpdated. An untouched new record is dropped when left.
+        ''' </summary>
+        Private Function CommitRow(ByVal leaving As Boolean) As Boolean
             If _cm Is Nothing Then Return True
             If IsCurrentCellInEditMode Then MyBase.EndEdit()
             Dim item As Object = CurrentItem()
             If item Is Nothing Then Return True
             Dim isNew As Boolean = IsNewItem(item)
             If Not _dirty Then
-                If Not isNew Then _cm.EndCurrentEdit()
+                If Not isNew Then
+                    _cm.EndCurrentEdit()
+                ElseIf leaving Then
+                    _cm.CancelCurrentEdit()
+                End If
                 Return True
             End If
             Dim ce As New CancelEventArgs
@@ -925,15 +946,20 @@ Namespace Janus.Windows.GridEX
             If ce.Cancel Then Return False
             _dirty = False
             _cm.EndCurrentEdit()
-            If isNew Then RaiseEvent RecordAdded(Me, EventArgs.Empty) Else RaiseEvent RecordUpdated(Me, EventArgs.Empty)
+            If isNew Then
+                ResyncAdded()
+                RaiseEvent RecordAdded(Me, EventArgs.Empty)
+            Else
+                RaiseEvent RecordUpdated(Me, EventArgs.Empty)
+            End If
             Return True
         End Function
 
         Public Sub UpdateData()
-            CommitRow()
+            CommitRow(False)
         End Sub
         Public Shadows Function Update() As Boolean
-            Return CommitRow()
+            Return CommitRow(False)
         End Function
 
         ''' <summary>Deletes the current record when deleting is allowed (a new record is dropped).</summary>
@@ -974,7 +1000,7 @@ Namespace Janus.Windows.GridEX
             Dim item As Object = CurrentItem()
             Dim pos As Integer = Row
             If RowKey(item) Is _lastSel AndAlso pos = _lastPos Then Return
-            _lastSel = RowKey(item) : _lastPos = pos
+            _lastSel = RowKey(item) : _lastPos = pos : _dirty = False
             If Not IsDropDown AndAlso pos >= 0 AndAlso pos < MyBase.Rows.Count AndAlso CurrentCellAddress.Y <> pos AndAlso FirstVisibleColumn() >= 0 Then
                 Try
                     MyBase.CurrentCell = MyBase.Rows(pos).Cells(If(CurrentCellAddress.X >= 0, CurrentCellAddress.X, FirstVisibleColumn()))
@@ -990,7 +1016,7 @@ Namespace Janus.Windows.GridEX
             ElseIf e.ListChangedType = ListChangedType.ItemAdded Then
                 RaiseRow(e.NewIndex)
             End If
-            RaiseEvent DataChanged(Me, EventArgs.Empty)
+            RaiseDataChanged()
         End Sub
 
         Private Sub RaiseRows()
@@ -1060,9 +1086,10 @@ Namespace Janus.Windows.GridEX
             If c IsNot Nothing AndAlso item IsNot Nothing AndAlso _rows.TryGetValue(RowKey(item), r) AndAlso r.CellMap.TryGetValue(c, cell) AndAlso cell.ToolTipText <> "" Then e.ToolTipText = cell.ToolTipText
         End Sub
 
-        Protected Overrides Sub OnCurrentCellDirtyStateChanged(ByVal e As EventArgs)
-            MyBase.OnCurrentCellDirtyStateChanged(e)
-            If IsCurrentCellDirty AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
+        ''' <summary>A check box click reaches the record (and CellValueChanged) at once.</summary>
+        Protected Overrides Sub OnCellContentClick(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellContentClick(e)
+            If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode Then MyBase.EndEdit()
         End Sub
 
         Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
@@ -1108,14 +1135,20 @@ Namespace Janus.Windows.GridEX
         Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
             If rowIndex <> CurrentCellAddress.Y AndAlso CurrentCellAddress.Y >= 0 AndAlso _post = 0 Then
                 If IsCurrentCellInEditMode Then MyBase.EndEdit()
-                Dim item As Object = CurrentItem()
-                If _dirty AndAlso item IsNot Nothing Then
-                    Dim ce As New CancelEventArgs
-                    Dim isNew As Boolean = IsNewItem(item)
-                    If isNew Then RaiseEvent AddingRecord(Me, ce) Else RaiseEvent UpdatingRecord(Me, ce)
-                    If ce.Cancel Then Return False
-                    _dirty = False
-                    _post = If(isNew, 1, 2) : _postItem = item
+                Dim item As Object = ItemAt(CurrentCellAddress.Y)
+                ' Only a move by the user is handled here: moves by code have committed already.
+                If item IsNot Nothing AndAlso item Is CurrentItem() Then
+                    If _dirty Then
+                        Dim ce As New CancelEventArgs
+                        Dim isNew As Boolean = IsNewItem(item)
+                        If isNew Then RaiseEvent AddingRecord(Me, ce) Else RaiseEvent UpdatingRecord(Me, ce)
+                        If ce.Cancel Then Return False
+                        _dirty = False
+                        _post = If(isNew, 1, 2) : _postItem = item
+                    ElseIf IsNewItem(item) Then
+                        _cm.CancelCurrentEdit()
+                        rowIndex = Math.Min(rowIndex, MyBase.Rows.Count - 1)
+                    End If
                 End If
             End If
             Dim ok As Boolean = MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
@@ -1130,7 +1163,17 @@ Namespace Janus.Windows.GridEX
             _post = 0 : _postItem = Nothing
             If k = 0 Then Return
             If TypeOf item Is IEditableObject Then CType(item, IEditableObject).EndEdit()
-            If k = 1 Then RaiseEvent RecordAdded(Me, EventArgs.Empty) Else RaiseEvent RecordUpdated(Me, EventArgs.Empty)
+            If k = 1 Then
+                ResyncAdded()
+                RaiseEvent RecordAdded(Me, EventArgs.Empty)
+            Else
+                RaiseEvent RecordUpdated(Me, EventArgs.Empty)
+            End If
+        End Sub
+
+        ''' <summary>Mono's DataView reports a committed new row as added a second time; refreshing puts the view's rows right again.</summary>
+        Private Sub ResyncAdded()
+            If _cm IsNot Nothing AndAlso Not IsDropDown Then _cm.Refresh()
         End Sub
 
         Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
@@ -1154,9 +1197,24 @@ Namespace Janus.Windows.GridEX
                 Return True
             End Get
         End Property
+        Private _display As String = "", _value As String = ""
         Public Property Key As String
-        Public Property DisplayMember As String = ""
-        Public Property ValueMember As String = ""
+        Public Property DisplayMember As String
+            Get
+                Return _display
+            End Get
+            Set(ByVal v As String)
+                _display = If(v, "") : RaiseDataChanged()
+            End Set
+        End Property
+        Public Property ValueMember As String
+            Get
+                Return _value
+            End Get
+            Set(ByVal v As String)
+                _value = If(v, "") : RaiseDataChanged()
+            End Set
+        End Property
         Public ReadOnly Property Columns As GridEXColumnCollection
             Get
                 Return RootTable.Columns
@@ -1252,7 +1310,7 @@ Namespace Janus.Windows.GridEX
             For Each c As GridEXColumn In GridEX.RootTable.Columns
                 If c.Visible Then cols.Add(c)
             Next
-            cols.Sort(Function(a, b) If(a.GridCol Is Nothing OrElse b.GridCol Is Nothing, 0, a.GridCol.DisplayIndex.CompareTo(b.GridCol.DisplayIndex)))
+            cols.Sort(Function(a, b) If(a.GridCol Is Nothing OrElse b.GridCol Is Nothing, 0, a.GridCol.Index.CompareTo(b.GridCol.Index)))
             Dim y As Single = m.Top + h * 2
             Dim line = Sub(texts As Func(Of GridEXColumn, String), ft As Font)
                            Dim x As Single = m.Left
@@ -1311,7 +1369,7 @@ Namespace Janus.Windows.GridEX.EditControls
                 Return _layout
             End Get
             Set(ByVal v As String)
-                _layout = v : _dd.ApplyLayout(v) : Refill(Nothing, Nothing)
+                _layout = v : _dd.ApplyLayout(v)
             End Set
         End Property
         Public Property DesignTimeLayout As GridEXLayout
@@ -1320,7 +1378,7 @@ Namespace Janus.Windows.GridEX.EditControls
             End Get
             Set(ByVal v As GridEXLayout)
                 _designLayout = v
-                If v IsNot Nothing Then _dd.ApplyLayout(v.LayoutString) : Refill(Nothing, Nothing)
+                If v IsNot Nothing Then _dd.ApplyLayout(v.LayoutString)
             End Set
         End Property
         Public Shadows Property DataSource As Object
@@ -1339,7 +1397,7 @@ Namespace Janus.Windows.GridEX.EditControls
                 Return _dd.DisplayMember
             End Get
             Set(ByVal v As String)
-                _dd.DisplayMember = v : Refill(Nothing, Nothing)
+                _dd.DisplayMember = v
             End Set
         End Property
         Public Shadows Property ValueMember As String
@@ -1347,7 +1405,7 @@ Namespace Janus.Windows.GridEX.EditControls
                 Return _dd.ValueMember
             End Get
             Set(ByVal v As String)
-                _dd.ValueMember = v : Refill(Nothing, Nothing)
+                _dd.ValueMember = v
             End Set
         End Property
 
@@ -1509,8 +1567,8 @@ Namespace Janus.Windows.CalendarCombo
         Private Sub ApplyFormat()
             If _null Then
                 MyBase.Format = DateTimePickerFormat.Custom : MyBase.CustomFormat = " "
-            ElseIf _fmt = DateFormat.Custom Then
-                MyBase.Format = DateTimePickerFormat.Custom : MyBase.CustomFormat = If(_custom = "", " ", _custom)
+            ElseIf _fmt = DateFormat.Custom AndAlso _custom <> "" Then
+                MyBase.Format = DateTimePickerFormat.Custom : MyBase.CustomFormat = _custom
             Else
                 MyBase.Format = If(_fmt = DateFormat.Long, DateTimePickerFormat.Long, If(_fmt = DateFormat.TimeOnly, DateTimePickerFormat.Time, DateTimePickerFormat.Short))
             End If
@@ -1553,7 +1611,11 @@ Namespace Janus.Windows.CalendarCombo
                 Return If(_fmt = DateFormat.Custom, System.Text.RegularExpressions.Regex.Replace(_custom, "[A-Za-z]", " "), "")
             End Get
             Set(ByVal v As String)
-                If String.IsNullOrEmpty(v) OrElse v.Trim() = "" Then IsNullDate = True Else Value = CDate(v)
+                If String.IsNullOrEmpty(v) OrElse v.Trim() = "" Then
+                    IsNullDate = True
+                ElseIf IsDate(v) Then
+                    Value = CDate(v)
+                End If
             End Set
         End Property
 
