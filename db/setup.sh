@@ -6,7 +6,7 @@ set -euo pipefail
 db="${1:-hr}"
 here="$(cd "$(dirname "$0")" && pwd)"
 need=()
-for p in mono-runtime libmono-system-windows-forms4.0-cil libmono-system-windows-forms-datavisualization4.0a-cil \
+for p in mono-runtime libmono-system-windows-forms4.0-cil \
          libmono-system-data4.0-cil libgdiplus xvfb xauth fonts-thai-tlwg postgresql; do
   dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done

@@ -43,7 +43,8 @@ Public Class Dialogs
                 For Each h In handlers
                     If h.Key.IsInstanceOfType(f) Then
                         seen.Add(f)
-                        h.Value.Invoke(f)
+                        Dim act As Action(Of Form) = h.Value
+                        f.BeginInvoke(New Action(Sub() act(f)))
                         Exit For
                     End If
                 Next

@@ -17,7 +17,7 @@ Public Module TestDb
         c.sqlStr = sql
         c.cmdConnection()
         For i As Integer = 0 To values.Length - 1
-            c.sqlParameter_Value("@p" & (i + 1), If(TypeOf values(i) Is String, "NV", "NM"), values(i))
+            c.sqlParameter_Value("@p" & (i + 1), TypeCode(values(i)), values(i))
         Next
         Return c.ExecuteNonQuery()
     End Function
@@ -28,8 +28,14 @@ Public Module TestDb
         c.sqlStr = sql
         c.cmdConnection()
         For i As Integer = 0 To values.Length - 1
-            c.sqlParameter_Value("@p" & (i + 1), If(TypeOf values(i) Is String, "NV", "NM"), values(i))
+            c.sqlParameter_Value("@p" & (i + 1), TypeCode(values(i)), values(i))
         Next
         Return c.ExecuteScalar()
+    End Function
+
+    Private Function TypeCode(ByVal v As Object) As String
+        If TypeOf v Is String Then Return "NV"
+        If TypeOf v Is Date Then Return "D"
+        Return "NM"
     End Function
 End Module
