@@ -156,6 +156,13 @@ Public Class frmScanApplication
         Return True
     End Function
 
+    ''' <summary>Takes a transferred picture's DIB: the header and pixel pointers that SaveDIBAs writes from.</summary>
+    Private Sub ShowMe(ByVal dib As IntPtr)
+        dibhand = dib
+        bmpptr = GlobalLock(dibhand)
+        pixptr = GetPixelInfo(bmpptr)
+    End Sub
+
     Private Sub EndingScan()
         'Stop redirecting all the windows messages to 
         'PreFilterMessage
