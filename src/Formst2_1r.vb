@@ -123,7 +123,7 @@ Public Class Formst2_1r
                            "LEFT OUTER JOIN TN_Type_Patern TN_Type_Patern ON        TN_Patern__Course.TN_Type_PaternID = TN_Type_Patern.TN_Type_PaternID)    " & _
                            "LEFT OUTER JOIN TN_GroupCourse TN_GroupCourse ON        TN_Course.Group_ID = TN_GroupCourse.Group_ID} WHERE " & _
                            "datepart(year , patern_date)  = '" & CalendarCombo4.Value.Year & "'   " & _
-                           "and    TN_TrainPerson.noapp <> ''" & _
+                           "and    TN_TrainPerson.noapp <> '' and TN_Patern__Course.companyid = " & CompanyID & _
                            " ORDER BY    TN_TrainPerson.noapp ASC"
         cry1.SQLQuery = sql
         ' Action = 1 runs the report with the formulas and query set so far, so every setting must

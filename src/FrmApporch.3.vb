@@ -78,11 +78,10 @@ Partial Public Class FrmApporch
                                 End If
                                 j = j + 1
                             Next
-                            ' This fragment starts with AND and later ones start with OR, so it
-                            ' has to come first when the fragments are joined. AND binds tighter
-                            ' than OR, so each fragment repeats the join-date and ResignStatus
-                            ' tests. That way the rows it brings in still meet both.
-                            stsum1 = "  and  PNM_Cmb1.Cmb1NameT in( " & temp & ") and pnt_person.passdate >= '" & ConvertDate(dtdate) & "'  and PNT_Person.ResignStatus= 1 "
+                            ' Every fragment starts with OR and repeats the join-date and
+                            ' ResignStatus tests (AND binds tighter than OR), so the WHERE lists
+                            ' the people any one rule brings in.
+                            stsum1 = "  or  PNM_Cmb1.Cmb1NameT in( " & temp & ") and pnt_person.passdate >= '" & ConvertDate(dtdate) & "'  and PNT_Person.ResignStatus= 1 "
                             ' temp is shared by all cases, so it is emptied here. Otherwise the
                             ' next Cm value's list would start with these names.
                             k = ""
@@ -330,11 +329,10 @@ Partial Public Class FrmApporch
                                 "                     PNM_Cmb5 ON PNT_Person.Cmb5ID = PNM_Cmb5.Cmb5ID INNER JOIN " & _
                                 "                     PNM_Cmb6 ON PNT_Person.cmb6ID = PNM_Cmb6.cmb6ID INNER JOIN" & _
                                 "   PNM_Position ON PNT_Person.PositionID = PNM_Position.PositionID" & _
-                                "   LEFT OUTER JOIN TN_Newapp ON PNT_Person.PersonID = TN_Newapp.personid where PNT_Person.ResignStatus= 1 and pnt_person.passdate >= '" & ConvertDate(dtdate) & "'  " & stsum1 & stsum2 & stsum3 & stsum4 & stsum5 & stsum6
+                                "   LEFT OUTER JOIN TN_Newapp ON PNT_Person.PersonID = TN_Newapp.personid where 1 = 0 " & stsum1 & stsum2 & stsum3 & stsum4 & stsum5 & stsum6 & stsum7
 
             Else
-                ' The fragments are appended in the order 1 to 7 after the base ResignStatus and
-                ' join-date filter. The first one joins with AND and the rest with OR.
+                ' The fragments are appended in the order 1 to 7, each joined with OR.
                 sql = "SELECT   PNM_Cmb1.Cmb1NameT,  PNM_Cmb2.Cmb2NameT,  PNM_Cmb3.Cmb3NameT,   PNM_Cmb4.Cmb4NameT,   PNM_Cmb5.Cmb5NameT, PNM_Cmb6.Cmb6NameT,  PNT_Person.passdate," & _
                                 "   PNT_Person.PersonCode, PNT_Person.FnameT, PNT_Person.LnameT, PNT_Person.PersonID, TN_Newapp.bang, " & _
                                  "                    TN_Newapp.tamgroup, TN_Newapp.auto ,PNM_Position.PositionNameT " & _
@@ -346,7 +344,7 @@ Partial Public Class FrmApporch
                                  "                     PNM_Cmb5 ON PNT_Person.Cmb5ID = PNM_Cmb5.Cmb5ID INNER JOIN " & _
                                  "                     PNM_Cmb6 ON PNT_Person.cmb6ID = PNM_Cmb6.cmb6ID INNER JOIN" & _
                                  "   PNM_Position ON PNT_Person.PositionID = PNM_Position.PositionID" & _
-                                " LEFT OUTER JOIN TN_Newapp ON PNT_Person.PersonID = TN_Newapp.personid where PNT_Person.ResignStatus= 1 and pnt_person.passdate >= '" & ConvertDate(dtdate) & "'  " & stsum1 & stsum2 & stsum3 & stsum4 & stsum5 & stsum6 & stsum7
+                                " LEFT OUTER JOIN TN_Newapp ON PNT_Person.PersonID = TN_Newapp.personid where 1 = 0 " & stsum1 & stsum2 & stsum3 & stsum4 & stsum5 & stsum6 & stsum7
 
             End If
             Try

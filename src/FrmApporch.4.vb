@@ -276,7 +276,7 @@ Partial Public Class FrmApporch
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-
+        GridEX1.UpdateData()
         updategg()
     End Sub
 

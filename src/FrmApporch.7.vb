@@ -233,6 +233,10 @@ Partial Public Class FrmApporch
         Catch ex As Exception
 
         End Try
+        ' Mono's EndCurrentEdit does not pull the bound controls' values into the row, as .NET's does.
+        For Each b As Binding In BindingContext(ds3, "pname").Bindings
+            Try : b.WriteValue() : Catch : End Try
+        Next
         BindingContext(ds3, "pname").EndCurrentEdit()
 
         If dat3.BeginTransactionUpdate(ds3, "pname") = False Then

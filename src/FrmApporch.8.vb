@@ -113,9 +113,11 @@ Partial Public Class FrmApporch
     ''' </summary>
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         If TabControl1.SelectedIndex = 0 Then
-            Button1.Visible = True
+            ' Back on the first tab, the buttons are as Load set them for the menu mode.
+            Button1.Visible = appchk = "1" OrElse appchk = "2" OrElse appchk = "3"
             Button2.Visible = True
-            Button6.Visible = True
+            Button5.Visible = appchk = "1"
+            Button6.Visible = appchk = "3"
 
         End If
 

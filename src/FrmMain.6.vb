@@ -178,10 +178,10 @@ Partial Public Class FrmMain
 
         If LangRe = "E" Then
             cry1.Formulas(6) = "Langtr = 'E'   "
-            cry1.Formulas(0) = "TXT_ReportName = '" & การประเมนเกรดอตโนมตToolStripMenuItem1.Text & "'   "
+            cry1.Formulas(0) = "TXT_ReportName = '" & ชดประเมนตองใชแลวเทานนToolStripMenuItem.Text & "'   "
         Else
             cry1.Formulas(6) = "Langtr = 'T'   "
-            cry1.Formulas(0) = "TXT_ReportName = '" & การประเมนเกรดอตโนมตToolStripMenuItem1.Text & "'   "
+            cry1.Formulas(0) = "TXT_ReportName = '" & ชดประเมนตองใชแลวเทานนToolStripMenuItem.Text & "'   "
         End If
 
         ' Only the FROM … ORDER BY part is given. The {oj …} wrapper is ODBC escape syntax for the

@@ -263,7 +263,7 @@ Partial Public Class FrmMain
         ' Both titles come from the menu text. The text is placed inside single quotes in the
         ' formula below, so it must not contain a single quote.
         rptTR = "รายงาน" & ตามกลมขอมลToolStripMenuItem.Text & " "
-        rptTR1 = "Report" & ตามกลมขอมลToolStripMenuItem.Text & " "
+        rptTR1 = "Report " & ตามกลมขอมลToolStripMenuItem.Text & " "
         ' ODBC connection through the Trcyberhrm DSN, using the user and password held in TUID and
         ' TPW.
         cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW & ""
@@ -293,7 +293,7 @@ Partial Public Class FrmMain
         a.StartPosition = FormStartPosition.CenterParent
         a.ShowDialog()
     End Sub
-    Private Sub การประเมนเกรดอตโนมตToolStripMenuItem_Click(Byval sender as System.Object, Byval e as System.EventArgs)
+    Private Sub การประเมนเกรดอตโนมตToolStripMenuItem_Click(Byval sender as System.Object, Byval e as System.EventArgs) Handles การประเมนเกรดอตโนมตToolStripMenuItem1.Click
         If Not d1 Then
             Back()
         End If
@@ -316,7 +316,7 @@ Partial Public Class FrmMain
         cry1.SQLQuery = sql
         cry1.Action = 1
     End Sub
-    Private Sub การประเมนเกรดอตโนมตToolStripMenuItem1_Click(Byval sender as System.Object, Byval e as System.EventArgs) Handles การประเมนเกรดอตโนมตToolStripMenuItem1.Click
+    Private Sub การประเมนเกรดอตโนมตToolStripMenuItem1_Click(Byval sender as System.Object, Byval e as System.EventArgs)
 
         Dim ua As Integer
         Dim a As New FrmReportView
@@ -482,12 +482,13 @@ Partial Public Class FrmMain
         PictureBox1.Hide()
     End Sub
     Private Sub แสกนนวเขารวมการอบรมToolStripMenuItem_Click(Byval sender as System.Object, Byval e as System.EventArgs) Handles แสกนนวเขารวมการอบรมToolStripMenuItem.Click
-        ' The main window is hidden while frmTimeURU is open. This handler does not call Show on
-        ' it after the dialog returns.
+        ' The main window is hidden while frmTimeURU is open and shown again when the dialog
+        ' returns.
         Me.Hide()
         Dim a As New frmTimeURU
         a.StartPosition = FormStartPosition.CenterParent
         a.ShowDialog()
+        Me.Show()
     End Sub
     Private Sub เพมลายนวมอพนกงานToolStripMenuItem_Click(Byval sender as System.Object, Byval e as System.EventArgs) Handles เพมลายนวมอพนกงานToolStripMenuItem.Click
 
@@ -550,9 +551,9 @@ Partial Public Class FrmMain
         a.ShowDialog()
     End Sub
     Private Sub ผลการเสนอขออบรมผานเวปToolStripMenuItem_Click(Byval sender as System.Object, Byval e as System.EventArgs) Handles ผลการเสนอขออบรมผานเวปToolStripMenuItem.Click
-        ' Concatenating with "" gives an empty string if Text is Nothing. Both titles get the same
-        ' menu text, so FrmReQ sees one title whatever LangRe is.
-        rptTR = "" & ผลการเสนอขออบรมผานเวปToolStripMenuItem.Text & ""
+        ' FrmReQ picks its report by the Thai title in rptTR; rptTR1 takes the menu text, English
+        ' when LangRe is "E".
+        rptTR = "ผลการเสนอขออบรมผ่านเว็ป"
         rptTR1 = "" & ผลการเสนอขออบรมผานเวปToolStripMenuItem.Text & ""
         If Not d1 Then
             Back()
@@ -567,7 +568,7 @@ Partial Public Class FrmMain
     Private Sub การเขารบการฝกอบรมToolStripMenuItem_Click(Byval sender as System.Object, Byval e as System.EventArgs) Handles การเขารบการฝกอบรมToolStripMenuItem.Click
         ' FrmReQ is shared by five menu items. The title placed in rptTR and rptTR1 is the only
         ' thing these handlers change before opening it.
-        rptTR = "" & การเขารบการฝกอบรมToolStripMenuItem.Text & ""
+        rptTR = "การเข้ารับการฝึกอบรม"
         rptTR1 = "" & การเขารบการฝกอบรมToolStripMenuItem.Text & ""
         If Not d1 Then
             Back()
@@ -579,7 +580,7 @@ Partial Public Class FrmMain
         a.ShowDialog()
     End Sub
     Private Sub ผลการดำเนนงานหลงการอบรมToolStripMenuItem_Click(Byval sender as System.Object, Byval e as System.EventArgs) Handles ผลการดำเนนงานหลงการอบรมToolStripMenuItem.Click
-        rptTR = "" & ผลการดำเนนงานหลงการอบรมToolStripMenuItem.Text & ""
+        rptTR = "ผลการดำเนินงานหลังการอบรม"
         rptTR1 = "" & ผลการดำเนนงานหลงการอบรมToolStripMenuItem.Text & ""
         If Not d1 Then
             Back()
@@ -602,7 +603,7 @@ Partial Public Class FrmMain
         a.ShowDialog()
     End Sub
     Private Sub การขอยกเลกการฝกอบรมToolStripMenuItem_Click(Byval sender as System.Object, Byval e as System.EventArgs) Handles การขอยกเลกการฝกอบรมToolStripMenuItem.Click
-        rptTR = "" & การขอยกเลกการฝกอบรมToolStripMenuItem.Text & ""
+        rptTR = "การขอยกเลิกการฝึกอบรม"
         rptTR1 = "" & การขอยกเลกการฝกอบรมToolStripMenuItem.Text & ""
         If Not d1 Then
             Back()

@@ -49,7 +49,7 @@ Partial Public Class FrmReport
     End Sub
 
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim frmgroup As New FrmGroupReport
         frmgroup.ShowDialog()
         ' Reloads the group table after the dialog closes, so groups edited there show up.
@@ -391,4 +391,174 @@ Partial Public Class FrmReport
     Private Sub XpGradientPanel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles XpGradientPanel2.Paint
 
     End Sub
+
+    ''' <summary>
+    ''' "ภาพก่อนพิมพ์": runs the report of rptTR through cry1, in the form of FrmReportNew.Button1.
+    ''' Formulas: 1 the title, 2 to 11 company, groups and language (_GGroup), 12 on the report's
+    ''' own options. WHERE: the company, WhereUser, the filter grid (_Wh), chkres and the pickers the
+    ''' report's layout shows. A report name not listed runs nothing.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Dim rpt As String = ""
+        Dim fam As String = "P"
+        Dim Where_Advance, SQLFrom As String
+        Dim dateField As String = "TN_Patern__Course.Patern_Date"
+        If rdoTorE.Checked = True Then
+            _TorE = "T"
+        Else
+            _TorE = "E"
+        End If
+        _Group(1) = _getGroupFomulareport(mcc_GroupReport.DropDownList.GetValue("Group1") & "")
+        _Group(2) = _getGroupFomulareport(mcc_GroupReport.DropDownList.GetValue("Group2") & "")
+        _Group(3) = _getGroupFomulareport(mcc_GroupReport.DropDownList.GetValue("Group3") & "")
+        _NGroup(1) = IIf(cknewp1.Checked, 2, 1)
+        _NGroup(2) = IIf(cknewp2.Checked, 2, 1)
+        _NGroup(3) = IIf(cknewp3.Checked, 2, 1)
+        _SGroup(2) = IIf(_Group(2) = "", 2, 1)
+        _SGroup(3) = IIf(_Group(3) = "", 2, 1)
+
+        Select Case rptTR
+            Case "Training attendance" : rpt = "RptTrainingattendance.rpt"
+            Case "Training attendanceTmp" : rpt = "RptTrainingattendanceTmp.rpt"
+            Case "Training attendance2" : rpt = "RptTrainingattendance2.rpt"
+            Case "Training attendance2or" : rpt = "RptTrainingattendance2or.rpt"
+            Case "Training attendance2-1" : rpt = "RptTrainingattendance2-1.rpt"
+            Case "Training attendance2-1or" : rpt = "RptTrainingattendance2-1or.rpt"
+            Case "สรุปการฝึกอบรมของพนักงาน(ทั้งหมด)" : rpt = "RptTrainpersonsum.rpt"
+            Case "รายงานประวัติการฝึกอบรมรายคน(ที่มีการประเมินแล้ว)" : rpt = "RptTrainpersonEva.rpt"
+            Case "รายงานประวัติการฝึกอบรมรายคน(ที่ยังไม่มีการประเมิน)" : rpt = "RptTrainpersonNoEva.rpt"
+            Case "รายงานประวัติการเข้าอบรมของพนักงาน" : rpt = "RptTrainpersonAttend.rpt"
+            Case "คะแนน" : rpt = "RptTrainpersonPoint.rpt"
+            ' rptTR1 = "Di": the callers found the company that has its own layout of these three.
+            Case "แบบแสดงประวัติการย้ายตำแหน่ง" : rpt = "RptPositionhistory" & IIf(rptTR1 = "Di", "Di", "") & ".rpt"
+            Case "แบบแสดงประวัติการย้ายตำแหน่ง2011" : rpt = "RptPositionhistory2011" & IIf(rptTR1 = "Di", "Di", "") & ".rpt"
+            Case "แบบแสดงประวัติการย้ายตำแหน่ง2" : rpt = "RptPositionhistory2" & IIf(rptTR1 = "Di", "Di", "") & ".rpt"
+            Case "รายงานการเตือนการเข้าอบรมของพนักงานในแต่ละเดือน"
+                rpt = "RptAlertmonth.rpt" : dateField = "TN_Patern__Course.Patern_Datealarm"
+            Case "รายงานผู้ที่ยังไม่ได้เข้าอบรมตามตาราง(มีชื่อเข้าร่วมอบรมแต่ไม่มา)" : rpt = "RptPaternnotcome.rpt"
+            Case "รายงานหลักสูตรการอบรมประจำปี" : rpt = "RptPaternyear.rpt" : fam = "C"
+            Case "รายงานหลักสูตรการอบรมประจำปีโม" : rpt = "RptPaternmonth.rpt" : fam = "C"
+            Case "รายงานหลักสูตรการอบรมประจำปีโมor" : rpt = "RptPaternmonthor.rpt" : fam = "C"
+            Case "รายงานหลักสูตรการอบรมประจำปีโมEng" : rpt = "RptPaternmonthEng.rpt" : fam = "C"
+            Case "รายงานหลักสูตรการอบรมประจำปี Yearly total" : rpt = "RptPaternyeartotal.rpt" : fam = "C"
+            Case "รายงานหลักสูตรการอบรมประจำปี Yearly total (กรณี งานปรับเปลี่ยนตามความต้องการ)" : rpt = "RptPaternyeartotal1.rpt" : fam = "C"
+            Case "รายงานพนักงานในหลักสูตรการอบรมประจำปี" : rpt = "RptPaternperson.rpt" : fam = "C"
+            Case "รายงานรายชื่อพนักงานในหลักสูตรอบรม(จำแนกพนักงานที่ไม่เข้าอบรม)" : rpt = "RptPaternpersonAbsent.rpt" : fam = "C"
+            Case "รายงานหลักสูตรการอบรมแบบสรุปจำนวนพนักงาน" : rpt = "RptPaterncount.rpt" : fam = "C"
+            Case "รายงานรายชื่อพนักงานในหลักสูตรการอบรมประจำปีแบบตาราง" : rpt = "RptPaterntable.rpt" : fam = "C"
+            Case "รายงานรายชื่อพนักงานในหลักสูตรการอบรมประจำปีแบบตาราง1" : rpt = "RptPaterntable1.rpt" : fam = "C"
+            Case "รายงานค่าใช้จ่ายจริงของหลักสูตรการอบรม" : rpt = "RptPaterncost.rpt" : fam = "C"
+            ' CheckBox8 "รายงานรูปแบบพิเศษ1" picks the special layout of the plan reports.
+            Case "รายงานวางแผนการอบรม" : rpt = "RptPlanperson" & IIf(CheckBox8.Checked, "1", "") & ".rpt" : fam = "PL"
+            Case "รายงานวางแผนการอบรม2" : rpt = "RptPlancourse" & IIf(CheckBox8.Checked, "1", "") & ".rpt" : fam = "PL"
+            Case "ตรวจสอบพนักงานที่อยู่ในแผนยังไม่ได้เข้าอบรมในหัวข้อหลักสูตรตามที่มีรายชื่อในการอบรม(ไม่เข้าอบรม)"
+                rpt = "RptPlanpersonAbsent.rpt" : fam = "E"
+            Case Else
+                Exit Sub
+        End Select
+
+        cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW
+        cry1.ReportFileName = System.Windows.Forms.Application.StartupPath & "\Report\reporttraining\" & rpt
+        cry1.Formulas(1) = "TXT_ReportName = '" & Me.Text & "'"
+        Call _GGroup()
+        Call chkres()
+
+        If fam = "C" Then
+            Where_Advance = " Where TN_Patern__Course.CompanyID = " & CompanyID
+        Else
+            Where_Advance = " Where PNT_Person.CompanyID = " & CompanyID
+            If WhereUser <> "" Then
+                Where_Advance = Where_Advance & " and  " & WhereUser
+            End If
+        End If
+        Where_Advance = Where_Advance & _Wh() & resigchk
+
+        Select Case fam
+            Case "P", "C"
+                ' The period the report-case picker chose: 1 a year, 2 a month of it, 3 a date range.
+                Select Case Mcccaserpt.Value & ""
+                    Case "1"
+                        Where_Advance = Where_Advance & " and DATEPART ( year , " & dateField & " ) = " & ccmYear.Value.Year
+                    Case "2"
+                        Where_Advance = Where_Advance & " and DATEPART ( year , " & dateField & " ) = " & ccmYear.Value.Year & " and DATEPART ( month , " & dateField & " ) = " & Val(mccMonth.Value & "")
+                    Case "3"
+                        Where_Advance = Where_Advance & " and ( " & dateField & " BETWEEN '" & ConvertDate(ccb1.Value) & "' AND '" & ConvertDate(ccb2.Value) & "') "
+                End Select
+                If TextBox1.Text <> "" Then
+                    Where_Advance = Where_Advance & " and TN_Patern__Course.Patern_Name = '" & TextBox1.Text.Replace("'", "''") & "'"
+                End If
+                If CheckBox7.Checked = True And Mcctype1.Value & "" <> "" Then
+                    Where_Advance = Where_Advance & " and TN_Patern__Course.Type_CourseID = " & Val(Mcctype1.Value & "")
+                End If
+                cry1.Formulas(12) = "TXT_Remark = '" & TextBox2.Text.Replace("'", "''") & "'"
+                If fam = "P" Then
+                    ' CheckBox11 (shown when the caller set wheregenforcom = "100") takes in the
+                    ' courses of the other companies as well.
+                    If CheckBox11.Checked = False Then
+                        Where_Advance = Where_Advance & " and TN_Patern__Course.CompanyID = " & CompanyID
+                    End If
+                    SQLFrom = "FROM TN_TrainPerson AS TN_TrainPerson INNER JOIN PNT_Person AS PNT_Person ON TN_TrainPerson.PersonID = PNT_Person.PersonID " & _
+                              " INNER JOIN TN_Patern__Course AS TN_Patern__Course ON TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID " & PersonJoin()
+                Else
+                    SQLFrom = "FROM TN_Patern__Course AS TN_Patern__Course LEFT OUTER JOIN TN_TrainPerson AS TN_TrainPerson ON TN_Patern__Course.Patern_ID = TN_TrainPerson.Patern_ID " & _
+                              " LEFT OUTER JOIN PNT_Person AS PNT_Person ON TN_TrainPerson.PersonID = PNT_Person.PersonID " & PersonJoin()
+                End If
+                SQLFrom = SQLFrom & " LEFT OUTER JOIN TN_Course AS TN_Course ON TN_Patern__Course.Course_ID = TN_Course.Course_ID " & _
+                          " LEFT OUTER JOIN TN_Type_Course AS TN_Type_Course ON TN_Patern__Course.Type_CourseID = TN_Type_Course.Type_CourseID " & _
+                          " LEFT OUTER JOIN TN_InstitueTrain AS TN_InstitueTrain ON TN_Patern__Course.InstitueTrainID = TN_InstitueTrain.InstitueTrainID " & _
+                          " LEFT OUTER JOIN TN_Organize AS TN_Organize ON TN_Patern__Course.Organize_ID = TN_Organize.Organize_ID "
+            Case Else
+                SQLFrom = "FROM TN_TrainPersonAllow AS TN_TrainPersonAllow INNER JOIN PNT_Person AS PNT_Person ON TN_TrainPersonAllow.PersonID = PNT_Person.PersonID " & _
+                          " LEFT OUTER JOIN TN_Course AS TN_Course ON TN_TrainPersonAllow.Course_ID = TN_Course.Course_ID " & PersonJoin()
+        End Select
+
+        Select Case rptTR
+            Case "Training attendance", "แบบแสดงประวัติการย้ายตำแหน่ง", "แบบแสดงประวัติการย้ายตำแหน่ง2011", "แบบแสดงประวัติการย้ายตำแหน่ง2"
+                cry1.Formulas(13) = "TXT_Reportno = '" & TextBox4.Text.Replace("'", "''") & "'"
+                cry1.Formulas(14) = "TXT_Formno = '" & TextBox5.Text.Replace("'", "''") & "'"
+                If rptTR = "Training attendance" Then
+                    cry1.Formulas(15) = "Newpage = " & IIf(CheckBox10.Checked, 1, 0)
+                Else
+                    SQLFrom = SQLFrom & " LEFT OUTER JOIN PNT_TranferPerson AS PNT_TranferPerson ON PNT_Person.PersonID = PNT_TranferPerson.PersonID "
+                End If
+            Case "รายงานประวัติการฝึกอบรมรายคน(ที่มีการประเมินแล้ว)"
+                Where_Advance = Where_Advance & " and TN_TrainPerson.PersonTrain_Grade <> '' "
+            Case "รายงานประวัติการฝึกอบรมรายคน(ที่ยังไม่มีการประเมิน)"
+                Where_Advance = Where_Advance & " and ( TN_TrainPerson.PersonTrain_Grade is null or TN_TrainPerson.PersonTrain_Grade = '' ) "
+            Case "รายงานประวัติการเข้าอบรมของพนักงาน"
+                Where_Advance = Where_Advance & " and TN_TrainPerson.Tmp_status = 1 "
+            Case "รายงานผู้ที่ยังไม่ได้เข้าอบรมตามตาราง(มีชื่อเข้าร่วมอบรมแต่ไม่มา)"
+                Where_Advance = Where_Advance & " and ( TN_TrainPerson.Tmp_status = 0 or TN_TrainPerson.Tmp_status is null ) "
+            Case "รายงานวางแผนการอบรม", "รายงานวางแผนการอบรม2"
+                ' The plan's year, month name and topic, each only when picked.
+                If MultiColumnCombo4.Value & "" <> "" Then
+                    Where_Advance = Where_Advance & " and TN_TrainPersonAllow.Year = " & Val(MultiColumnCombo4.Value & "")
+                End If
+                If mccSelect.Value & "" <> "" Then
+                    Where_Advance = Where_Advance & " and TN_TrainPersonAllow.Mounth = '" & CStr(mccSelect.Value).Replace("'", "''") & "'"
+                End If
+                If MultiColumnCombo2.Value & "" <> "" Then
+                    Where_Advance = Where_Advance & " and TN_TrainPersonAllow.Course_ID = " & Val(MultiColumnCombo2.Value & "")
+                End If
+            Case "ตรวจสอบพนักงานที่อยู่ในแผนยังไม่ได้เข้าอบรมในหัวข้อหลักสูตรตามที่มีรายชื่อในการอบรม(ไม่เข้าอบรม)"
+                ' Planned for the topic in that year and month, and not among the run's trainees.
+                Where_Advance = Where_Advance & " and TN_TrainPersonAllow.Course_ID = " & Val(MccCourse.Value & "")
+                If MultiColumnCombo5.Value & "" <> "" Then
+                    Where_Advance = Where_Advance & " and TN_TrainPersonAllow.Year = " & Val(MultiColumnCombo5.Value & "")
+                End If
+                Where_Advance = Where_Advance & " and TN_TrainPersonAllow.one12 = " & Val(MultiColumnCombo6.Value & "") & _
+                                " and TN_TrainPersonAllow.PersonID not in ( select PersonID from TN_TrainPerson where Patern_ID = " & Val(MultiColumnCombo3.Value & "") & " ) "
+        End Select
+
+        cry1.SQLQuery = SQLFrom & Where_Advance
+        cry1.Action = 1
+    End Sub
+
+    ''' <summary>The person's six levels, title and position, joined to PNT_Person.</summary>
+    Private Function PersonJoin() As String
+        Return " LEFT OUTER JOIN PNM_Cmb1 AS PNM_Cmb1 ON PNT_Person.Cmb1ID = PNM_Cmb1.Cmb1ID LEFT OUTER JOIN PNM_Cmb2 AS PNM_Cmb2 ON PNT_Person.Cmb2ID = PNM_Cmb2.Cmb2ID " & _
+               " LEFT OUTER JOIN PNM_Cmb3 AS PNM_Cmb3 ON PNT_Person.Cmb3ID = PNM_Cmb3.Cmb3ID LEFT OUTER JOIN PNM_Cmb4 AS PNM_Cmb4 ON PNT_Person.Cmb4ID = PNM_Cmb4.Cmb4ID " & _
+               " LEFT OUTER JOIN PNM_Cmb5 AS PNM_Cmb5 ON PNT_Person.Cmb5ID = PNM_Cmb5.Cmb5ID LEFT OUTER JOIN PNM_Cmb6 AS PNM_Cmb6 ON PNT_Person.Cmb6ID = PNM_Cmb6.Cmb6ID " & _
+               " LEFT OUTER JOIN PNM_Initial AS PNM_Initial ON PNT_Person.InitialID = PNM_Initial.InitialID LEFT OUTER JOIN PNM_Position AS PNM_Position ON PNT_Person.PositionID = PNM_Position.PositionID "
+    End Function
 End Class

@@ -66,7 +66,7 @@ Partial Public Class FrmST2
 
         '+++++++++++++++++++++++++++++++++++++
 
-        yet1 = "-02-28"
+        yet1 = "-02-" & Date.DaysInMonth(aYear, 2)
         yet = CStr(CDate(ccmYear1.Value).Year)
 
 

@@ -140,7 +140,8 @@ Partial Public Class FrmST2
 
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-
+        counttotal1()
+        keydata()
     End Sub
     Sub LoadSelect()
         Dim Items() As String = {"รายงานใหม่ปี2553", "รายงานเก่า"} 'ข้อมูล แถว

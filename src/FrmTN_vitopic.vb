@@ -34,7 +34,7 @@ Public Class FrmTN_vitopic
             Else
                 ' The new id is one more than the vttopic_n of the first sorted row, e.g. 7 gives
                 ' 8.
-                nextId = CInt(ds.Tables("vt").Select("", "vt_n desc")(0)("vttopic_n"))
+                nextId = CInt(ds.Tables("vt").Select("", "vttopic_n desc")(0)("vttopic_n"))
                 nextId = nextId + 1
             End If
         Catch ex As Exception

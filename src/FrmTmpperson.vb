@@ -60,10 +60,10 @@ Public Class FrmTmpperson
         Catch ex As Exception
         End Try
         da4.GetDataset(ds4, sql, "Check")
-        ' Deletion is blocked when TN_TrainPerson still uses the grid's column-1 value on the
-        ' current row, or when that value equals 1.
-        Dim drw1() As DataRow = ds4.Tables("Check").Select("Tmp_PersonID='" & GridEX1.GetValue(1) & "'")
-        If (drw1.Length > 0) Or (GridEX1.GetValue(1) = 1) Then
+        ' Deletion is blocked when TN_TrainPerson still uses the current row's Tmp_PersonID (the
+        ' hidden column 0), or when that value equals 1.
+        Dim drw1() As DataRow = ds4.Tables("Check").Select("Tmp_PersonID='" & GridEX1.GetValue(0) & "'")
+        If (drw1.Length > 0) Or (GridEX1.GetValue(0) = 1) Then
 
             App.msgBoxNew.msgDataUse()
 

@@ -41,4 +41,8 @@ Public Class Frmchkprofes
         da.GetDataset(ds, sql, "fdg")
         MultiColumnCombo1.DataSource = ds.Tables("fdg")
     End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Me.Close()
+    End Sub
 End Class

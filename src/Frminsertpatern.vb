@@ -107,6 +107,10 @@ Public Class Frminsertpatern
     End Sub
     Private Sub updata()
         ' This pushes edits still held in the bound controls into the row before it is saved.
+        ' Mono's EndCurrentEdit does not pull the bound controls' values into the row, as .NET's does.
+        For Each b As Binding In BindingContext(ds, "TN_Patern__Course").Bindings
+            Try : b.WriteValue() : Catch : End Try
+        Next
         BindingContext(ds, "TN_Patern__Course").EndCurrentEdit()
         ' A result of False is taken as success and committed. Any other result rolls back and
         ' leaves the method.

@@ -142,7 +142,6 @@ Public Class FrmreportF1
                 Catch ex As Exception
 
                 End Try
-                dr("Patern_N") = row("Patern_N")
                 dr("Patern_Name") = row("Patern_Name")
 
                 ds.Tables("Grid4").Rows.Add(dr)
@@ -374,7 +373,7 @@ Public Class FrmreportF1
             "TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID" & _
             " where   datepart(year , patern_date) >= '" & CalendarCombo1.Value.Year & "'and datepart(year , patern_date) <='" & n & "' and  " & _
             "personid not in (select  distinct personid  FROM TN_TrainPerson INNER JOIN TN_Patern__Course ON " & _
-            "TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID group by  Patern_Name , Personid , tmp_status,TN_Type_PaternID  " & _
+            "TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID where datepart(year , patern_date) >= '" & CalendarCombo1.Value.Year & "' and datepart(year , patern_date) <= '" & n & "' group by  Patern_Name , Personid , tmp_status,TN_Type_PaternID  " & _
             ",ftfy1,ftfy2 , companyid ,Patern_Hour     having Patern_Hour >= 6 And TN_TrainPerson.tmp_status = 1 And " & _
             "TN_Type_PaternID <> 3 and ftfy1 = 1 and ftfy2 = 1 and companyid = " & CompanyID & " ) group by  Patern_Name , Personid , tmp_status,TN_Type_PaternID  " & _
             ",ftfy1,ftfy2 , companyid ,Patern_Hour     having Patern_Hour >= 18 And TN_TrainPerson.tmp_status = 1 And " & _
@@ -476,9 +475,9 @@ Public Class FrmreportF1
     End Sub
     ''' <summary>
     ''' Saves the selection by setting or clearing flags on TN_Patern__Course, matched on
-    ''' Patern_Name alone, so every row with that name is changed whatever its company or year. Only
-    ''' Added and Deleted rows are written. Modified and Unchanged rows are skipped. AcceptChanges
-    ''' is never called here, so saving twice repeats the same updates.
+    ''' Patern_Name within the company, so every row with that name is changed whatever its year. Only
+    ''' Added and Deleted rows are written. Modified and Unchanged rows are skipped. The saved state
+    ''' is then accepted, so a course removed after a save is cleared by the next save.
     ''' </summary>
     Private Sub updatedata()
         Dim dr As DataRow
@@ -488,19 +487,20 @@ Public Class FrmreportF1
             If dr.RowState = DataRowState.Deleted Then
                 ' A Deleted row has no Current version and reading it throws, so the name is taken
                 ' from the Original version.
-                sql2 = "Update  TN_Patern__Course set ftfy1 = 0 , ftfy2 = 0 , f12 = 0 Where Patern_Name ='" & Replace(dr("Patern_Name", DataRowVersion.Original) & "", "'", "''") & "'  "
+                sql2 = "Update  TN_Patern__Course set ftfy1 = 0 , ftfy2 = 0 , f12 = 0 Where Patern_Name ='" & Replace(dr("Patern_Name", DataRowVersion.Original) & "", "'", "''") & "' and CompanyID = " & CompanyID
                 cExecute.sqlStr = sql2
                 cExecute.cmdConnection()
                 cExecute.Transaction()
                 cExecute.ExecuteNonQuery()
             ElseIf dr.RowState = DataRowState.Added Then
-                sql = "Update  TN_Patern__Course set ftfy1 = 1 , ftfy2 = 1,f12 = 1 where patern_Name = '" & Replace(dr("Patern_Name", DataRowVersion.Current) & "", "'", "''") & "' "
+                sql = "Update  TN_Patern__Course set ftfy1 = 1 , ftfy2 = 1,f12 = 1 where patern_Name = '" & Replace(dr("Patern_Name", DataRowVersion.Current) & "", "'", "''") & "' and CompanyID = " & CompanyID
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()
                 cExecute.ExecuteNonQuery()
             End If
         Next
+        ds.Tables("Grid4").AcceptChanges()
         App.msgBoxNew.msgSaveComplete()
     End Sub
 

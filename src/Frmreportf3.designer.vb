@@ -257,7 +257,7 @@
         Me.MultiColumnCombo3.Name = "MultiColumnCombo3"
         Me.MultiColumnCombo3.Size = New System.Drawing.Size(272, 20)
         Me.MultiColumnCombo3.TabIndex = 273
-        Me.MultiColumnCombo3.ValueMember = "Patern_Name"
+        Me.MultiColumnCombo3.ValueMember = "Patern_ID"
         '
         'Label11
         '

@@ -21,7 +21,7 @@ Public Class Frmreportf3
             End Try
             da.GetDataset(ds, sql, "f3")
             MultiColumnCombo3.DataSource = ds.Tables("f3")
-        ElseIf ft222 = "Y551" Then
+        ElseIf ft222 = "Y551" Or ft222 = "Y5514" Then
             sql = "select * from TN_Patern__Course where companyid = " & CompanyID & " and DATEPART ( year  , TN_Patern__Course.Patern_Date  ) = '" & ccmYear1.Value.Year & "'   "
             Try
                 ds.Tables("f3").Clear()
@@ -260,7 +260,7 @@ Public Class Frmreportf3
                 For Each dr As DataRow In ds.Tables("oo").Rows
                     Try
                         cry1.Formulas(16) = "TXT_ReportName =  '" & Company & "'   "
-                        cry1.Formulas(15) = "y1 =  '" & dr("Patern_Date").Value.ToLongDateString & "'   "
+                        cry1.Formulas(15) = "y1 =  '" & dr("Patern_Date").ToLongDateString & "'   "
                     Catch ex As Exception
                     End Try
                 Next
@@ -294,7 +294,7 @@ Public Class Frmreportf3
             da.GetDataset(ds, cc, "oo")
             For Each dr As DataRow In ds.Tables("oo").Rows
                 Try
-                    cry1.Formulas(15) = "y1 =  '" & dr("Patern_Date").Value.ToLongDateString & "'   "
+                    cry1.Formulas(15) = "y1 =  '" & dr("Patern_Date").ToLongDateString & "'   "
                 Catch ex As Exception
                 End Try
             Next
@@ -328,7 +328,7 @@ Public Class Frmreportf3
             da.GetDataset(ds, cc, "oo")
             For Each dr As DataRow In ds.Tables("oo").Rows
                 Try
-                    cry1.Formulas(19) = "y1 =  '" & dr("Patern_Date").Value.ToLongDateString & "'   "
+                    cry1.Formulas(19) = "y1 =  '" & dr("Patern_Date").ToLongDateString & "'   "
                 Catch ex As Exception
                 End Try
             Next
@@ -365,12 +365,12 @@ Public Class Frmreportf3
             da.GetDataset(ds, cc, "oo")
             For Each dr As DataRow In ds.Tables("oo").Rows
                 Try
-                    cry3.Formulas(19) = "y1 =  '" & dr("Patern_Date").Value.ToLongDateString & "'   "
+                    cry3.Formulas(19) = "y1 =  '" & dr("Patern_Date").ToLongDateString & "'   "
                 Catch ex As Exception
                 End Try
             Next
-            cry1.Formulas(15) = "Rev =  '" & TextBox6.Text & "'   "
-            cry1.Formulas(16) = "ti =  '" & TextBox5.Text & "'   "
+            cry3.Formulas(15) = "Rev =  '" & TextBox6.Text & "'   "
+            cry3.Formulas(16) = "ti =  '" & TextBox5.Text & "'   "
             'ประกาศนียบัตร, ไม่ได้ดูภาษา
             sql = "  FROM   { oj ((((((((TN_TrainPerson TN_TrainPerson INNER JOIN PNT_Person PNT_Person ON " & _
                    "       TN_TrainPerson.PersonID = PNT_Person.PersonID)     LEFT OUTER JOIN TN_Patern_Professor TN_Patern_Professor ON " & _
@@ -405,12 +405,12 @@ Public Class Frmreportf3
             da.GetDataset(ds, cc, "oo")
             For Each dr As DataRow In ds.Tables("oo").Rows
                 Try
-                    cry3.Formulas(19) = "y1 =  '" & dr("Patern_Date").Value.ToLongDateString & "'   "
+                    cry3.Formulas(19) = "y1 =  '" & dr("Patern_Date").ToLongDateString & "'   "
                 Catch ex As Exception
                 End Try
             Next
-            cry1.Formulas(15) = "Rev =  '" & TextBox6.Text & "'   "
-            cry1.Formulas(16) = "ti =  '" & TextBox5.Text & "'   "
+            cry3.Formulas(15) = "Rev =  '" & TextBox6.Text & "'   "
+            cry3.Formulas(16) = "ti =  '" & TextBox5.Text & "'   "
             'ประกาศนียบัตร, ไม่ได้ดูภาษา
             sql = "FROM    { oj (((TN_TrainPerson TN_TrainPerson INNER JOIN TN_Patern__Course TN_Patern__Course ON " & _
                    "       TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID)     INNER JOIN PNT_Person PNT_Person ON " & _
@@ -438,7 +438,7 @@ Public Class Frmreportf3
             da.GetDataset(ds, cc, "oo")
             For Each dr As DataRow In ds.Tables("oo").Rows
                 Try
-                    cry1.Formulas(15) = "y1 =  '" & dr("Patern_Date").Value.ToLongDateString & "'   "
+                    cry1.Formulas(15) = "y1 =  '" & dr("Patern_Date").ToLongDateString & "'   "
                 Catch ex As Exception
                 End Try
             Next
@@ -450,7 +450,7 @@ Public Class Frmreportf3
             Catch ex As Exception
             End Try
             da.GetDataset(ds, cc, "oo")
-            cry1.Formulas(15) = "ti =  '" & ds.Tables("oo").Rows(0)("tblLabelT") & "'   "
+            cry1.Formulas(16) = "ti =  '" & ds.Tables("oo").Rows(0)("tblLabelT") & "'   "
             'ประกาศนียบัตร, ไม่ได้ดูภาษา
             sql = "FROM    { oj ((((((TN_TrainPerson TN_TrainPerson INNER JOIN PNT_Person PNT_Person ON " & _
                  "       TN_TrainPerson.PersonID = PNT_Person.PersonID)     INNER JOIN TN_Patern__Course TN_Patern__Course ON " & _
@@ -624,7 +624,7 @@ Public Class Frmreportf3
         If chktext = 0 Then
             Try
                 cExecute.BeginTransaction()
-                sql = "Update  Tn_ftfy1text set tiso =  '" & Replace(TextBox3.Text, "'", "''") & "' where tt1 is null "
+                sql = "Update  Tn_ftfy1text set tiso =  '" & Replace(TextBox3.Text, "'", "''") & "' where tiso is null "
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()

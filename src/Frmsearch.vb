@@ -22,7 +22,7 @@ Partial Public Class FrmSearch
         ' 30 throughout 2020, even before their birthday.
         sql = "SELECT  PNT_Person.LnameT, YEAR(GETDATE()) - YEAR(PNT_Person.BirthDate) AS Age, " _
         & "PNT_Person.PersonID, PNT_Person.PersonCode, PNM_Amphur.AmphurT, PNT_Person.FnameT, " _
-        & "PNT_Person.FnameE, PNT_Person.LnameE FROM PNT_Person LEFT OUTER JOIN " _
+        & "PNT_Person.FnameE, PNT_Person.LnameE, PNT_Person.PersonCardID, PNT_Person.IdentityID FROM PNT_Person LEFT OUTER JOIN " _
         & "  PNM_Amphur ON PNT_Person.CurrentAmphur = PNM_Amphur.AmphurID"
         Select Case SearchForm
             Case "Person"
@@ -30,25 +30,25 @@ Partial Public Class FrmSearch
             Case "Accident"
                 ' Each of these cases lists only people with at least one row in that screen's
                 ' table who have ResignStatus=1.
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Accident.PersonID FROM  PNT_Accident)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Accident.PersonID FROM  PNT_Accident)) and ResignStatus=1 and "
             Case "Behave"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Behave.PersonID FROM  PNT_Behave)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Behave.PersonID FROM  PNT_Behave)) and ResignStatus=1 and "
             Case "Healthy"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Healthy.PersonID FROM  PNT_Healthy)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Healthy.PersonID FROM  PNT_Healthy)) and ResignStatus=1 and "
             Case "Memo"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_PersonMemo.PersonID FROM  PNT_PersonMemo)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_PersonMemo.PersonID FROM  PNT_PersonMemo)) and ResignStatus=1 and "
             Case "Resign"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Resign.PersonID FROM  PNT_Resign)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Resign.PersonID FROM  PNT_Resign)) and ResignStatus=1 and "
             Case "Tranfer"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_TranferPerson.PersonID FROM  PNT_TranferPerson)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_TranferPerson.PersonID FROM  PNT_TranferPerson)) and ResignStatus=1 and "
             Case "Welfare"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Welfare.PersonID FROM  PNT_Welfare)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Welfare.PersonID FROM  PNT_Welfare)) and ResignStatus=1 and "
             Case "Salary"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_ChangeSalary.PersonID FROM  PNT_ChangeSalary)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_ChangeSalary.PersonID FROM  PNT_ChangeSalary)) and ResignStatus=1 and "
             Case "Bonus"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Bonus.PersonID FROM  PNT_Bonus)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Bonus.PersonID FROM  PNT_Bonus)) and ResignStatus=1 and "
             Case "Training"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Training.PersonID FROM  PNT_Training)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Training.PersonID FROM  PNT_Training)) and ResignStatus=1 and "
             Case "PersonResign"
                 ' This case lists only people with ResignStatus=0.
                 sql = sql & " where ResignStatus=0 and "
@@ -114,7 +114,7 @@ Partial Public Class FrmSearch
             ' Values are read by column position, so the grid layout's column order decides what
             ' is handed back. With no rows, PersonID and PersonCode keep their earlier values.
             PersonID = GridEX1.GetValue(0)
-            PersonCode = GridEX1.GetValue(1)
+            Module1.PersonCode = GridEX1.GetValue(1)
         End If
 
         Me.Close()

@@ -17,7 +17,7 @@ Public Class FrmsearchT
     Private Sub GetPerson()
         ' Age is a plain year difference, so it ignores the birthday. Someone born in December
         ' 1990 shows as 30 throughout 2020.
-        sql = "SELECT  PNT_Person.LnameT, YEAR(GETDATE()) - YEAR(PNT_Person.BirthDate) AS Age, PNT_Person.PersonID, PNT_Person.PersonCode, PNM_Amphur.AmphurT, PNT_Person.FnameT, PNT_Person.FnameE, PNT_Person.LnameE FROM PNT_Person LEFT OUTER JOIN   PNM_Amphur ON PNT_Person.CurrentAmphur = PNM_Amphur.AmphurID"
+        sql = "SELECT  PNT_Person.LnameT, YEAR(GETDATE()) - YEAR(PNT_Person.BirthDate) AS Age, PNT_Person.PersonID, PNT_Person.PersonCode, PNM_Amphur.AmphurT, PNT_Person.FnameT, PNT_Person.FnameE, PNT_Person.LnameE, PNT_Person.PersonCardID, PNT_Person.IdentityID FROM PNT_Person LEFT OUTER JOIN   PNM_Amphur ON PNT_Person.CurrentAmphur = PNM_Amphur.AmphurID"
         ' SearchForm picks the rows. "PersonResign" lists resigned staff (ResignStatus=0),
         ' "TranferCompany" applies no resign condition, and every other screen lists active staff
         ' (ResignStatus=1), most of them only people who already have rows in that screen's table.
@@ -25,25 +25,25 @@ Public Class FrmsearchT
             Case "Person"
                 sql = sql & " Where ResignStatus=1 and "
             Case "Accident"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Accident.PersonID FROM  PNT_Accident)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Accident.PersonID FROM  PNT_Accident)) and ResignStatus=1 and "
             Case "Behave"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Behave.PersonID FROM  PNT_Behave)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Behave.PersonID FROM  PNT_Behave)) and ResignStatus=1 and "
             Case "Healthy"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Healthy.PersonID FROM  PNT_Healthy)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Healthy.PersonID FROM  PNT_Healthy)) and ResignStatus=1 and "
             Case "Memo"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_PersonMemo.PersonID FROM  PNT_PersonMemo)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_PersonMemo.PersonID FROM  PNT_PersonMemo)) and ResignStatus=1 and "
             Case "Resign"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Resign.PersonID FROM  PNT_Resign)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Resign.PersonID FROM  PNT_Resign)) and ResignStatus=1 and "
             Case "Tranfer"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_TranferPerson.PersonID FROM  PNT_TranferPerson)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_TranferPerson.PersonID FROM  PNT_TranferPerson)) and ResignStatus=1 and "
             Case "Welfare"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Welfare.PersonID FROM  PNT_Welfare)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Welfare.PersonID FROM  PNT_Welfare)) and ResignStatus=1 and "
             Case "Salary"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_ChangeSalary.PersonID FROM  PNT_ChangeSalary)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_ChangeSalary.PersonID FROM  PNT_ChangeSalary)) and ResignStatus=1 and "
             Case "Bonus"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Bonus.PersonID FROM  PNT_Bonus)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Bonus.PersonID FROM  PNT_Bonus)) and ResignStatus=1 and "
             Case "Training"
-                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Training.PersonID FROM  PNT_Training)) and ResignStatus=1 "
+                sql = sql & " Where (PNT_Person.PersonID IN(SELECT PNT_Training.PersonID FROM  PNT_Training)) and ResignStatus=1 and "
             Case "PersonResign"
                 sql = sql & " where ResignStatus=0 and "
             Case "TranferCompany"
@@ -87,7 +87,7 @@ Public Class FrmsearchT
             Case 6 'นามสกุล(อังกฤษ)
                 dv.RowFilter = "LnameE " & sqlSearch
             Case 7 'รหัสบัตรประชาชน
-                dv.RowFilter = "IdentityID" & sqlSearch
+                dv.RowFilter = "IdentityID " & sqlSearch
             Case 8
                 ' Age is always compared for equality, whichever match mode is chosen.
                 dv.RowFilter = "Age='" & Replace(txtSearch.Text, "'", "''") & "'"
@@ -101,7 +101,7 @@ Public Class FrmsearchT
         ' An empty grid closes the form and leaves PersonID unchanged.
         If GridEX1.RecordCount <> 0 Then
             PersonID = GridEX1.GetValue(0)
-            Personcode = GridEX1.GetValue(1)
+            Module1.PersonCode = GridEX1.GetValue(1)
         End If
         Me.Close()
     End Sub

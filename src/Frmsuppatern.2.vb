@@ -231,11 +231,11 @@ Partial Public Class Frmsuppatern
         Try
             daw.GetDataset(dsw, Module1.sql, "Tn_ftfy1text")
             ' An empty table gets one seed row with tt1 = "Test". dsw is not read again here, so
-            ' this call loads no values and chktext stays 0.
+            ' this call loads no values, and chktext is 2 at once: the seed row is what the saves write.
             If dsw.Tables("Tn_ftfy1text").Rows.Count = 0 Then
                 Module1.cExecute = New connExecute
 
-                chktext = 0
+                chktext = 2
                 cmdsqlStr = " insert into Tn_ftfy1text ( tt1)   values (?)"
                 Module1.cExecute.sqlStr = cmdsqlStr
                 Module1.cExecute.cmdConnection()
@@ -270,8 +270,8 @@ Partial Public Class Frmsuppatern
                 TextBox24.Text = ("") & myRow("tl7") & ("")
                 MultiColumnCombo3.Value = ("") & myRow("c3") & ("")
                 CalendarCombo2.Text = ("") & myRow("c2") & ("")
-                ' chktext is 2 only after a row has been copied to the controls. It is 0 when
-                ' there is no row or the copy fails.
+                ' chktext is 2 only after a row has been copied to the controls (or the seed row
+                ' made above). It is 0 when the copy fails.
                 chktext = 2
             Next
         Catch ex As Exception

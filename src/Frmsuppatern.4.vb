@@ -81,7 +81,7 @@ Partial Public Class Frmsuppatern
     End Sub
 
     Private Sub counttotal()
-        sql = "" 'finเพี้ยน
+        sql = ""
         sql = "select personid from pnt_person where  " & sql & "" & _
               "   datepart(year,startdate) <=  '" & Me.ccmYear1.Value.Year & "'" & _
               "   and ResignStatus = 1 and companyid = " & CompanyID & "  "
@@ -97,6 +97,7 @@ Partial Public Class Frmsuppatern
         sql = ""
         Dim val3 As Integer
         Dim val4 As Integer
+        val3 = Me.ccmYear1.Value.Year + 1
         sql = "select personid from pnt_person where  " & sql & "" & _
               " datepart(year , Enddate) >= '" & Me.ccmYear1.Value.Year & "'" & _
               "and datepart(year , Enddate) <='" & val3 & "' and ResignStatus = 0  and companyid = " & CompanyID & " "
@@ -112,7 +113,7 @@ Partial Public Class Frmsuppatern
         Me.TextBox4.Text = val3
         Me.TextBox5.Text = val4
     End Sub
-    Private Sub TextBox7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox7_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox7.TextChanged
         Me.TextBox8.Enabled = True
         CalendarCombo1.Enabled = True
         CalendarCombo3.Enabled = True

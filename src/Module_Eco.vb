@@ -3,7 +3,12 @@ Module Module_Eco
     
     Public Const ModifyDate As String = "2012-DEC-13"
     
+    ' The edition is a build constant: dotnet build -p:Edition=1 gives CyberTraining (frmLogin + FrmMain), the default 2 ECOTraining.
+#If Edition = 1 Then
+    Public Ck_TypeProgram_Eco As Int32 = 1
+#Else
     Public Ck_TypeProgram_Eco As Int32 = 2
+#End If
 
     
 

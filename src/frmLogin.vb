@@ -24,7 +24,7 @@ Partial Public Class frmLogin
     Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
 #End Region
 
-    Private Sub UpdateSybase()
+    Friend Shared Sub UpdateSybase()
         If adoConn = 1 Then
             If LangRe = "E" Then
                 MsgBox("This database is SQL DATABSE then can not update data", MsgBoxStyle.Information, Application.ProductName)
@@ -357,6 +357,7 @@ Partial Public Class frmLogin
         Tuser = Trim(txtId_emp.Text)
         Truser = Trim(txtId_emp.Text)
         CompanyID = mcc_Company.Value
+        LoginTime.ID_Company = CompanyID
         MNA = Trim(mcc_Company.Text)
 
         If Tpass = "" Or Tuser = "" Then
@@ -457,7 +458,7 @@ Partial Public Class frmLogin
 
                 Try
                     Dim regkey As Microsoft.Win32.RegistryKey
-                    regkey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Tiger\Hr")
+                    regkey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Tiger\Hr")
                     If RadioButton1.Checked = True Then
                         Call regkey.SetValue("Langtr", "1")
                         LangRe = "T"
@@ -508,7 +509,7 @@ Partial Public Class frmLogin
 
         End Try
 
-        LangRe = "E"
+        LangRe = "T"
 
         Try
             If trlang = "2" Then

@@ -1492,7 +1492,7 @@ Partial Public Class frmLogin_Eco
 
 
             ' This runs before the SQL Anywhere CREATE steps below.
-            UpdateSybase()
+            frmLogin.UpdateSybase()
             Try
                 ' This is the SQL Anywhere form: DEFAULT autoincrement takes the place of
                 ' IDENTITY, and the ids are numeric(30,6). Plan_n, added at the start of the

@@ -8,13 +8,13 @@ Partial Public Class frmLogin_Eco
     ''' Fingerprint reader control. Button2_Click frees its cache and disposes it, and copes with
     ''' the field being Nothing.
     ''' </summary>
-    Public ZKFPEngX1 As AxZKFPEngXControl.AxZKFPEngX
+    Public WithEvents ZKFPEngX1 As AxZKFPEngXControl.AxZKFPEngX
     ''' <summary>
     ''' An Integer field, so it is 0 until assigned. It is passed to FreeFPCacheDB on exit.
     ''' </summary>
     Dim fpcHandle As Integer
 
-    Private Sub frmLogin_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmLogin_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         ' Marks the user as logged out. The flag is the string "no", not a Boolean.
         Loggg = "no"
     End Sub
@@ -445,7 +445,7 @@ Partial Public Class frmLogin_Eco
     ''' Exit handler. The reader cache must be freed before the control is disposed, because
     ''' FreeFPCacheDB is called through that control.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' The empty Catch makes sure End is still reached if ZKFPEngX1 is Nothing or either reader
         ' call throws. End stops the process at once, so Closed handlers do not run on this path.
         ' frmLogin_Closed therefore does not set Loggg here.

@@ -32,7 +32,7 @@ Partial Public Class frmLogin_Eco
             ReDim Preserve FFingerUser(FingerCount + 1)
             FFingerUser(FingerCount) = DataRow("UserName") & ""
             ReDim Preserve FUserPWD(FingerCount + 1)
-            FUserPWD(FingerCount) = DataRow("pwd")
+            FUserPWD(FingerCount) = DataRow("pwd") & ""
             FingerCount += 1
 
         Next
@@ -40,7 +40,7 @@ Partial Public Class frmLogin_Eco
     End Sub
 
 
-    Private Sub ZKFPEngX1_OnImageReceived(ByVal sender As Object, ByVal e As AxZKFPEngXControl.IZKFPEngXEvents_OnImageReceivedEvent)
+    Private Sub ZKFPEngX1_OnImageReceived(ByVal sender As Object, ByVal e As AxZKFPEngXControl.IZKFPEngXEvents_OnImageReceivedEvent) Handles ZKFPEngX1.OnImageReceived
         Dim g As Graphics
         g = imFingerscan.CreateGraphics
 
@@ -48,7 +48,7 @@ Partial Public Class frmLogin_Eco
         g.Dispose()
     End Sub
 
-    Private Sub ZKFPEngX1_OnCapture(ByVal sender As Object, ByVal e As AxZKFPEngXControl.IZKFPEngXEvents_OnCaptureEvent)
+    Private Sub ZKFPEngX1_OnCapture(ByVal sender As Object, ByVal e As AxZKFPEngXControl.IZKFPEngXEvents_OnCaptureEvent) Handles ZKFPEngX1.OnCapture
         Dim Result As Integer
         Dim UserID As Integer
         Dim Score As Integer = 8

@@ -63,7 +63,7 @@ Public Class frmMainEco
 
             Me.TRR1_2_8.Text = "Professor"
             Me.TRR1_2_7.Text = "Training unit"
-            Me.TRR1_2_6.Text = "Instructor"
+            Me.TRR1_2_6.Text = "Training location"
             Me.TRR1_2_4.Text = "Type of training(1)"
             Me.TRR1_2_5.Text = "Type of training(2)"
             Me.TRR1_2_1.Text = "Group of training"
@@ -86,11 +86,11 @@ Public Class frmMainEco
         TR1_7.Visible = Menu_View("TR1_7")
         TR2.Visible = Menu_View("TR2")
         TR3.Visible = Menu_View("TR3")
-        TR3_1.Visible = Menu_View("TR1_1")
+        TR3_1.Visible = Menu_View("TR3_1")
         ' This is called before the Report_View lookups below, so their results follow this
         ' UserID.
         Report_ByUser("TR", UserID)
-        TRR1_1.Visible = Menu_View("TRR1_1")
+        TRR1_1.Visible = Report_View("TRR1_1")
         TRR1_2.Visible = Report_View("TRR1_2")
         TRR1_3.Visible = Report_View("TRR1_3")     'เอกสารนำส่ง ฝย/ฝป 1  (ฝึกยกระดับฝีมือแรงงาน/ฝึกเปลี่ยนสาขาอาชีพ)   เอกสารการนำส่ง ฝย/ฝป 1
         TRR1_4.Visible = Report_View("TRR1_4")     ''เอกสารนำส่ง ฝย/ฝป 2-1

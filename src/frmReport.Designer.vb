@@ -1,6 +1,20 @@
 Partial Public Class FrmReport
     Inherits System.Windows.Forms.Form
 
+    ' The data objects and arrays the other parts declare without creating, then the controls.
+    Public Sub New()
+        MyBase.New()
+        ds = New DataSet : da = New Mydata(adoConn, "")
+        ds_Table = New DataSet : da_Table = New Mydata(adoConn, "")
+        ds_ = New DataSet
+        LoadTableMaster = New ConnLoadTableMaster
+        GetMasterData = New GetMasterData
+        ReDim ck(20), S_W(30, 4), _Group(3), _NGroup(3), _SGroup(3)
+        InitializeComponent()
+    End Sub
+
+    Dim ds_Find As New DataSet
+
 #Region " Windows Form Designer generated code "
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
@@ -1355,4 +1369,53 @@ Partial Public Class FrmReport
 
 #End Region
 
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents CheckBox10 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox11 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox12 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox8 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents XpGradientPanel1 As mdobler.XPCommonControls.XPGradientPanel
+    Friend WithEvents XpGradientPanel2 As mdobler.XPCommonControls.XPGradientPanel
+    Friend WithEvents ccbSelect As Janus.Windows.CalendarCombo.CalendarCombo
+    Friend WithEvents ccbYear As Janus.Windows.CalendarCombo.CalendarCombo
+    Friend WithEvents ccmPeriod As System.Windows.Forms.ComboBox
+    Friend WithEvents ck_Detail As System.Windows.Forms.CheckBox
+    Friend WithEvents cknewp1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cknewp2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cknewp3 As System.Windows.Forms.CheckBox
+    Friend WithEvents mccSelect As Janus.Windows.GridEX.EditControls.MultiColumnCombo
+    Friend WithEvents rdoTorE As System.Windows.Forms.RadioButton
+    Friend WithEvents txtReportName As System.Windows.Forms.TextBox
+    Friend WithEvents txtTDay As System.Windows.Forms.TextBox
+    Friend WithEvents txtTH As System.Windows.Forms.TextBox
+    Friend WithEvents txtTimeBreak As System.Windows.Forms.TextBox
 End Class

@@ -233,7 +233,7 @@ Public Class frmTimeURU
                         ' follows the current culture's format.
                         cExecute = New connExecute
                         ' ประกาศ Connection
-                        cmdsqlStr = " update  TN_TrainPerson set Tmp_status = 1 ,Out_time =  '" & New Date(Year(Now()), Month(Now()), DateAndTime.Day(Now), Hour(Now()), Minute(Now()), 0) & " แสกนนิ้วมือเข้าร่วมการอบรม'  where   personid   = " & dv(0)("PersonID") & " and patern_id =  " & MultiColumnCombo3.Value & "   "
+                        cmdsqlStr = " update  TN_TrainPerson set Tmp_status = 1 ,Out_time =  '" & New Date(Year(Now()), Month(Now()), DateAndTime.Day(Now), Hour(Now()), Minute(Now()), 0) & " แสกนนิ้วมือหลังการอบรม'  where   personid   = " & dv(0)("PersonID") & " and patern_id =  " & MultiColumnCombo3.Value & "   "
 
                         cExecute.sqlStr = cmdsqlStr
                         cExecute.cmdConnection()      ' ประกาศ Connection Type เป็น Command
@@ -591,8 +591,8 @@ Public Class frmTimeURU
         If Mixcompany = True Then
             If LangRe = "E" Then
                 sql = "SELECT   TN_TrainPerson.out_time, " & _
-                      " TN_TrainPerson.PersonTrain_Pass, TN_TrainPerson.PersonID, PNT_Person.PersonCode, PNT_Person.FnameT, " & _
-                      "                      PNT_Person.LnameT, TN_TrainPerson.Tmp_PersonID, TN_TrainPerson.PersonTrain_Point, " & _
+                      " TN_TrainPerson.PersonTrain_Pass, TN_TrainPerson.PersonID, PNT_Person.PersonCode, PNT_Person.FnameE, " & _
+                      "                      PNT_Person.LnameE, TN_TrainPerson.Tmp_PersonID, TN_TrainPerson.PersonTrain_Point, " & _
                       "                      TN_TrainPerson.PersonTrain_Pass AS Expr1, TN_TrainPerson.PersonTrain_Grade, TN_TrainPerson.Reason, " & _
                       "                      TN_TrainPerson.Writepoint, TN_TrainPerson.Choicepoint, TN_TrainPerson.opperatorpoint, PNM_Cmb1.Cmb1NameT, " & _
                       "                      PNM_Cmb2.Cmb2NameT" & _
@@ -621,8 +621,8 @@ Public Class frmTimeURU
             CompanyID = companygao
             If LangRe = "E" Then
                 sql = "SELECT  TN_TrainPerson.out_time,   " & _
-                      " TN_TrainPerson.PersonTrain_Pass, TN_TrainPerson.PersonID, PNT_Person.PersonCode, PNT_Person.FnameT, " & _
-                      "                      PNT_Person.LnameT, TN_TrainPerson.Tmp_PersonID, TN_TrainPerson.PersonTrain_Point, " & _
+                      " TN_TrainPerson.PersonTrain_Pass, TN_TrainPerson.PersonID, PNT_Person.PersonCode, PNT_Person.FnameE, " & _
+                      "                      PNT_Person.LnameE, TN_TrainPerson.Tmp_PersonID, TN_TrainPerson.PersonTrain_Point, " & _
                       "                      TN_TrainPerson.PersonTrain_Pass AS Expr1, TN_TrainPerson.PersonTrain_Grade, TN_TrainPerson.Reason, " & _
                       "                      TN_TrainPerson.Writepoint, TN_TrainPerson.Choicepoint, TN_TrainPerson.opperatorpoint, PNM_Cmb1.Cmb1NameT, " & _
                       "                      PNM_Cmb2.Cmb2NameT" & _
@@ -666,7 +666,7 @@ Public Class frmTimeURU
     Private Sub getLastgridsdsd()
         If Mixcompany = True Then
             If LangRe = "E" Then
-                sql = "SELECT     TN_TrainPerson.PersonTrain_Pass, TN_TrainPerson.PersonID, PNT_Person.PersonCode, PNT_Person.Fnamet, " & _
+                sql = "SELECT     TN_TrainPerson.PersonTrain_Pass, TN_TrainPerson.PersonID, PNT_Person.PersonCode, PNT_Person.FnameE, " & _
                       "                      PNT_Person.LnameE, TN_TrainPerson.Tmp_PersonID, TN_TrainPerson.PersonTrain_Point, " & _
                       "                      TN_TrainPerson.PersonTrain_Pass AS Expr1, TN_TrainPerson.PersonTrain_Grade, TN_TrainPerson.Reason, " & _
                       "                      TN_TrainPerson.Writepoint, TN_TrainPerson.Choicepoint, TN_TrainPerson.opperatorpoint, PNM_Cmb1.Cmb1NameT, " & _
@@ -750,6 +750,7 @@ Public Class frmTimeURU
     ''' load and the current Mixcompany value.
     ''' </summary>
     Private Sub getperkkkk()
+        If ds_conFig.Tables.Contains("FP_Table") Then ds_conFig.Tables("FP_Table").Clear()
         If dsss = "unaka" Then
             If Mixcompany = True Then
                 Try
@@ -824,6 +825,7 @@ Public Class frmTimeURU
     End Sub
     Sub Load_Com()
         sqlStr = "SELECT ID_Company,Company_Code, Company_NameT, Company_NameE  FROM COM_Company "
+        If ds_conFig.Tables.Contains("COM_Company") Then ds_conFig.Tables("COM_Company").Clear()
         da_conFig.GetDataset(ds_conFig, sqlStr, "COM_Company")
         mcc_Company.SetDataBinding(ds_conFig, "COM_Company")
         ' Assumes COM_Company has at least one row. An empty table throws on Rows(0).

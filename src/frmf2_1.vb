@@ -105,8 +105,8 @@ Public Class frmf2_1
 
         ' Each optional fragment above ends in "and", so it chains into the fixed year and flag
         ' conditions that follow. The whole string starts at FROM.
-        sql = " FROM  COM_Company COM_Company INNER JOIN TN_Patern__Course TN_Patern__Course ON  COM_Company.ID_Company = TN_Patern__Course.CompanyID INNER JOIN  TN_tmpReportF21 AS TN_tmpReportF21 ON TN_Patern__Course.Patern_Name = TN_tmpReportF21.patern_name  where  " & _
-            sql & "  DATEPART ( year  , TN_Patern__Course.Patern_Date  ) = '" & Chkpaty1 & "'  and  TN_Patern__Course.ftfy1 = 1 and TN_Patern__Course.ftfy2 = 1  and TN_Patern__Course.f12 = 1 and  TN_Patern__Course.Type_CourseID = 1 and TN_Patern__Course.bid is not null     order by TN_Patern__Course.Patern_Name,  TN_Patern__Course.bid ASC,    TN_Patern__Course.Patern_ID ASC "
+        sql = " FROM  COM_Company COM_Company INNER JOIN TN_Patern__Course TN_Patern__Course ON  COM_Company.ID_Company = TN_Patern__Course.CompanyID INNER JOIN  TN_tmpReportF21 AS TN_tmpReportF21 ON TN_Patern__Course.Patern_Name = TN_tmpReportF21.patern_name and TN_tmpReportF21.ComName = '" & System.Environment.MachineName & "'  where  " & _
+            sql & "  DATEPART ( year  , TN_Patern__Course.Patern_Date  ) = '" & Chkpaty1 & "'  and  TN_Patern__Course.companyid = " & CompanyID & " and  TN_Patern__Course.ftfy1 = 1 and TN_Patern__Course.ftfy2 = 1  and TN_Patern__Course.f12 = 1 and  TN_Patern__Course.Type_CourseID = 1 and TN_Patern__Course.bid is not null     order by TN_Patern__Course.Patern_Name,  TN_Patern__Course.bid ASC,    TN_Patern__Course.Patern_ID ASC "
 
 
         If RadioButton3.Checked = True Then

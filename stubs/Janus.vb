@@ -139,6 +139,11 @@ Namespace Janus.Windows.GridEX
                 If Txt(n, "DropDownIndex") IsNot Nothing Then c.DropDownIndex = CInt(Txt(n, "DropDownIndex"))
                 Dim et As EditType
                 If [Enum].TryParse(Txt(n, "EditType"), et) Then c.EditType = et
+                If n.SelectSingleNode("ValueList") IsNot Nothing Then
+                    For Each it As XmlNode In n.SelectSingleNode("ValueList").ChildNodes
+                        c.ValueList.Add(New GridEXValueListItem With {.Value = Txt(it, "Value"), .Text = Txt(it, "Text")})
+                    Next
+                End If
                 t.Columns.Add(c)
             Next
         End Sub
@@ -1398,6 +1403,8 @@ Namespace Janus.Windows.GridEX.EditControls
             End Get
             Set(ByVal v As String)
                 _dd.DisplayMember = v
+                ' A list with no layout has no columns until it is bound; give it its display column, as App.SetCtrl reads the last one.
+                If _dd.AutoCols AndAlso _dd.RootTable.Columns.Count = 0 AndAlso Not String.IsNullOrEmpty(v) Then _dd.RootTable.Columns.Add(New GridEXColumn With {.Key = v, .DataMember = v})
             End Set
         End Property
         Public Shadows Property ValueMember As String
@@ -1531,6 +1538,10 @@ Namespace Janus.Windows.CalendarCombo
 
         Public Event BindableValueChanged As EventHandler
 
+        Public Sub New()
+            ApplyFormat()
+        End Sub
+
         Public ReadOnly Property DropDownCalendar As New CalendarDropDown
         Public Property Nullable As Boolean
         Public Property ShowNullButton As Boolean
@@ -1564,13 +1575,16 @@ Namespace Janus.Windows.CalendarCombo
             End Set
         End Property
 
+        ''' <summary>Always a custom format: a change of Format recreates the window under Mono, and a bound picker then takes the data source's value back (a null date could not be set).</summary>
         Private Sub ApplyFormat()
+            Dim p As Globalization.DateTimeFormatInfo = Globalization.CultureInfo.CurrentCulture.DateTimeFormat
+            If MyBase.Format <> DateTimePickerFormat.Custom Then MyBase.Format = DateTimePickerFormat.Custom
             If _null Then
-                MyBase.Format = DateTimePickerFormat.Custom : MyBase.CustomFormat = " "
+                MyBase.CustomFormat = " "
             ElseIf _fmt = DateFormat.Custom AndAlso _custom <> "" Then
-                MyBase.Format = DateTimePickerFormat.Custom : MyBase.CustomFormat = _custom
+                MyBase.CustomFormat = _custom
             Else
-                MyBase.Format = If(_fmt = DateFormat.Long, DateTimePickerFormat.Long, If(_fmt = DateFormat.TimeOnly, DateTimePickerFormat.Time, DateTimePickerFormat.Short))
+                MyBase.CustomFormat = If(_fmt = DateFormat.Long, p.LongDatePattern, If(_fmt = DateFormat.TimeOnly, p.LongTimePattern, p.ShortDatePattern))
             End If
         End Sub
 

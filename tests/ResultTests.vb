@@ -1,0 +1,158 @@
+Imports System.Reflection
+Imports AxZKFPEngXControl
+Imports WindowsApplication1
+
+''' <summary>Columns the login's DDL (frmLogin.3.vb addf, both engines) adds and the training forms read.</summary>
+Friend Module TrainingLoginDdl
+    Friend Sub Run()
+        TestDb.Connect()
+        For Each s As String In {"pretest_point float", "posttest_point float", "Out_time varchar(200)", "opperatorpoint float",
+                                 "Writepoint float", "Choicepoint float", "bookapp varchar(200)", "noapp varchar(200)", "dateapp datetime"}
+            Try
+                Exec(" ALTER TABLE  TN_TrainPerson  Add " & s & " NULL ")
+            Catch ex As Exception
+            End Try
+        Next
+        For Each s As String In {"TN_Patern__Course Add Ftfy1 bit default 0", "TN_Patern__Course Add Ftfy2 bit default 0",
+                                 "TN_Tmppass Add Tmp_PassNamee varchar (200) NULL", "TN_Budget Add oy Numeric NULL",
+                                 "TN_Budget1 Add oy Numeric NULL", "TN_Budget2 Add oy Numeric NULL"}
+            Try
+                Exec(" ALTER TABLE " & s)
+            Catch ex As Exception
+            End Try
+        Next
+    End Sub
+
+    ''' <summary>A company's own people and course runs, made afresh for a test.</summary>
+    Friend Function NewCompany(ByVal company As Integer) As Integer
+        Run()
+        Exec("delete from TN_TrainPerson where Patern_ID in (select Patern_ID from TN_Patern__Course where CompanyID = ?)", company)
+        Exec("delete from TN_TrainPerson where PersonID in (select PersonID from PNT_Person where CompanyID = ?)", company)
+        Exec("delete from TN_Patern__Course where CompanyID = ?", company)
+        Exec("delete from PNT_Person where CompanyID = ?", company)
+        Module1.CompanyID = company
+        Module1.companygao = company
+        Module1.Mixcompany = False
+        Module1.WhereUser = "1=1"
+        Return company
+    End Function
+
+    Friend Sub AddPerson(ByVal id As Integer, ByVal company As Integer, ByVal code As String)
+        Exec("insert into PNT_Person (PersonID, PersonCode, PersonCardID, CompanyID, FnameT, LnameT, FnameE, LnameE, ResignStatus, ChkDeletePerson) values (?, ?, ?, ?, ?, ?, ?, ?, true, true)",
+             id, code, "C" & code, company, "ชื่อ" & code, "สกุล" & code, "Name" & code, "Surname" & code)
+    End Sub
+
+    Friend Function AddRun(ByVal company As Integer, ByVal name As String, ByVal day As Date) As Integer
+        Dim d As String = "'" & day.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "'"
+        Exec("insert into TN_Patern__Course (Patern_Name, Patern_N, Patern_Date, Patern_End, Patern_Hour, Trainstatus, CompanyID) values (?, 1, " & d & ", " & d & ", 3, false, ?)",
+             name, company)
+        Return CInt(Scalar("select Patern_ID from TN_Patern__Course where Patern_Name = ? and CompanyID = ?", name, company))
+    End Function
+
+    Friend Sub Enrol(ByVal person As Integer, ByVal run As Integer, Optional ByVal attended As Boolean = False)
+        Exec("insert into TN_TrainPerson (PersonID, Patern_ID, Tmp_status) values (?, ?, " & If(attended, "true", "false") & ")", person, run)
+    End Sub
+
+    ''' <summary>What closing a combo's list raises (the CloseUp the forms handle).</summary>
+    Friend Sub CloseUp(ByVal c As ComboBox)
+        GetType(ComboBox).GetMethod("OnDropDownClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+End Module
+
+''' <summary>J15: record employees after training (Frmyyypass, then FrmTrainingPass as an MDI child).</summary>
+Public Class TrainingPassTests
+    <Fact>
+    Public Sub ResultsRecordedForParticipants_AreReadBack()
+        Dim co As Integer = NewCompany(9115)
+        AddPerson(911501, co, "H9T1")
+        AddPerson(911502, co, "H9T2")
+        Dim run As Integer = AddRun(co, "H9 หลักสูตรผลการอบรม", New Date(2031, 3, 5))
+        Enrol(911501, run)
+        Enrol(911502, run)
+        Exec("delete from TN_Tmppass where Tmp_PassName = 'H9 ผ่าน'")
+        Exec("insert into TN_Tmppass (Tmp_PassName) values ('H9 ผ่าน')")
+        Dim pass As Integer = CInt(Scalar("select Tmp_PersonID from TN_Tmppass where Tmp_PassName = 'H9 ผ่าน'"))
+
+        Using d As New Dialogs()
+            d.OnForm(Of Frmyyypass)(Sub(y)
+                                        y.ccmYear.Value = New Date(2031, 1, 1)
+                                        y.Button1.PerformClick()
+                                    End Sub)
+            Dim dlg As New Frmyyypass
+            dlg.ShowDialog()
+        End Using
+        Assert.Equal("2031", Chkpaty1)
+
+        Using mdi As New Form With {.IsMdiContainer = True}
+            mdi.Show()
+            Dim f As New FrmTrainingPass With {.MdiParent = mdi}
+            f.Show()
+            Assert.Equal(1, f.MultiColumnCombo1.Items.Count)
+            f.MultiColumnCombo1.Value = run
+            Assert.Equal(2, f.GridEX1.RecordCount)
+            f.GridEX1.Row = 0
+            f.GridEX1.SetValue("Tmp_status", True)
+            f.GridEX1.SetValue("pretest_point", 40)
+            f.GridEX1.SetValue("posttest_point", 85)
+            f.GridEX1.SetValue("PersonTrain_Grade", "A")
+            f.GridEX1.SetValue("Tmp_PersonID", pass)
+            f.GridEX1.SetValue("Reason", "ดีมาก")
+            Using d As New Dialogs()
+                f.Button1.PerformClick()
+                Assert.Single(d.Messages)
+            End Using
+            f.Close()
+
+            Dim again As New FrmTrainingPass With {.MdiParent = mdi}
+            again.Show()
+            again.MultiColumnCombo1.Value = run
+            again.GridEX1.Row = 0
+            Assert.Equal(True, again.GridEX1.GetValue("Tmp_status"))
+            Assert.Equal(85.0, CDbl(again.GridEX1.GetValue("posttest_point")))
+            Assert.Equal(pass, CInt(again.GridEX1.GetValue("Tmp_PersonID")))
+            again.GridEX1.Row = 1
+            Assert.True(IsDBNull(again.GridEX1.GetValue("posttest_point")))
+            again.Close()
+        End Using
+        Assert.Equal("40|A|ดีมาก", Scalar("select cast(pretest_point as integer) || '|' || PersonTrain_Grade || '|' || Reason from TN_TrainPerson where PersonID = 911501"))
+    End Sub
+End Class
+
+''' <summary>J19: attendance by fingerprint (frmTimeURU) through the reader stand-in's capture event.</summary>
+Public Class FingerScanTests
+    <Fact>
+    Public Sub ArrivalAndAfterTrainingScans_AreRecorded_AndAPersonNotInTheCourseIsRefused()
+        Dim co As Integer = NewCompany(9119)
+        Exec("delete from FCT_Person where IDCompany = ?", co)
+        Exec("delete from FCT_PersonFinger where PersonCardID like 'CH9S%'")
+        For i As Integer = 1 To 3
+            AddPerson(911900 + i, co, "H9S" & i)
+            Exec("insert into FCT_Person (PersonID, PersonCode, PersonCardID, FnameT, LnameT, IDCompany) values (?, ?, ?, ?, ?, ?)",
+                 911900 + i, "H9S" & i, "CH9S" & i, "ชื่อH9S" & i, "สกุลH9S" & i, co)
+            Exec("insert into FCT_PersonFinger (PersonCardID, fingerID, Template) values (?, 0, ?)", "CH9S" & i, "TPL-H9S" & i)
+        Next
+        Dim run As Integer = AddRun(co, "H9 หลักสูตรสแกนนิ้ว", Today)
+        Enrol(911901, run)
+
+        Using d As New Dialogs()
+            Dim f As New frmTimeURU
+            f.Show()
+            f.MultiColumnCombo3.Value = run
+            CloseUp(f.MultiColumnCombo3)
+            f.RadioButton1.Checked = True
+            f.ZKFPEngX1.RaiseOnCapture(New IZKFPEngXEvents_OnCaptureEvent("TPL-H9S1"))
+            f.ZKFPEngX1.RaiseOnCapture(New IZKFPEngXEvents_OnCaptureEvent("TPL-H9S2"))
+            f.RadioButton2.Checked = True
+            f.ZKFPEngX1.RaiseOnCapture(New IZKFPEngXEvents_OnCaptureEvent("TPL-H9S1"))
+            Dim shown As Integer = d.Messages.Count
+            f.ZKFPEngX1.RaiseOnCapture(New IZKFPEngXEvents_OnCaptureEvent("TPL-H9S3"))
+            Assert.Equal("คุณไม่ได้แสกนเวลาเข้า จึงไม่สามารถแสกนเวลาหลังอบรมได้!!!", d.Messages(shown))
+            Assert.Equal(2, f.GridEX4.RecordCount)
+            f.Close()
+        End Using
+        Assert.EndsWith("แสกนนิ้วมือเข้าร่วมการอบรม", Scalar("select Reason from TN_TrainPerson where PersonID = 911901 and Tmp_status = true"))
+        Assert.EndsWith("แสกนนิ้วมือหลังการอบรม", Scalar("select Out_time from TN_TrainPerson where PersonID = 911901"))
+        Assert.EndsWith("แสกนนิ้วมือเข้าร่วมการอบรม", Scalar("select Reason from TN_TrainPerson where PersonID = 911902 and Patern_ID = ? and Tmp_status = true", run))
+        Assert.Equal("0", Scalar("select count(*) from TN_TrainPerson where PersonID = 911903"))
+    End Sub
+End Class
