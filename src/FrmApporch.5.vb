@@ -362,6 +362,7 @@ Partial Public Class FrmApporch
         Caltime.DataBindings.Add("bindablevalue", dst2, "ct2.Patern_Time")
         Caltimeend.DataBindings.Add("bindablevalue", dst2, "ct2.Patern_EndTime")
         MultiColumnCombo1.DataBindings.Add("value", dst2, "ct2.TN_Type_PaternID")
+        EmptyAsNull(Me)
 
     End Sub
 

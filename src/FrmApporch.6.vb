@@ -54,10 +54,7 @@ Partial Public Class FrmApporch
             CalendarCombo5.BindableValue = dp2.AddDays(TextBox17.Text)
         Catch ex As Exception
         End Try
-        ' Mono's EndCurrentEdit does not pull the bound controls' values into the row, as .NET's does.
-        For Each b As Binding In BindingContext(dst2, "ct2").Bindings
-            Try : b.WriteValue() : Catch : End Try
-        Next
+        PullBound(BindingContext(dst2, "ct2"))
         BindingContext(dst2, "ct2").EndCurrentEdit()
         If daup.BeginTransactionUpdate(dst2, "ct2") = False Then
             daup.TransactionCommit()

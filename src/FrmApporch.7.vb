@@ -233,10 +233,7 @@ Partial Public Class FrmApporch
         Catch ex As Exception
 
         End Try
-        ' Mono's EndCurrentEdit does not pull the bound controls' values into the row, as .NET's does.
-        For Each b As Binding In BindingContext(ds3, "pname").Bindings
-            Try : b.WriteValue() : Catch : End Try
-        Next
+        PullBound(BindingContext(ds3, "pname"))
         BindingContext(ds3, "pname").EndCurrentEdit()
 
         If dat3.BeginTransactionUpdate(ds3, "pname") = False Then
@@ -331,6 +328,7 @@ Partial Public Class FrmApporch
         CalendarCombo10.DataBindings.Add("bindablevalue", ds3, "pname.Patern_Time")
         CalendarCombo9.DataBindings.Add("bindablevalue", ds3, "pname.Patern_EndTime")
         MultiColumnCombo5.DataBindings.Add("value", ds3, "pname.TN_Type_PaternID")
+        EmptyAsNull(Me)
         chkbind3 = True
     End Sub
 

@@ -49,7 +49,7 @@ Public Class FrmCourseMaster
 
     ''' <summary>
     ''' Save first so the new row gets its Course_ID. The row with the largest Course_ID is then
-    ''' taken as that row and tied to the current company and category.
+    ''' taken as that row and, if it has no company yet, tied to the current company and category.
     ''' </summary>
     Private Sub GridEX2_RecordAdded(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridEX2.RecordAdded
         UpdateData()
@@ -73,7 +73,7 @@ Public Class FrmCourseMaster
             str = "UPDATE  TN_Course  SET " & _
                         " companyid = " & CompanyID & _
                         " , Group_id = " & MultiColumnCombo2.Value & _
-                        "     Where  Course_id = " & max & " "
+                        "     Where  Course_id = " & max & " and companyid is null "
             cExecute.sqlStr = str
             cExecute.cmdConnection()
             cExecute.Transaction()

@@ -142,6 +142,7 @@ Partial Public Class FrmMain
             Dim a As New FrmReport
             a.StartPosition = FormStartPosition.CenterParent
             a.ShowDialog()
+            wheregenforcom = ""
         Else
 
 

@@ -454,7 +454,7 @@ Partial Public Class FrmReport
         Dim i1 As Decimal
         Dim dr As DataRow
         If LangRe = "E" Then
-            Dim f1() As String = New String() {"January", "Feruary", "March", "April", "May", "June", "July", "August", "September", "October", "November", "December"}
+            Dim f1() As String = New String() {"January", "February", "March", "April", "May", "June", "July", "August", "September", "October", "November", "December"}
             ' The counter runs from 0 to 11 over the twelve names. No ID is set here;
             ' AutoIncrement supplies it.
             For i1 = 0 To f1.Length - 1

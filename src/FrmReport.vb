@@ -158,7 +158,7 @@ Partial Public Class FrmReport
         dr = ds_.Tables("Tcol").NewRow
         dr("P_ID") = 2
         dr("ColumnName") = "NameE"
-        dr("ColumnNamee") = "PNT_Person.Fnamet"
+        dr("ColumnNamee") = "Name"
         ds_.Tables("Tcol").Rows.Add(dr)
         S_W(2, 0) = " PNT_Person.FnameE"
         S_W(2, 1) = " PNT_Person "

@@ -141,8 +141,8 @@ Public Class FrmReportNew
 
         r = ds_.Tables("Tcol").NewRow()
         r("P_ID") = 2
-        r("ColumnName") = LoginTime.L_Cmb1
-        r("ColumnNamee") = LoginTime.L_Cmb1e
+        r("ColumnName") = "ชื่อพนักงาน"
+        r("ColumnNamee") = "Name"
         ds_.Tables("Tcol").Rows.Add(r)
         S_W(2, 0) = " PNT_Person.FnameE"
         S_W(2, 1) = " PNT_Person "

@@ -40,7 +40,7 @@ Public Class FrmTmpperson
     Private Sub FrmTmpperson_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Call GetData()
-        Call SetCtrl(Me, GroupBox1)
+        If LangRe = "E" Then Call SetCtrl(Me, GroupBox1)
 
     End Sub
 

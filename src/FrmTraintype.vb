@@ -86,6 +86,7 @@ Public Class FrmTraintype
         '1 ภายใน
         '3 หน้างาน
         '2 ภายนอก
+        Dim sql As String ' the field sql stays the grid's select for later reloads
         cExecute = New connExecute
         ' Patterns are remapped before types above 3 are deleted, so no pattern is left pointing
         ' at a removed type.

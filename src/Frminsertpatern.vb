@@ -74,6 +74,7 @@ Public Class Frminsertpatern
         Caltime.DataBindings.Add("bindablevalue", ds, "TN_Patern__Course.Patern_Time") 'ตั้งแต่เวลา
         Caltimeend.DataBindings.Add("bindablevalue", ds, "TN_Patern__Course.Patern_EndTime") 'ถึงเวลา
         MultiColumnCombo1.DataBindings.Add("value", ds, "TN_Patern__Course.TN_Type_PaternID") 'ชนิดการฝึก
+        EmptyAsNull(Me)
     End Sub
     Private Sub countNNN()
         ' The new session number is the highest Patern_N stored under the same name plus one. For
@@ -107,10 +108,7 @@ Public Class Frminsertpatern
     End Sub
     Private Sub updata()
         ' This pushes edits still held in the bound controls into the row before it is saved.
-        ' Mono's EndCurrentEdit does not pull the bound controls' values into the row, as .NET's does.
-        For Each b As Binding In BindingContext(ds, "TN_Patern__Course").Bindings
-            Try : b.WriteValue() : Catch : End Try
-        Next
+        PullBound(BindingContext(ds, "TN_Patern__Course"))
         BindingContext(ds, "TN_Patern__Course").EndCurrentEdit()
         ' A result of False is taken as success and committed. Any other result rolls back and
         ' leaves the method.

@@ -118,7 +118,7 @@ Partial Public Class frmImportCheckup
         ' TextBox2 starts with the same format as the Mefor default.
         TextBox2.Text = "dd/MM/yyyy HH:mm"
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         ' Only an exact match on the combo text picks an import. Any other text, including empty,
         ' runs none.

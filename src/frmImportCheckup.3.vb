@@ -141,7 +141,7 @@ Partial Public Class frmImportCheckup
                             ' Only rows with no such match are inserted and counted in Cnt_Have.
                             sqlStr = "SELECT   patern_id ,patern_n" & _
                                                                 " FROM   TN_Patern__Course where patern_name = '" & _
-                                                               CStr(delRow(3) & "").Replace("'", "''") & "' and Patern_date = '" & ConvertDate(dayStart) & "' and Patern_end = '" & ConvertDate(dayEnd) & "'  "
+                                                               CStr(delRow(19) & "").Replace("'", "''") & "' and Patern_date = '" & ConvertDate(dayStart) & "' and Patern_end = '" & ConvertDate(dayEnd) & "'  "
                             Try
                                 ' The table is emptied before each lookup so that its rows reflect
                                 ' only this row's query. On the first row the table does not exist

@@ -164,17 +164,17 @@ Partial Public Class frmImportCheckup
     End Function
 #End Region
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Me.Close()
     End Sub
 
-    Private Sub GridEX1_DropDownHide(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.DropDownHideEventArgs)
+    Private Sub GridEX1_DropDownHide(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.DropDownHideEventArgs) Handles GridEX1.DropDownHide
         ' The first dropdown value becomes the column caption, and the second is kept in the Tag.
         GridEX1.Tables(0).Columns(sender.col).Caption = GridEX1.DropDowns(0).GetValue(0)
         GridEX1.Tables(0).Columns(sender.col).Tag = GridEX1.DropDowns(0).GetValue(1)
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ' Text that matches none of these categories deletes nothing.
         Select Case mccHealthType.Text
             Case "หมวด"
@@ -195,11 +195,11 @@ Partial Public Class frmImportCheckup
 
     End Sub
 
-    Private Sub mccHealthType_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mccHealthType_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mccHealthType.ValueChanged
         Call getolddata()
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         OpenFileDialog1.Filter = "Picture|*.Rar"
         OpenFileDialog1.InitialDirectory = Application.StartupPath & "\"
         OpenFileDialog1.DefaultExt = "RaR"
@@ -211,11 +211,97 @@ Partial Public Class frmImportCheckup
         End If
     End Sub
 
-    Private Sub Mefor_CloseUp(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Mefor_CloseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mefor.CloseUp
         TextBox2.Text = Mefor.Text
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Call ing3standard()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the records the chosen category already holds in GridEX1. A file read for another category is let go,
+    ''' so an import reads its file again for this one.
+    ''' </summary>
+    Private Sub getolddata()
+        result = Nothing
+        name = ""
+        Select Case mccHealthType.Text
+            Case "หมวด"
+                sqlStr = "select Group_Code, Group_Name from TN_GroupCourse order by Group_Code"
+            Case "หัวข้อ"
+                sqlStr = "select TN_Course.Course_Code, TN_Course.Course_Name, TN_GroupCourse.Group_Code, TN_Course.Course_Detail " & _
+                         "from TN_Course left outer join TN_GroupCourse on TN_Course.Group_ID = TN_GroupCourse.Group_ID order by TN_Course.Course_Code"
+            Case "หลักสูตร"
+                sqlStr = "select TN_Patern__Course.Patern_Code, TN_Patern__Course.Patern_Name, TN_Patern__Course.Patern_N, TN_Patern__Course.Patern_Date, " & _
+                         "TN_Patern__Course.Patern_End, COM_Company.Company_Code from TN_Patern__Course left outer join COM_Company " & _
+                         "on TN_Patern__Course.Companyid = COM_Company.ID_Company order by TN_Patern__Course.Patern_Date"
+            Case "พนักงานและหลักสูตร"
+                sqlStr = "select TN_Patern__Course.Patern_Code, PNT_Person.PersonCode, TN_Patern__Course.Patern_Name from TN_TrainPerson " & _
+                         "inner join PNT_Person on TN_TrainPerson.PersonID = PNT_Person.PersonID inner join TN_Patern__Course " & _
+                         "on TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID order by TN_Patern__Course.Patern_Code, PNT_Person.PersonCode"
+            Case "วิทยากรและหลักสูตร"
+                sqlStr = "select TN_Patern__Course.Patern_Code, TN_Professor.Professor_Code, TN_Professor.Professor_NameT from TN_Patern_Professor " & _
+                         "inner join TN_Professor on TN_Patern_Professor.Professor_ID = TN_Professor.Professor_ID inner join TN_Patern__Course " & _
+                         "on TN_Patern_Professor.Patern_ID = TN_Patern__Course.Patern_ID order by TN_Patern__Course.Patern_Code"
+            Case Else
+                Exit Sub
+        End Select
+        ds_ = New DataSet
+        da2.GetDataset(ds_, sqlStr, "olddata")
+        GridEX1.SetDataBinding(ds_, "olddata")
+        GridEX1.RetrieveStructure()
+    End Sub
+
+    ''' <summary>
+    ''' Takes back from the database what the file read lists: sqlDelete runs for each row after the first (the row
+    ''' the imports skip), with the row's columns cols as its values. Records still in use elsewhere stay.
+    ''' </summary>
+    Private Sub deleRows(ByVal sqlDelete As String, ByVal ParamArray cols() As Integer)
+        If result Is Nothing Then Exit Sub
+        If Not App.msgBoxNew.msgChkDelete() Then Exit Sub
+        Dim cn As New connExecute
+        Dim first As Boolean = True
+        For Each dr As DataRow In result.Tables(0).Rows
+            If first Then
+                first = False
+            Else
+                cn.sqlStr = sqlDelete
+                cn.cmdConnection()
+                For i As Integer = 0 To cols.Length - 1
+                    cn.sqlParameter_Value("@p" & (i + 1), "NV", dr(cols(i)) & "")
+                Next
+                cn.ExecuteNonQuery()
+            End If
+        Next
+        MessageBox.Show(TMsg.เสร็จเรียบร้อย, TMsg.ข้อความ, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub delegroup()
+        deleRows("delete from TN_GroupCourse where Group_Code = ? and Group_Name = ? " & _
+                 "and Group_ID not in (select Group_ID from TN_Course where Group_ID is not null)", 0, 1)
+    End Sub
+
+    Private Sub delecourse()
+        deleRows("delete from TN_Course where Course_Code = ? and Course_Name = ? " & _
+                 "and Course_ID not in (select Course_ID from TN_Patern__Course where Course_ID is not null)", 0, 1)
+    End Sub
+
+    ''' <summary>Code and name are columns 0 and 19 of the course file, 2 and 3 of the standard one (CheckBox1).</summary>
+    Private Sub delePat()
+        Dim code As Integer = If(CheckBox1.Checked, 2, 0)
+        Dim pname As Integer = If(CheckBox1.Checked, 3, 19)
+        deleRows("delete from TN_Patern__Course where Patern_Code = ? and Patern_Name = ? " & _
+                 "and Patern_ID not in (select Patern_ID from TN_TrainPerson where Patern_ID is not null)", code, pname)
+    End Sub
+
+    Private Sub delePer()
+        deleRows("delete from TN_TrainPerson where Patern_ID in (select Patern_ID from TN_Patern__Course where Patern_Code = ?) " & _
+                 "and PersonID in (select PersonID from PNT_Person where PersonCode = ?)", 0, 1)
+    End Sub
+
+    Private Sub deleprof()
+        deleRows("delete from TN_Patern_Professor where Patern_ID in (select Patern_ID from TN_Patern__Course where Patern_Code = ?) " & _
+                 "and Professor_ID in (select Professor_ID from TN_Professor where Professor_Code = ? and Professor_NameT = ?)", 0, 1, 2)
     End Sub
 End Class

@@ -6,7 +6,7 @@ Imports System.Text
 Partial Public Class frmImportCheckup
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         GridEX1.ClearStructure()
         Try
             CType(GridEX1.DropDowns(0), Janus.Windows.GridEX.GridEX).ClearStructure()
@@ -14,7 +14,7 @@ Partial Public Class frmImportCheckup
 
         End Try
         Try
-            ds.Dispose()
+            ds = New DataSet
             ds.Tables("Export").Clear()
         Catch ex As Exception
 
@@ -56,6 +56,8 @@ Partial Public Class frmImportCheckup
                 GridEX1.DataSource = dsImport.Tables(0)
 
                 GridEX1.RetrieveStructure()
+                result = dsImport
+                name = Extension
 
                 Select Case mccHealthType.Text
                     Case "หมวด"
@@ -503,6 +505,8 @@ Partial Public Class frmImportCheckup
                 GridEX1.DataSource = dsImport.Tables(0)
 
                 GridEX1.RetrieveStructure()
+                result = dsImport
+                name = Extension
                 Select Case mccHealthType.Text
                     Case "หลักสูตร"
                         GridEX1.RootTable.Columns(5).FormatString = "g"
@@ -721,6 +725,9 @@ Partial Public Class frmImportCheckup
                 newRow = ds.Tables("Export").NewRow()
                 ds.Tables("Export").Rows.InsertAt(newRow, 0)
                 GridEX1.SetDataBinding(ds, "Export")
+                ' The imports read these rows by their place in the .xls sheet's layout, which a CSV file's lines keep.
+                result = ds
+                name = ".xls"
 
                 GridEX1.RetrieveStructure()
 

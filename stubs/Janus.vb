@@ -494,6 +494,7 @@ Namespace Janus.Windows.GridEX
         Public Event FormattingRow As EventHandler(Of RowLoadEventArgs)
         Public Event ColumnButtonClick As EventHandler(Of ColumnActionEventArgs)
         Public Event DropDown As EventHandler(Of ColumnActionEventArgs)
+        Public Event DropDownHide As EventHandler(Of DropDownHideEventArgs)
         Friend Event DataChanged As EventHandler
         Friend Sub RaiseDataChanged()
             RaiseEvent DataChanged(Me, EventArgs.Empty)
@@ -1360,6 +1361,13 @@ Namespace Janus.Windows.GridEX.EditControls
 
         Public Sub New()
             AddHandler _dd.DataChanged, AddressOf Refill
+            AddHandler DataBindings.CollectionChanged, AddressOf BindingAdded
+        End Sub
+
+        ''' <summary>An empty Value (Nothing) is written to a bound row as DBNull, so validating the combo (and closing its form) does not fail.</summary>
+        Private Sub BindingAdded(ByVal sender As Object, ByVal e As CollectionChangeEventArgs)
+            Dim b As Binding = TryCast(e.Element, Binding)
+            If e.Action = CollectionChangeAction.Add AndAlso b IsNot Nothing Then AddHandler b.Parse, Sub(o, a) If a.Value Is Nothing Then a.Value = DBNull.Value
         End Sub
 
         Public ReadOnly Property DropDownList As GridEXDropDown

@@ -4,6 +4,13 @@ Imports WindowsApplication1
 ''' <summary>J14: the year's training schedule (Frmyyydet, FrmPlanndet) and the sub-forms it opens.</summary>
 Public Class ScheduleTests
     Private Const Co As Integer = 8808
+    Private Shared grp, course, typ, prof, pass, role As Integer
+
+    Private Shared Function Master(ByVal table As String, ByVal id As String, ByVal name As String, ByVal value As String) As Integer
+        Exec("delete from " & table & " where " & name & " = ?", value)
+        Exec("insert into " & table & " (" & name & ") values (?)", value)
+        Return CInt(Scalar("select max(" & id & ") from " & table & " where " & name & " = ?", value))
+    End Function
 
     Public Sub New()
         TestDb.Connect()
@@ -24,24 +31,23 @@ Public Class ScheduleTests
         For Each s In {"delete from TN_LastPersonTest where personid between 880801 and 880803",
                        "delete from TN_PerSontest where personid between 880801 and 880803",
                        "delete from TN_TrainPerson where PersonID between 880801 and 880803",
-                       "delete from TN_Patern_Professor where Professor_ID = 8808",
+                       "delete from TN_Patern_Professor where Patern_ID in (select Patern_ID from TN_Patern__Course where CompanyID = 8808)",
                        "delete from TN_PercentGrade where patern_id in (select Patern_ID from TN_Patern__Course where CompanyID = 8808)",
                        "delete from TN_Patern__Course where CompanyID = 8808",
-                       "delete from PNT_Person where PersonID between 880801 and 880803",
-                       "delete from TN_GroupCourse where Group_ID = 8808", "delete from TN_Course where Course_ID = 8808",
-                       "delete from TN_Type_Course where Type_CourseID = 8808", "delete from TN_Professor where Professor_ID = 8808",
-                       "delete from TN_Tmppass where Tmp_PersonID = 8808", "delete from TN_Typeperson where idtype = 8808"}
+                       "delete from PNT_Person where PersonID between 880801 and 880803"}
             Exec(s)
         Next
         For i = 1 To 3
             Exec("insert into PNT_Person (PersonID, PersonCode, CompanyID, FnameT, LnameT, IdentityID, ResignStatus, ChkDeletePerson) values (?, ?, 8808, ?, 'ทดสอบ', ?, 1, 1)", 880800 + i, "H8" & i, "คน" & i, "880800000000" & i)
         Next
-        Exec("insert into TN_GroupCourse (Group_ID, Group_Name) values (8808, 'หมวด h8')")
-        Exec("insert into TN_Course (Course_ID, Course_Code, Course_Name, Group_ID) values (8808, 'C8', 'หัวข้อ h8', 8808)")
-        Exec("insert into TN_Type_Course (Type_CourseID, Type_CourseNameT) values (8808, 'ภายใน h8')")
-        Exec("insert into TN_Professor (Professor_ID, Professor_Code, Professor_NameT) values (8808, 'P8', 'วิทยากร h8')")
-        Exec("insert into TN_Tmppass (Tmp_PersonID, Tmp_PassName) values (8808, 'ผ่าน h8')")
-        Exec("insert into TN_Typeperson (idtype, typename, typesta) values (8808, 'ผู้ประเมินพนักงาน', 0)")
+        ' Master rows get the ids their tables give (some screens take Max of an id).
+        grp = Master("TN_GroupCourse", "Group_ID", "Group_Name", "หมวด h8")
+        course = Master("TN_Course", "Course_ID", "Course_Name", "หัวข้อ h8")
+        Exec("update TN_Course set Group_ID = ?, Course_Code = 'C8' where Course_ID = ?", grp, course)
+        typ = Master("TN_Type_Course", "Type_CourseID", "Type_CourseNameT", "ภายใน h8")
+        prof = Master("TN_Professor", "Professor_ID", "Professor_NameT", "วิทยากร h8")
+        pass = Master("TN_Tmppass", "Tmp_PersonID", "Tmp_PassName", "ผ่าน h8")
+        role = Master("TN_Typeperson", "idtype", "typename", "ผู้ประเมินพนักงาน h8")
         Module1.CompanyID = Co
         Module1.companygao = Co
         Module1.Mixcompany = False
@@ -94,13 +100,13 @@ Public Class ScheduleTests
     ''' <summary>Fills the run's required fields and saves it.</summary>
     Private Shared Sub NewRun(ByVal f As FrmPlanndet, ByVal year As Integer, ByVal name As String)
         f.Button1.PerformClick()
-        f.MultiColumnCombo2.Value = 8808
-        f.MccCourse.Value = 8808
+        f.MultiColumnCombo2.Value = grp
+        f.MccCourse.Value = course
         f.TextBox4.Text = name
         f.CalendarCombo1.Value = New Date(year, 3, 2)
         f.CalendarCombo2.Value = New Date(year, 3, 3)
         f.Caltime.Value = New Date(year, 3, 2, 9, 0, 0)
-        f.Mcctype1.Value = 8808
+        f.Mcctype1.Value = typ
         f.TextBox3.Text = "12"
         f.TextBox6.Text = "5000"
         Typed(f.MultiColumnCombo2, f.MccCourse, f.TextBox4, f.CalendarCombo1, f.CalendarCombo2, f.Caltime, f.Mcctype1, f.TextBox3, f.TextBox6)
@@ -146,9 +152,9 @@ Public Class ScheduleTests
         Dim f = Open(2031, eco:=True)
         NewRun(f, 2031, "หลักสูตร h8")
         Dim id = RunID()
-        Assert.Equal("1|100|12|5000|8808|false", Scalar("select Patern_N || '|' || Patern_Point || '|' || Patern_Hour || '|' || Patern_Budget || '|' || Course_ID || '|' || Trainstatus from TN_Patern__Course where Patern_ID = ?", id))
+        Assert.Equal("1|100|12|5000|" & course & "|false", Scalar("select Patern_N || '|' || Patern_Point || '|' || Patern_Hour || '|' || Patern_Budget || '|' || Course_ID || '|' || Trainstatus from TN_Patern__Course where Patern_ID = ?", id))
         f.TabControl1.SelectedTab = f.TabPage3
-        f.MultiColumnCombo3.Value = 8808
+        f.MultiColumnCombo3.Value = prof
         f.Button5.PerformClick()
         f.TabControl1.SelectedTab = f.TabPage6
         Pick(f.GridEX5, 880802)
@@ -158,7 +164,7 @@ Public Class ScheduleTests
             f.Button16.PerformClick()
         End Using
         Assert.Equal("3", Scalar("select count(*) from TN_TrainPerson where Patern_ID = ? and Tmp_status = 0", id))
-        Assert.Equal("8808", Scalar("select Professor_ID from TN_Patern_Professor where Patern_ID = ?", id))
+        Assert.Equal(prof & "", Scalar("select Professor_ID from TN_Patern_Professor where Patern_ID = ?", id))
         f.Close()
 
         f = Open(2031)
@@ -178,8 +184,8 @@ Public Class ScheduleTests
         f.Button1.PerformClick()
         Using d As New Dialogs()
             f.Button2.PerformClick()
-            f.MultiColumnCombo2.Value = 8808
-            f.MccCourse.Value = 8808
+            f.MultiColumnCombo2.Value = grp
+            f.MccCourse.Value = course
             f.TextBox4.Text = "ไม่มีวันที่"
             f.Button2.PerformClick()
             Assert.Equal({"กรุณาเลือก หมวดการอบรม", "กรุณากำหนดวันที่!!!"}, d.Messages)
@@ -220,11 +226,11 @@ Public Class ScheduleTests
         f.TabControl1.SelectedTab = f.TabPage4
         f.GridEX3.MoveToNewRecord()
         f.GridEX3.SetValue("Grade", "A")
-        f.GridEX3.SetValue("Tmp_PersonID", 8808)
+        f.GridEX3.SetValue("Tmp_PersonID", pass)
         f.GridEX3.SetValue("percentG", "80")
         f.GridEX3.SetValue("percentto", "100")
         f.GridEX3.UpdateData()
-        Assert.Equal("A|8808", Scalar("select Grade || '|' || Tmp_PersonID from TN_PercentGrade where patern_id = ?", source))
+        Assert.Equal("A|" & pass, Scalar("select Grade || '|' || Tmp_PersonID from TN_PercentGrade where patern_id = ?", source))
         Dim shown As Integer
         OnDialog(Of Frmsetgrade)(f.Button9, Sub(g)
                                                 shown = g.GridEX3.RowCount
@@ -245,7 +251,7 @@ Public Class ScheduleTests
         Dim id = RunID()
         f.TabControl1.SelectedTab = f.TabPage5
         f.MultiColumnCombo4.Value = 880801
-        f.MultiColumnCombo5.Value = 8808
+        f.MultiColumnCombo5.Value = role
         f.Button11.PerformClick()
         Dim evaluator = Scalar("select idperson from TN_PerSontest where patern_id = ? and personid = 880801", id)
         Dim msgs = OnDialog(Of Frmpersontest)(f.Button17, Sub(p)
