@@ -495,6 +495,10 @@ Public Class FrmBudget
                     GridEX1.DropDowns("DropDown1").Columns("Column1").DataMember = "Cmb3NameT"
                 End Try
         End Select
+        If LangRe = "E" Then
+            GridEX1.DropDowns("DropDown1").DisplayMember = "Cmb" & cmbcombo & "NameE"
+            GridEX1.DropDowns("DropDown1").Columns("Column1").DataMember = "Cmb" & cmbcombo & "NameE"
+        End If
     End Sub
 
     Private Sub MultiColumnCombo1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultiColumnCombo1.ValueChanged
