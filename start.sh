@@ -10,7 +10,7 @@ edition="${edition#-p:Edition=}"
 # Mono keeps HKLM as files: one folder per key (lower case), its values in values.xml.
 key="${MONO_REGISTRY_PATH:-/etc/mono/registry}/LocalMachine/software/tiger/hr"
 mkdir -p "$key"
-[ -f "$key/values.xml" ] || printf '<values>\n</values>\n' > "$key/values.xml"
+grep -qs "</values>" "$key/values.xml" || printf '<values>\n</values>\n' > "$key/values.xml"
 for nv in ServerName=hr DatabaseName=hr UserID=tiger Password=tiger IPAddress=127.0.0.1 TypeDatabase=2 Langtr=1; do
   name="${nv%%=*}"
   grep -q "name=\"$name\"" "$key/values.xml" ||

@@ -68,7 +68,7 @@ Partial Class FrmAbout_Eco
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "FrmAbout_Eco"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "เกี่ยวกับโปรแกรม"
         Me.XpGradientPanel1.ResumeLayout(False)
         Me.ResumeLayout(False)

@@ -99,8 +99,9 @@ Partial Public Class FrmApporch
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         updata()
+        ' A run that was not saved (updata rolled back) leaves the old run to be re-trained.
+        If dst2.Tables("ct2").GetChanges() IsNot Nothing Then Exit Sub
         cExecute = New connExecute
-
         sql = "Update  TN_Patern__Course set Chkretrain = 1 where patern_id = '" & Replace(GridEX6.GetValue(8) & "", "'", "''") & "' "
 
         cExecute.sqlStr = sql

@@ -229,6 +229,8 @@ Public Class Frminsertpatern
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         updata()
+        ' A round that was not saved (updata rolled back) gets no enrolment.
+        If ds.Tables("TN_Patern__Course").GetChanges() IsNot Nothing Then Exit Sub
         App.msgBoxNew.msgSaveComplete()
         ' This must follow updata so that the maximum includes the row just stored.
         GetMaxID()

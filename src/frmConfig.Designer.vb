@@ -87,7 +87,7 @@ Partial Class frmConfig
         '
         'cmbLang
         '
-        Me.cmbLang.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbLang.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDown
         Me.cmbLang.Items.AddRange(New Object() {"ไทย", "English"})
         Me.cmbLang.Location = New System.Drawing.Point(128, 180)
         Me.cmbLang.Name = "cmbLang"
@@ -97,7 +97,7 @@ Partial Class frmConfig
         '
         Me.Button1.Location = New System.Drawing.Point(172, 215)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 25)
+        Me.Button1.Size = New System.Drawing.Size(75, 28)
         Me.Button1.Text = "บันทึก"
         '
         'Button2
@@ -105,7 +105,7 @@ Partial Class frmConfig
         Me.Button2.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Button2.Location = New System.Drawing.Point(253, 215)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 25)
+        Me.Button2.Size = New System.Drawing.Size(75, 28)
         Me.Button2.Text = "ยกเลิก"
         '
         'frmConfig

@@ -108,18 +108,18 @@ Partial Public Class frmLogin_Eco
         'RadioButton1
         '
         Me.RadioButton1.Checked = True
-        Me.RadioButton1.Location = New System.Drawing.Point(100, 108)
+        Me.RadioButton1.Location = New System.Drawing.Point(16, 108)
         Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(100, 20)
+        Me.RadioButton1.Size = New System.Drawing.Size(140, 20)
         Me.RadioButton1.TabIndex = 3
         Me.RadioButton1.TabStop = True
         Me.RadioButton1.Text = "ภาษาไทย"
         '
         'RadioButton2
         '
-        Me.RadioButton2.Location = New System.Drawing.Point(200, 108)
+        Me.RadioButton2.Location = New System.Drawing.Point(160, 108)
         Me.RadioButton2.Name = "RadioButton2"
-        Me.RadioButton2.Size = New System.Drawing.Size(110, 20)
+        Me.RadioButton2.Size = New System.Drawing.Size(150, 20)
         Me.RadioButton2.TabIndex = 4
         Me.RadioButton2.Text = "ภาษาอังกฤษ"
         '
