@@ -611,7 +611,6 @@ Public Class FrmGbud
                       "                      TN_Patern__Course.Patern_Budget, TN_Patern__Course.Patern_Hour, TN_Patern__Course.Patern_Time, TN_Patern__Course.Patern_EndTime, " & _
                       "                      TN_Patern__Course.b17, TN_Patern__Course.Patern_Date, TN_Patern__Course.Patern_End, TN_Patern__Course.Patern_Code, " & _
                       "                      TN_Patern__Course.Trainstatus"
-        sqlcom = ""
         ' sqlwhere2 continues the WHERE clause of the chosen query, so it must come before the
         ' GROUP BY in sqlwhere.
         sql = sql & sqlwhere2 & sqlcom & sqlwhere

@@ -20,7 +20,7 @@ Public Class FrmTranferpaterntoperson
         If TextBox1.Text = "" Or TextBox2.Text = "" Then
             MsgBox("กรุณาระบุข้อมูลรหัสพนักงาน!!!")
         Else
-            If id1 = id2 Then
+            If id1 = id2 AndAlso id1 <> "" Then
                 Button2.Enabled = True
 
             Else

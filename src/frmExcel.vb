@@ -339,6 +339,7 @@ Public Class frmExcel
     End Sub
     Public Sub LoadCaseRunReport(ByVal FileName As String)
         Try
+            ds_table.Tables("Select").Clear()
             ds_table.ReadXmlSchema(Application.StartupPath & "\TmpSelectReport\" & FileName & "S.xml")
             ds_table.ReadXml(Application.StartupPath & "\TmpSelectReport\" & FileName & "T.xml")
         Catch ex As Exception

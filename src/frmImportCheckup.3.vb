@@ -59,6 +59,7 @@ Partial Public Class frmImportCheckup
                 ' new.xls is overwritten on every run and written in the system default code page.
                 Dim objWriterStatus As New System.IO.StreamWriter(FilePath, False, System.Text.Encoding.Default)
                 objWriterStatus.WriteLine("วันที่")
+                objWriterStatus.Close()
                 Dim icolno As Integer = 0
                 Dim cell As Integer = 1
                 Dim Sheet As Integer = 1

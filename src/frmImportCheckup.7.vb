@@ -49,6 +49,7 @@ Partial Public Class frmImportCheckup
                 Try
                     Dim writejx As New StreamWriter(tempPath, False, Encoding.Default)
                     writejx.WriteLine("วันที่")
+                    writejx.Close()
                 Catch ex As Exception
                 End Try
 

@@ -57,6 +57,7 @@ Partial Public Class frmImportCheckup
                 ' line.
                 Dim sw1 As New StreamWriter(deletefileName, False, System.Text.Encoding.Default)
                 sw1.WriteLine("วันที่")
+                sw1.Close()
                 Dim sum As Integer = 0
                 ' patid defaults to 1 and is reset to 1 after each insert, so a course name with
                 ' no earlier sessions gets Patern_N = 1.

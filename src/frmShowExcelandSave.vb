@@ -75,7 +75,7 @@ Public Class frmShowExcelandSave
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Try
-            If rptTR = "GMonth" Then
+            If rptTR = "GMonth" AndAlso ds_table.Tables("Export").Columns.Contains("_Time") Then
                 For Each dr As DataRow In ds_table.Tables("Export").Rows
                     dr("_Time") = Format(dr("T1"), "H:mm") & " - " & Format(dr("E1"), "H:mm")
                 Next

@@ -42,9 +42,9 @@ Public Class ConfigFormTests
         Exec("delete from COM_Company where ID_Company = 7702")
         Exec("insert into COM_Company (ID_Company, Company_Code, Company_NameT) values (7702, 'C7702', 'บริษัทในเครือ')")
         Exec("delete from TN_Course where Course_Code like 'CP77%'")
-        Exec("insert into TN_Course (Course_Code, Course_Name, Group_ID, Companyid) values ('CP771', 'ความปลอดภัย', 1, 1)")
-        Exec("insert into TN_Course (Course_Code, Course_Name, Group_ID, Companyid) values ('CP772', 'ภาษาอังกฤษ', 1, 7702)")
-        Exec("insert into TN_Course (Course_Code, Course_Name, Group_ID, Companyid) values ('CP772', 'English', 1, 1)")
+        Exec("insert into TN_Course (Course_Code, Course_Name, Group_ID, Companyid) values ('CP771', 'ความปลอดภัย', 9771, 1)")
+        Exec("insert into TN_Course (Course_Code, Course_Name, Group_ID, Companyid) values ('CP772', 'ภาษาอังกฤษ', 9771, 7702)")
+        Exec("insert into TN_Course (Course_Code, Course_Name, Group_ID, Companyid) values ('CP772', 'English', 9771, 1)")
         Using f As New FrmConfigpaternCompany, d As New Dialogs()
             f.Show()
             For i As Integer = 0 To f.CheckedListBox1.Items.Count - 1

@@ -1,0 +1,33 @@
+Imports WindowsApplication1
+
+''' <summary>Transferring training records between two records of one employee (tools menu, FrmTranferpaterntoperson).</summary>
+Public Class TransferTests
+    Public Sub New()
+        TestDb.Connect()
+        Exec("delete from TN_TrainPerson where PersonID in (9301, 9302, 9303)")
+        Exec("delete from PNT_Person where PersonID in (9301, 9302, 9303)")
+        Exec("insert into PNT_Person (PersonID, PersonCode, IdentityID, FnameT, LnameT, CompanyID) values (9301, 'T9301', '3100000000001', 'สมชาย', 'ใจดี', 1)")
+        Exec("insert into PNT_Person (PersonID, PersonCode, IdentityID, FnameT, LnameT, CompanyID) values (9302, 'T9302', '3100000000001', 'สมชาย', 'ใจดี', 2)")
+        Exec("insert into PNT_Person (PersonID, PersonCode, IdentityID, FnameT, LnameT, CompanyID) values (9303, 'T9303', '3999999999999', 'สมหญิง', 'ใจดี', 2)")
+        Exec("insert into TN_TrainPerson (PersonID, Patern_ID) values (9301, 1)")
+        Exec("insert into TN_TrainPerson (PersonID, Patern_ID) values (9301, 2)")
+    End Sub
+
+    <Fact>
+    Public Sub Records_MoveToTheRecordWithTheSameIdCard_AndAnotherCardIsRefused()
+        Using f As New FrmTranferpaterntoperson, d As New Dialogs()
+            f.Show()
+            f.TextBox1.Text = "T9301"
+            f.TextBox2.Text = "T9303"
+            f.Button1.PerformClick()
+            Assert.False(f.Button2.Enabled)
+            f.TextBox2.Text = "T9302"
+            f.Button1.PerformClick()
+            Assert.True(f.Button2.Enabled)
+            f.Button2.PerformClick()
+            Assert.Equal(New String() {"เลขที่บัตรประชาชนไม่ตรงกัน!!!", "โอนข้อมูลเรียบร้อย"}, d.Messages.ToArray())
+        End Using
+        Assert.Equal("2", Scalar("select count(*) from TN_TrainPerson where PersonID = 9302"))
+        Assert.Equal("0", Scalar("select count(*) from TN_TrainPerson where PersonID = 9301"))
+    End Sub
+End Class
