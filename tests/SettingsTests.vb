@@ -53,23 +53,26 @@ Public Class SettingsTests
             End Try
         Next
         ' frmImportCheckup opens its Error.txt log with notepad.exe, a Windows program: a stand-in on PATH that does nothing.
-        Dim bin As String = IO.Path.Combine(IO.Path.GetTempPath(), "h15bin")
+        Dim bin As String = IO.Path.Combine(IO.Path.GetTempPath(), "SettingsTestsBin")
         IO.Directory.CreateDirectory(bin)
-        IO.File.WriteAllText(IO.Path.Combine(bin, "notepad.exe"), "#!/bin/sh" & vbLf)
-        Diagnostics.Process.Start("chmod", "+x " & IO.Path.Combine(bin, "notepad.exe")).WaitForExit()
+        If Not IO.File.Exists(IO.Path.Combine(bin, "notepad.exe")) Then IO.File.Copy("/bin/true", IO.Path.Combine(bin, "notepad.exe"))
         If Not Environment.GetEnvironmentVariable("PATH").Contains(bin) Then Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
     End Sub
 
-    ''' <summary>Reads a CSV file for the category (Button1) and imports it (Button2), as the user does; returns the messages shown.</summary>
+    ''' <summary>Reads a CSV file for the category (Button1) and imports it (Button2, or the button given), as the user does; returns the messages shown.</summary>
     Private Function Import(ByVal f As frmImportCheckup, ByVal category As String, ByVal ParamArray lines() As String) As List(Of String)
+        Return Import(f, category, f.Button2, lines)
+    End Function
+
+    Private Function Import(ByVal f As frmImportCheckup, ByVal category As String, ByVal button As Button, ByVal ParamArray lines() As String) As List(Of String)
         ' A file of its own each time: Button1 leaves the file it read open.
         Dim file As String = IO.Path.Combine(IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "SettingsTests")).FullName, Guid.NewGuid().ToString("N") & ".csv")
         IO.File.WriteAllLines(file, lines)
         f.mccHealthType.Text = category
-        Using d As New Dialogs("Yes")
+        Using d As New Dialogs("Yes", "Yes")
             FileDialogs.Answer(file)
             f.Button1.PerformClick()
-            f.Button2.PerformClick()
+            button.PerformClick()
             IO.File.Delete(file)
             Return d.Messages
         End Using
@@ -113,6 +116,30 @@ Public Class SettingsTests
             Assert.Equal("0", Scalar(link, "PR" & t, "อาจารย์" & t, "P" & t))
             f.Close()
         End Using
+    End Sub
+
+    ''' <summary>The standard file layouts: runs (Button6), enrolments with their lecturer (Button7), and renamed codes (Button8).</summary>
+    <Fact>
+    Public Sub Import_StandardLayouts_AndRenamedCodes()
+        Dim t As String = "s" & tag
+        Exec("insert into TN_Type_Patern (TN_Type_PaternName) select 'ฝึกยกระดับฝีมือแรงงาน' where not exists (select 1 from TN_Type_Patern where TN_Type_PaternName = 'ฝึกยกระดับฝีมือแรงงาน')")
+        Exec("delete from COM_Company where ID_Company = 9151")
+        Exec("insert into COM_Company (ID_Company, Company_Code) values (9151, ?)", "CS" & t)
+        Dim g As Integer = CInt(Scalar("insert into TN_GroupCourse (Group_Code, Group_Name) values (?, 'หมวดมาตรฐาน') returning Group_ID", "GS" & t))
+        Dim c As String = Scalar("insert into TN_Course (Course_Code, Course_Name, Group_ID, Companyid) values (?, 'หัวข้อมาตรฐาน', ?, 9151) returning Course_ID", "CS" & t, g)
+        Exec("delete from PNT_Person where PersonID = 9151")
+        Exec("insert into PNT_Person (PersonID, PersonCode, CompanyID) values (9151, ?, 9151)", "ES" & t)
+        Using f As New frmImportCheckup
+            f.Show()
+            f.CheckBox1.Checked = True
+            Import(f, "หลักสูตร", f.Button6, "1,x,PS" & t & ",มาตรฐาน" & t & ",15/03/2024,2024-03-15 09:00,16/03/2024,2024-03-16 16:00,,,สถาบัน" & t & ",,-,GS" & t & ",CS" & t & ",CS" & t & ",6,1200")
+            Import(f, "พนักงานและหลักสูตร", f.Button7, "ES" & t & ",,,มาตรฐาน" & t & ",15/03/2024,,16/03/2024,,,,,อาจารย์" & t)
+            Import(f, "หมวด", f.Button8, "GS" & t & ",GR" & t & ",,,CS" & t & ",CR" & t)
+        End Using
+        Assert.Equal(c & "|" & g & "|9151|1|6|1200", Scalar("select Course_ID || '|' || Group_ID || '|' || CompanyID || '|' || Patern_N || '|' || Patern_Hour || '|' || Patern_Budget from TN_Patern__Course where Patern_Code = ?", "PS" & t))
+        Assert.Equal("1|1", Scalar("select count(distinct t.PersonTrainID) || '|' || count(distinct l.Patern_Professor_ID) from TN_Patern__Course p join TN_TrainPerson t on t.Patern_ID = p.Patern_ID and t.PersonID = 9151 " &
+                                   "join TN_Patern_Professor l on l.Patern_ID = p.Patern_ID join TN_Professor r on r.Professor_ID = l.Professor_ID and r.Professor_NameT = ? where p.Patern_Code = ?", "อาจารย์" & t, "PS" & t))
+        Assert.Equal("GR" & t & "|CR" & t, Scalar("select g.Group_Code || '|' || c.Course_Code from TN_GroupCourse g join TN_Course c on c.Group_ID = g.Group_ID where g.Group_ID = ?", g))
     End Sub
 
     ''' <summary>As the tools menu opens it (FrmMain.7.vb:503); shown here so the test can act on it.</summary>
