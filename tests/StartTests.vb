@@ -80,7 +80,7 @@ Public Class StartTests
     <Fact>
     Public Sub EcoLogin_RefusesWrongPassword_AcceptsRightOne_AndTheFingerprint_AfterTheUpgrade()
         Dim msgs = RunDialog(New frmLogin_Eco, Sub(f)
-                                                   f.txtId_emp.Text = "admin" : f.txtPass.Text = "wrong" : f.Button1.PerformClick()
+                                                   f.mcc_Company.Value = 1 : f.txtId_emp.Text = "admin" : f.txtPass.Text = "wrong" : f.Button1.PerformClick()
                                                    f.txtPass.Text = "admin" : f.Button1.PerformClick()
                                                End Sub)
         Assert.Equal({"ชื่อผู้ใช้หรือรหัสผ่านไม่ถูกต้อง ไม่สามารถเข้าระบบได้"}, msgs)
@@ -94,7 +94,10 @@ Public Class StartTests
         Assert.Equal("2", Scalar("select count(*) from information_schema.columns where table_name = 'tn_icom' and column_name in ('chknewneed', 'point2')"))
         Assert.NotEqual("0", Scalar("select count(*) from TN_Typeperson"))
 
-        RunDialog(New frmLogin_Eco, Sub(f) f.ZKFPEngX1.RaiseOnCapture(New AxZKFPEngXControl.IZKFPEngXEvents_OnCaptureEvent("FP-h5-501")))
+        RunDialog(New frmLogin_Eco, Sub(f)
+                                           f.mcc_Company.Value = 1
+                                           f.ZKFPEngX1.RaiseOnCapture(New AxZKFPEngXControl.IZKFPEngXEvents_OnCaptureEvent("FP-h5-501"))
+                                       End Sub)
         Assert.True(ckLogin)
         Assert.Equal("501", UserID)
     End Sub
@@ -102,13 +105,13 @@ Public Class StartTests
     <Fact>
     Public Sub Login_NeedsTheTRRight_AndKeepsTheLanguageInHKLM()
         Dim msgs = RunDialog(New frmLogin, Sub(f)
-                                               f.txtId_emp.Text = "h5_noright" : f.txtPass.Text = "p502" : f.Button1.PerformClick()
+                                               f.mcc_Company.Value = 1 : f.txtId_emp.Text = "h5_noright" : f.txtPass.Text = "p502" : f.Button1.PerformClick()
                                            End Sub)
         Assert.False(ckLogin)
         Assert.Equal({TMsg.ตรวจสอบเรื่องสิทธิ์}, msgs)
 
         RunDialog(New frmLogin, Sub(f)
-                                    f.txtId_emp.Text = "admin" : f.txtPass.Text = "admin" : f.RadioButton2.Checked = True
+                                    f.mcc_Company.Value = 1 : f.txtId_emp.Text = "admin" : f.txtPass.Text = "admin" : f.RadioButton2.Checked = True
                                     f.Button1.PerformClick()
                                 End Sub)
         Assert.True(ckLogin)
@@ -131,7 +134,7 @@ Public Class StartTests
             Exec("insert into ADM_ckReport_Eco (ID_User, ID_Report, View_Report) select 501, ID_Report, " & r.Split(":"c)(1) & " = 1 from ADM_Report_Eco where Report_Code = ? and Report_NameT = 'h5'", r.Split(":"c)(0))
         Next
         RunDialog(New frmLogin, Sub(f)
-                                    f.txtId_emp.Text = "h5_limited" : f.txtPass.Text = "p501" : f.Button1.PerformClick()
+                                    f.mcc_Company.Value = 1 : f.txtId_emp.Text = "h5_limited" : f.txtPass.Text = "p501" : f.Button1.PerformClick()
                                 End Sub)
         Assert.Equal("501", UserID)
 
