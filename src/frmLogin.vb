@@ -392,69 +392,8 @@ Partial Public Class frmLogin
                     ckLogin = False
                     Exit Sub
                 End If
-                Dim ds_con As New DataSet
-
-                Dim da_con As New Mydata(adoConn, "")
-                Dim StrC1(6) As String
-                Dim StrC2(6) As String
-
-                For CBM As Integer = 1 To 6
-                    Try
-                        ds_con.Tables("Label").Clear()
-
-                    Catch ex As Exception
-
-                    End Try
-
-                    sqlStr = "SELECT  ADM_tblLabel.*" & _
-                                           "   FROM ADM_tblLabel Where tblName='PNM_Cmb" & CBM & "'"
-                    da_con.GetDataset(ds_con, sqlStr, "Label")
-                    If ds_con.Tables("Label").Rows.Count > 0 Then
-                        StrC2(CBM) = da_con.DS_GetColum(Me, ds_con, "tblLabelE", "Label")
-                        StrC1(CBM) = da_con.DS_GetColum(Me, ds_con, "tblLabelT", "Label")
-                    Else
-                        StrC1(CBM) = ""
-                    End If
-                Next
-                With LoginTime
-                    .L_Cmb1 = StrC1(1)
-                    .L_Cmb2 = StrC1(2)
-                    .L_Cmb3 = StrC1(3)
-                    .L_Cmb4 = StrC1(4)
-                    .L_Cmb5 = StrC1(5)
-                    .L_Cmb6 = StrC1(6)
-                    .L_Cmb1e = StrC2(1)
-                    .L_Cmb2e = StrC2(2)
-                    .L_Cmb3e = StrC2(3)
-                    .L_Cmb4e = StrC2(4)
-                    .L_Cmb5e = StrC2(5)
-                    .L_Cmb6e = StrC2(6)
-
-                End With
-
                 Load_Com()
-
-                Load_LeaveName()
-                Dim ds_Company As New DataSet
-
-                Dim da_Company As New Mydata(adoConn, "")
-                ds_Company.Clear()
-
-                Reset()
-
-                sqlStr = " SELECT OT1,OT2,OT3,OT4,OT5 FROM   PR_Configcompany  " & _
-                                                       "Where ID_Company=" & LoginTime.ID_Company
-                da_Company.GetDataset(ds_Company, sqlStr, "Company")
-                If ds_Company.Tables("Company").Rows.Count > 0 Then
-                    With LoginTime
-                        .OT1 = da_Company.DS_GetColum(Me, ds_Company, "OT1", "Company")
-                        .OT2 = da_Company.DS_GetColum(Me, ds_Company, "OT2", "Company")
-                        .OT3 = da_Company.DS_GetColum(Me, ds_Company, "OT3", "Company")
-                        .OT4 = da_Company.DS_GetColum(Me, ds_Company, "OT4", "Company")
-                        .OT5 = da_Company.DS_GetColum(Me, ds_Company, "OT5", "Company")
-                        .Lang_()
-                    End With
-                End If
+                LoadLoginTime(Me)
 
                 Try
                     Dim regkey As Microsoft.Win32.RegistryKey
@@ -486,6 +425,71 @@ Partial Public Class frmLogin
             ff.ShowDialog()
             End
         End Try
+    End Sub
+
+    ''' <summary>After a log-in (either window, after its own Load_Com): the names of the six levels, the leave names and the company's OT settings into LoginTime.</summary>
+    Friend Shared Sub LoadLoginTime(ByVal f As Form)
+        Dim ds_con As New DataSet
+
+        Dim da_con As New Mydata(adoConn, "")
+        Dim StrC1(6) As String
+        Dim StrC2(6) As String
+
+        For CBM As Integer = 1 To 6
+            Try
+                ds_con.Tables("Label").Clear()
+
+            Catch ex As Exception
+
+            End Try
+
+            sqlStr = "SELECT  ADM_tblLabel.*" & _
+                                   "   FROM ADM_tblLabel Where tblName='PNM_Cmb" & CBM & "'"
+            da_con.GetDataset(ds_con, sqlStr, "Label")
+            If ds_con.Tables("Label").Rows.Count > 0 Then
+                StrC2(CBM) = da_con.DS_GetColum(f, ds_con, "tblLabelE", "Label")
+                StrC1(CBM) = da_con.DS_GetColum(f, ds_con, "tblLabelT", "Label")
+            Else
+                StrC1(CBM) = ""
+            End If
+        Next
+        With LoginTime
+            .L_Cmb1 = StrC1(1)
+            .L_Cmb2 = StrC1(2)
+            .L_Cmb3 = StrC1(3)
+            .L_Cmb4 = StrC1(4)
+            .L_Cmb5 = StrC1(5)
+            .L_Cmb6 = StrC1(6)
+            .L_Cmb1e = StrC2(1)
+            .L_Cmb2e = StrC2(2)
+            .L_Cmb3e = StrC2(3)
+            .L_Cmb4e = StrC2(4)
+            .L_Cmb5e = StrC2(5)
+            .L_Cmb6e = StrC2(6)
+
+        End With
+
+        Load_LeaveName()
+        Dim ds_Company As New DataSet
+
+        Dim da_Company As New Mydata(adoConn, "")
+        ds_Company.Clear()
+
+        Reset()
+
+        sqlStr = " SELECT OT1,OT2,OT3,OT4,OT5 FROM   PR_Configcompany  " & _
+                                               "Where ID_Company=" & LoginTime.ID_Company
+        da_Company.GetDataset(ds_Company, sqlStr, "Company")
+        If ds_Company.Tables("Company").Rows.Count > 0 Then
+            With LoginTime
+                .OT1 = da_Company.DS_GetColum(f, ds_Company, "OT1", "Company")
+                .OT2 = da_Company.DS_GetColum(f, ds_Company, "OT2", "Company")
+                .OT3 = da_Company.DS_GetColum(f, ds_Company, "OT3", "Company")
+                .OT4 = da_Company.DS_GetColum(f, ds_Company, "OT4", "Company")
+                .OT5 = da_Company.DS_GetColum(f, ds_Company, "OT5", "Company")
+                .Lang_()
+            End With
+        End If
     End Sub
 
     Private Sub l2()
@@ -583,8 +587,9 @@ Partial Public Class frmLogin
     End Sub
 
 
-    Sub Load_LeaveName()
-
+    Shared Sub Load_LeaveName()
+        Dim ds_conFig As New DataSet
+        Dim da_conFig As New Mydata(adoConn, "")
         LoginTime.Leave(1) = TMsg.พักร้อน
         For I As Integer = 2 To 20
             Try

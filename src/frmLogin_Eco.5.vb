@@ -1,4 +1,4 @@
-' frmLogin_Eco's start-up and log-in, as in frmLogin: Load (companies, schema upgrade, fingerprint cache), OK, Loginok and the leave names.
+' frmLogin_Eco's start-up and log-in, as in frmLogin: Load (companies, schema upgrade, fingerprint cache), OK and Loginok; the rest of LoginTime is filled by frmLogin.LoadLoginTime.
 Partial Public Class frmLogin_Eco
     Inherits System.Windows.Forms.Form
 
@@ -108,47 +108,8 @@ Partial Public Class frmLogin_Eco
                 Exit Sub
             End If
 
-            Dim ds_con As New DataSet
-            Dim da_con As New Mydata(adoConn, "")
-            Dim StrC1(6), StrC2(6) As String
-            For CBM As Integer = 1 To 6
-                Try
-                    ds_con.Tables("Label").Clear()
-                Catch ex As Exception
-                End Try
-                sqlStr = "SELECT  ADM_tblLabel.*   FROM ADM_tblLabel Where tblName='PNM_Cmb" & CBM & "'"
-                da_con.GetDataset(ds_con, sqlStr, "Label")
-                If ds_con.Tables("Label").Rows.Count > 0 Then
-                    StrC2(CBM) = da_con.DS_GetColum(Me, ds_con, "tblLabelE", "Label")
-                    StrC1(CBM) = da_con.DS_GetColum(Me, ds_con, "tblLabelT", "Label")
-                Else
-                    StrC1(CBM) = ""
-                End If
-            Next
-            With LoginTime
-                .L_Cmb1 = StrC1(1) : .L_Cmb2 = StrC1(2) : .L_Cmb3 = StrC1(3)
-                .L_Cmb4 = StrC1(4) : .L_Cmb5 = StrC1(5) : .L_Cmb6 = StrC1(6)
-                .L_Cmb1e = StrC2(1) : .L_Cmb2e = StrC2(2) : .L_Cmb3e = StrC2(3)
-                .L_Cmb4e = StrC2(4) : .L_Cmb5e = StrC2(5) : .L_Cmb6e = StrC2(6)
-            End With
-
             Load_Com()
-            Load_LeaveName()
-
-            Dim ds_Company As New DataSet
-            Dim da_Company As New Mydata(adoConn, "")
-            sqlStr = " SELECT OT1,OT2,OT3,OT4,OT5 FROM   PR_Configcompany  Where ID_Company=" & LoginTime.ID_Company
-            da_Company.GetDataset(ds_Company, sqlStr, "Company")
-            If ds_Company.Tables("Company").Rows.Count > 0 Then
-                With LoginTime
-                    .OT1 = da_Company.DS_GetColum(Me, ds_Company, "OT1", "Company")
-                    .OT2 = da_Company.DS_GetColum(Me, ds_Company, "OT2", "Company")
-                    .OT3 = da_Company.DS_GetColum(Me, ds_Company, "OT3", "Company")
-                    .OT4 = da_Company.DS_GetColum(Me, ds_Company, "OT4", "Company")
-                    .OT5 = da_Company.DS_GetColum(Me, ds_Company, "OT5", "Company")
-                    .Lang_()
-                End With
-            End If
+            frmLogin.LoadLoginTime(Me)
 
             LangRe = If(RadioButton1.Checked, "T", "E")
             Try
@@ -162,24 +123,5 @@ Partial Public Class frmLogin_Eco
             ff.ShowDialog()
             End
         End Try
-    End Sub
-
-    Sub Load_LeaveName()
-        LoginTime.Leave(1) = TMsg.พักร้อน
-        For I As Integer = 2 To 20
-            Try
-                ds_conFig.Tables("TAM_Leave").Clear()
-            Catch ex As Exception
-            End Try
-            sqlStr = "SELECT TAM_Leave.*  FROM TAM_Leave Where ID_Leave=" & I
-            da_conFig.GetDataset(ds_conFig, sqlStr, "TAM_Leave")
-            If ds_conFig.Tables("TAM_Leave").Rows.Count > 0 Then
-                If LoginTime.Lang = "T" Then
-                    LoginTime.Leave(I) = ds_conFig.Tables("TAM_Leave").Rows(0).Item("Leave_NameT") & ""
-                Else
-                    LoginTime.Leave(I) = ds_conFig.Tables("TAM_Leave").Rows(0).Item("Leave_NameE") & ""
-                End If
-            End If
-        Next
     End Sub
 End Class

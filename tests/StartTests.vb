@@ -89,6 +89,7 @@ Public Class StartTests
         Assert.Equal(1, CompanyID)
         Assert.Equal(1, LoginTime.ID_Company)
         Assert.Equal("T", LangRe)
+        Assert.Equal("ฝ่าย", LoginTime.L_Cmb1)
         ' Tables and columns the upgrade (addf, UpdateSybase, upftfy12) makes on the SQL Anywhere path.
         Assert.Equal("7", Scalar("select count(*) from information_schema.tables where table_name in ('tn_newapp', 'tn_rsit', 'tn_typeperson', 'tn_6combo_couse', 'tn_vt', 'tn_alert', 'tn_lastpersontest')"))
         Assert.Equal("2", Scalar("select count(*) from information_schema.columns where table_name = 'tn_icom' and column_name in ('chknewneed', 'point2')"))
@@ -118,6 +119,7 @@ Public Class StartTests
         Assert.Equal("1", UserID)
         Assert.Equal(1, LoginTime.ID_Company)
         Assert.Equal("E", LangRe)
+        Assert.Equal("Division", LoginTime.L_Cmb1e)
         Using rk As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\Tiger\Hr")
             Assert.Equal("2", rk.GetValue("Langtr"))
         End Using
