@@ -40,3 +40,10 @@ DO $$ BEGIN
   END IF;
 END $$;
 UPDATE pg_cast SET castcontext = 'a' WHERE castsource = 'integer'::regtype AND casttarget = 'boolean'::regtype AND castcontext <> 'a';
+-- a string compared with a number is compared as a number; declared on text, not varchar, so that varchar = 'text' keeps text's own =
+CREATE OR REPLACE FUNCTION dba.asa_texteqint(text, integer) RETURNS boolean AS 'SELECT $1::numeric = $2' LANGUAGE sql IMMUTABLE;
+DO $$ BEGIN
+  IF NOT EXISTS (SELECT 1 FROM pg_operator o JOIN pg_namespace n ON n.oid = o.oprnamespace WHERE n.nspname = 'dba' AND o.oprname = '=' AND o.oprleft = 'text'::regtype) THEN
+    CREATE OPERATOR dba.= (LEFTARG = text, RIGHTARG = integer, FUNCTION = dba.asa_texteqint);
+  END IF;
+END $$;

@@ -154,4 +154,24 @@ Public Class StartTests
             Assert.True(main.รายงานToolStripMenuItem.Enabled)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub CyberMenuBar_Click_WithACourseRun_RecordsTheAlert()
+        RunDialog(New frmLogin, Sub(f)
+                                    f.mcc_Company.Value = 1 : f.txtId_emp.Text = "admin" : f.txtPass.Text = "admin" : f.Button1.PerformClick()
+                                End Sub)
+        Exec("delete from TN_Alert where CompanyID = 1")
+        Exec("insert into TN_Patern__Course (Patern_Name, CompanyID) values ('h5 alert run', 1)")
+        Try
+            Using d As New Dialogs("No", "No"), main As New FrmMain
+                d.OnForm(Of FrmApporch)(Sub(a) a.Close())
+                main.Show()
+                ' A click on the menu bar, as the strip raises it (Mono's X11 mouse can't reach it reliably here).
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.MenuStrip1, {EventArgs.Empty})
+                Assert.Equal("1", Scalar("select count(*) from TN_Alert where CompanyID = 1 and Vad = '1' and Vt_N = 1"))
+            End Using
+        Finally
+            Exec("delete from TN_Patern__Course where Patern_Name = 'h5 alert run'")
+        End Try
+    End Sub
 End Class
