@@ -20,4 +20,4 @@ done
 bash "$here/db/setup.sh" hr
 dotnet build "$here/src" -p:Edition="$edition" -nologo -v q
 cd "$here/src/bin/Debug/net48"
-FONTCONFIG_FILE="$here/stubs/fonts.conf" PATH="$here/stubs/Notepad:$PATH" MONO_IOMAP=all exec mono WindowsApplication1.exe
+FONTCONFIG_FILE="$here/stubs/fonts.conf" MONO_MWF_SCALING=disable PATH="$here/stubs/Notepad:$PATH" MONO_IOMAP=all exec mono WindowsApplication1.exe

@@ -8,7 +8,7 @@ db="${1:-hr}"
 here="$(cd "$(dirname "$0")" && pwd)"
 need=()
 for p in mono-runtime mono-devel libmono-system-windows-forms4.0-cil \
-         libmono-system-data4.0-cil libgdiplus xvfb xauth fonts-thai-tlwg postgresql; do
+         libmono-system-data4.0-cil libgdiplus xvfb xauth fonts-noto-ui-core fonts-urw-base35 postgresql; do
   dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done
 if [ ${#need[@]} -gt 0 ]; then
