@@ -235,7 +235,7 @@ Partial Class FrmPlanndet
         Me.XpGradientPanel1.EndColor = System.Drawing.Color.MediumPurple
         Me.XpGradientPanel1.Location = New System.Drawing.Point(0, 0)
         Me.XpGradientPanel1.Name = "XpGradientPanel1"
-        Me.XpGradientPanel1.Size = New System.Drawing.Size(1000, 640)
+        Me.XpGradientPanel1.Size = New System.Drawing.Size(776, 500)
         Me.XpGradientPanel1.StartColor = System.Drawing.Color.White
         Me.XpGradientPanel1.TabIndex = 0
         '
@@ -251,14 +251,14 @@ Partial Class FrmPlanndet
         Me.GroupBox1.BackColor = System.Drawing.Color.Transparent
         Me.GroupBox1.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(400, 624)
+        Me.GroupBox1.Size = New System.Drawing.Size(240, 488)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "ตารางการฝึกอบรมประจำปี"
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(8, 20)
+        Me.Label1.Location = New System.Drawing.Point(8, 18)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 16)
         Me.Label1.TabIndex = 0
@@ -267,9 +267,9 @@ Partial Class FrmPlanndet
         '
         'CheckBox3
         '
-        Me.CheckBox3.Location = New System.Drawing.Point(136, 18)
+        Me.CheckBox3.Location = New System.Drawing.Point(8, 38)
         Me.CheckBox3.Name = "CheckBox3"
-        Me.CheckBox3.Size = New System.Drawing.Size(256, 20)
+        Me.CheckBox3.Size = New System.Drawing.Size(224, 20)
         Me.CheckBox3.TabIndex = 1
         Me.CheckBox3.Text = "แสดงเฉพาะหลักสูตรที่ยังไม่จัดอบรม"
         '
@@ -281,40 +281,40 @@ Partial Class FrmPlanndet
         Me.GridEX1.RecordNavigator = True
         Me.GridEX1.LayoutData = "<GridEXLayoutData><RootTable><Columns Collection=""true""><Column0 ID=""Patern_Name""><Caption>ชื่อหลักสูตร</Caption><DataMember>Patern_Name</DataMember><Key>Patern_Name</Key><Position>0</Position><Width>150</Width></Column0><Column1 ID=""Patern_N""><Caption>ครั้งที่</Caption><DataMember>Patern_N</DataMember><Key>Patern_N</Key><Position>1</Position><Width>40</Width></Column1><Column2 ID=""Patern_Date""><Caption>วันที่เริ่ม</Caption><DataMember>Patern_Date</DataMember><Key>Patern_Date</Key><Position>2</Position><Width>70</Width><FormatString>d</FormatString></Column2><Column3 ID=""Patern_End""><Caption>ถึงวันที่</Caption><DataMember>Patern_End</DataMember><Key>Patern_End</Key><Position>3</Position><Width>70</Width><FormatString>d</FormatString></Column3><Column4 ID=""Trainstatus""><Caption>จัดอบรมแล้ว</Caption><DataMember>Trainstatus</DataMember><Key>Trainstatus</Key><Position>4</Position><Width>50</Width></Column4><Column5 ID=""Patern_ID""><Caption>Patern_ID</Caption><DataMember>Patern_ID</DataMember><Key>Patern_ID</Key><Position>5</Position><Visible>False</Visible></Column5></Columns><GroupCondition ID="""" /></RootTable></GridEXLayoutData>"
         Me.GridEX1.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
-        Me.GridEX1.Location = New System.Drawing.Point(8, 44)
+        Me.GridEX1.Location = New System.Drawing.Point(8, 62)
         Me.GridEX1.Name = "GridEX1"
-        Me.GridEX1.Size = New System.Drawing.Size(384, 520)
+        Me.GridEX1.Size = New System.Drawing.Size(224, 358)
         Me.GridEX1.TabIndex = 2
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(8, 572)
+        Me.Button1.Location = New System.Drawing.Point(8, 428)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(88, 40)
+        Me.Button1.Size = New System.Drawing.Size(108, 24)
         Me.Button1.TabIndex = 3
         Me.Button1.Text = "เพิ่ม"
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(104, 572)
+        Me.Button2.Location = New System.Drawing.Point(124, 428)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(88, 40)
+        Me.Button2.Size = New System.Drawing.Size(108, 24)
         Me.Button2.TabIndex = 4
         Me.Button2.Text = "บันทึก"
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(200, 572)
+        Me.Button3.Location = New System.Drawing.Point(8, 456)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(88, 40)
+        Me.Button3.Size = New System.Drawing.Size(108, 24)
         Me.Button3.TabIndex = 5
         Me.Button3.Text = "ลบ"
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(296, 572)
+        Me.Button4.Location = New System.Drawing.Point(124, 456)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(88, 40)
+        Me.Button4.Size = New System.Drawing.Size(108, 24)
         Me.Button4.TabIndex = 6
         Me.Button4.Text = "ออก"
         '
@@ -326,9 +326,9 @@ Partial Class FrmPlanndet
         Me.TabControl1.Controls.Add(Me.TabPage6)
         Me.TabControl1.Controls.Add(Me.TabPage4)
         Me.TabControl1.Controls.Add(Me.TabPage5)
-        Me.TabControl1.Location = New System.Drawing.Point(416, 8)
+        Me.TabControl1.Location = New System.Drawing.Point(256, 8)
         Me.TabControl1.Name = "TabControl1"
-        Me.TabControl1.Size = New System.Drawing.Size(576, 624)
+        Me.TabControl1.Size = New System.Drawing.Size(512, 488)
         Me.TabControl1.TabIndex = 1
         '
         'TabPage1
@@ -370,7 +370,7 @@ Partial Class FrmPlanndet
         Me.TabPage1.BackColor = System.Drawing.Color.Lavender
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.Size = New System.Drawing.Size(568, 598)
+        Me.TabPage1.Size = New System.Drawing.Size(504, 462)
         Me.TabPage1.TabIndex = 0
         Me.TabPage1.Text = "หลักสูตร"
         '
@@ -380,7 +380,7 @@ Partial Class FrmPlanndet
         Me.TabPage2.BackColor = System.Drawing.Color.Lavender
         Me.TabPage2.Location = New System.Drawing.Point(4, 22)
         Me.TabPage2.Name = "TabPage2"
-        Me.TabPage2.Size = New System.Drawing.Size(568, 598)
+        Me.TabPage2.Size = New System.Drawing.Size(504, 462)
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Text = "รายละเอียด"
         '
@@ -394,7 +394,7 @@ Partial Class FrmPlanndet
         Me.TabPage3.BackColor = System.Drawing.Color.Lavender
         Me.TabPage3.Location = New System.Drawing.Point(4, 22)
         Me.TabPage3.Name = "TabPage3"
-        Me.TabPage3.Size = New System.Drawing.Size(568, 598)
+        Me.TabPage3.Size = New System.Drawing.Size(504, 462)
         Me.TabPage3.TabIndex = 2
         Me.TabPage3.Text = "วิทยากร"
         '
@@ -411,7 +411,7 @@ Partial Class FrmPlanndet
         Me.TabPage6.BackColor = System.Drawing.Color.Lavender
         Me.TabPage6.Location = New System.Drawing.Point(4, 22)
         Me.TabPage6.Name = "TabPage6"
-        Me.TabPage6.Size = New System.Drawing.Size(568, 598)
+        Me.TabPage6.Size = New System.Drawing.Size(504, 462)
         Me.TabPage6.TabIndex = 3
         Me.TabPage6.Text = "ผู้เข้าอบรม"
         '
@@ -422,7 +422,7 @@ Partial Class FrmPlanndet
         Me.TabPage4.BackColor = System.Drawing.Color.Lavender
         Me.TabPage4.Location = New System.Drawing.Point(4, 22)
         Me.TabPage4.Name = "TabPage4"
-        Me.TabPage4.Size = New System.Drawing.Size(568, 598)
+        Me.TabPage4.Size = New System.Drawing.Size(504, 462)
         Me.TabPage4.TabIndex = 4
         Me.TabPage4.Text = "เกณฑ์คะแนน-เกรด"
         '
@@ -439,7 +439,7 @@ Partial Class FrmPlanndet
         Me.TabPage5.BackColor = System.Drawing.Color.Lavender
         Me.TabPage5.Location = New System.Drawing.Point(4, 22)
         Me.TabPage5.Name = "TabPage5"
-        Me.TabPage5.Size = New System.Drawing.Size(568, 598)
+        Me.TabPage5.Size = New System.Drawing.Size(504, 462)
         Me.TabPage5.TabIndex = 5
         Me.TabPage5.Text = "ผู้ประเมิน"
         '
@@ -451,7 +451,7 @@ Partial Class FrmPlanndet
         Me.GroupBox2.Controls.Add(Me.MccCourse)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(552, 58)
+        Me.GroupBox2.Size = New System.Drawing.Size(488, 58)
         Me.GroupBox2.TabIndex = 0
         Me.GroupBox2.TabStop = False
         '
@@ -472,7 +472,7 @@ Partial Class FrmPlanndet
         Me.MultiColumnCombo2.LayoutData = "<DropDownLayout><RootTable><Columns Collection=""true""><Column0 ID=""Group_Name""><Caption>ชื่อหมวด</Caption><DataMember>Group_Name</DataMember><Key>Group_Name</Key><Position>0</Position></Column0></Columns><GroupCondition ID="""" /></RootTable><DisplayMember>Group_Name</DisplayMember><ValueMember>Group_ID</ValueMember></DropDownLayout>"
         Me.MultiColumnCombo2.Location = New System.Drawing.Point(101, 10)
         Me.MultiColumnCombo2.Name = "MultiColumnCombo2"
-        Me.MultiColumnCombo2.Size = New System.Drawing.Size(440, 20)
+        Me.MultiColumnCombo2.Size = New System.Drawing.Size(380, 20)
         Me.MultiColumnCombo2.TabIndex = 1
         '
         'Label10
@@ -492,7 +492,7 @@ Partial Class FrmPlanndet
         Me.MccCourse.LayoutData = "<DropDownLayout><RootTable><Columns Collection=""true""><Column0 ID=""Course_Code""><Caption>รหัสหัวข้อการอบรม</Caption><DataMember>Course_Code</DataMember><Key>Course_Code</Key><Position>0</Position></Column0><Column1 ID=""Course_Name""><Caption>ชื่อหัวข้อการอบรม</Caption><DataMember>Course_Name</DataMember><Key>Course_Name</Key><Position>1</Position></Column1></Columns><GroupCondition ID="""" /></RootTable><DisplayMember>Course_Name</DisplayMember><ValueMember>Course_ID</ValueMember></DropDownLayout>"
         Me.MccCourse.Location = New System.Drawing.Point(101, 34)
         Me.MccCourse.Name = "MccCourse"
-        Me.MccCourse.Size = New System.Drawing.Size(440, 20)
+        Me.MccCourse.Size = New System.Drawing.Size(380, 20)
         Me.MccCourse.TabIndex = 3
         '
         'Label25
@@ -524,12 +524,12 @@ Partial Class FrmPlanndet
         '
         Me.TextBox4.Location = New System.Drawing.Point(100, 90)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(452, 20)
+        Me.TextBox4.Size = New System.Drawing.Size(396, 20)
         Me.TextBox4.TabIndex = 7
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(8, 118)
+        Me.Label2.Location = New System.Drawing.Point(8, 116)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(88, 16)
         Me.Label2.TabIndex = 8
@@ -542,14 +542,14 @@ Partial Class FrmPlanndet
         Me.CalendarCombo1.Nullable = True
         Me.CalendarCombo1.ShowNullButton = True
         Me.CalendarCombo1.IsNullDate = True
-        Me.CalendarCombo1.Location = New System.Drawing.Point(100, 114)
+        Me.CalendarCombo1.Location = New System.Drawing.Point(100, 112)
         Me.CalendarCombo1.Name = "CalendarCombo1"
         Me.CalendarCombo1.Size = New System.Drawing.Size(112, 20)
         Me.CalendarCombo1.TabIndex = 9
         '
         'Label3
         '
-        Me.Label3.Location = New System.Drawing.Point(230, 118)
+        Me.Label3.Location = New System.Drawing.Point(230, 116)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(88, 16)
         Me.Label3.TabIndex = 10
@@ -562,14 +562,14 @@ Partial Class FrmPlanndet
         Me.CalendarCombo2.Nullable = True
         Me.CalendarCombo2.ShowNullButton = True
         Me.CalendarCombo2.IsNullDate = True
-        Me.CalendarCombo2.Location = New System.Drawing.Point(300, 114)
+        Me.CalendarCombo2.Location = New System.Drawing.Point(300, 112)
         Me.CalendarCombo2.Name = "CalendarCombo2"
         Me.CalendarCombo2.Size = New System.Drawing.Size(112, 20)
         Me.CalendarCombo2.TabIndex = 11
         '
         'Label5
         '
-        Me.Label5.Location = New System.Drawing.Point(8, 142)
+        Me.Label5.Location = New System.Drawing.Point(8, 138)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(88, 16)
         Me.Label5.TabIndex = 12
@@ -584,14 +584,14 @@ Partial Class FrmPlanndet
         Me.Caltime.IsNullDate = True
         Me.Caltime.CustomFormat = "HH:mm"
         Me.Caltime.DateFormat = Janus.Windows.CalendarCombo.DateFormat.Custom
-        Me.Caltime.Location = New System.Drawing.Point(100, 138)
+        Me.Caltime.Location = New System.Drawing.Point(100, 134)
         Me.Caltime.Name = "Caltime"
         Me.Caltime.Size = New System.Drawing.Size(80, 20)
         Me.Caltime.TabIndex = 13
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(230, 142)
+        Me.Label6.Location = New System.Drawing.Point(230, 138)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(88, 16)
         Me.Label6.TabIndex = 14
@@ -606,14 +606,14 @@ Partial Class FrmPlanndet
         Me.Caltimeend.IsNullDate = True
         Me.Caltimeend.CustomFormat = "HH:mm"
         Me.Caltimeend.DateFormat = Janus.Windows.CalendarCombo.DateFormat.Custom
-        Me.Caltimeend.Location = New System.Drawing.Point(300, 138)
+        Me.Caltimeend.Location = New System.Drawing.Point(300, 134)
         Me.Caltimeend.Name = "Caltimeend"
         Me.Caltimeend.Size = New System.Drawing.Size(80, 20)
         Me.Caltimeend.TabIndex = 15
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(8, 166)
+        Me.Label7.Location = New System.Drawing.Point(8, 160)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(88, 16)
         Me.Label7.TabIndex = 16
@@ -622,14 +622,14 @@ Partial Class FrmPlanndet
         '
         'TextBox3
         '
-        Me.TextBox3.Location = New System.Drawing.Point(100, 162)
+        Me.TextBox3.Location = New System.Drawing.Point(100, 156)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(60, 20)
         Me.TextBox3.TabIndex = 17
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(8, 190)
+        Me.Label8.Location = New System.Drawing.Point(8, 182)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(150, 16)
         Me.Label8.TabIndex = 18
@@ -642,14 +642,14 @@ Partial Class FrmPlanndet
         Me.MccOrga.DisplayMember = "Organize_NameT"
         Me.MccOrga.ValueMember = "Organize_ID"
         Me.MccOrga.LayoutData = "<DropDownLayout><RootTable><Columns Collection=""true""><Column0 ID=""Organize_NameT""><Caption>หน่วยงานที่จัดฝึกการอบรม</Caption><DataMember>Organize_NameT</DataMember><Key>Organize_NameT</Key><Position>0</Position></Column0></Columns><GroupCondition ID="""" /></RootTable><DisplayMember>Organize_NameT</DisplayMember><ValueMember>Organize_ID</ValueMember></DropDownLayout>"
-        Me.MccOrga.Location = New System.Drawing.Point(160, 186)
+        Me.MccOrga.Location = New System.Drawing.Point(160, 178)
         Me.MccOrga.Name = "MccOrga"
         Me.MccOrga.Size = New System.Drawing.Size(250, 20)
         Me.MccOrga.TabIndex = 19
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(8, 214)
+        Me.Label9.Location = New System.Drawing.Point(8, 204)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(150, 16)
         Me.Label9.TabIndex = 20
@@ -662,14 +662,14 @@ Partial Class FrmPlanndet
         Me.MccInstitue.DisplayMember = "InstitueTrainNameT"
         Me.MccInstitue.ValueMember = "InstitueTrainID"
         Me.MccInstitue.LayoutData = "<DropDownLayout><RootTable><Columns Collection=""true""><Column0 ID=""InstitueTrainNameT""><Caption>สถานที่จัดฝึกการอบรม</Caption><DataMember>InstitueTrainNameT</DataMember><Key>InstitueTrainNameT</Key><Position>0</Position></Column0></Columns><GroupCondition ID="""" /></RootTable><DisplayMember>InstitueTrainNameT</DisplayMember><ValueMember>InstitueTrainID</ValueMember></DropDownLayout>"
-        Me.MccInstitue.Location = New System.Drawing.Point(160, 210)
+        Me.MccInstitue.Location = New System.Drawing.Point(160, 200)
         Me.MccInstitue.Name = "MccInstitue"
         Me.MccInstitue.Size = New System.Drawing.Size(250, 20)
         Me.MccInstitue.TabIndex = 21
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(8, 238)
+        Me.Label14.Location = New System.Drawing.Point(8, 226)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(150, 16)
         Me.Label14.TabIndex = 22
@@ -682,14 +682,14 @@ Partial Class FrmPlanndet
         Me.Mcctype1.DisplayMember = "Type_CourseNameT"
         Me.Mcctype1.ValueMember = "Type_CourseID"
         Me.Mcctype1.LayoutData = "<DropDownLayout><RootTable><Columns Collection=""true""><Column0 ID=""Type_CourseNameT""><Caption>Type of Training</Caption><DataMember>Type_CourseNameT</DataMember><Key>Type_CourseNameT</Key><Position>0</Position></Column0></Columns><GroupCondition ID="""" /></RootTable><DisplayMember>Type_CourseNameT</DisplayMember><ValueMember>Type_CourseID</ValueMember></DropDownLayout>"
-        Me.Mcctype1.Location = New System.Drawing.Point(160, 234)
+        Me.Mcctype1.Location = New System.Drawing.Point(160, 222)
         Me.Mcctype1.Name = "Mcctype1"
         Me.Mcctype1.Size = New System.Drawing.Size(250, 20)
         Me.Mcctype1.TabIndex = 23
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(8, 262)
+        Me.Label19.Location = New System.Drawing.Point(8, 248)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(150, 16)
         Me.Label19.TabIndex = 24
@@ -702,14 +702,14 @@ Partial Class FrmPlanndet
         Me.MultiColumnCombo1.DisplayMember = "TN_Type_PaternName"
         Me.MultiColumnCombo1.ValueMember = "TN_Type_PaternID"
         Me.MultiColumnCombo1.LayoutData = "<DropDownLayout><RootTable><Columns Collection=""true""><Column0 ID=""TN_Type_PaternName""><Caption>ชนิดของการฝึก</Caption><DataMember>TN_Type_PaternName</DataMember><Key>TN_Type_PaternName</Key><Position>0</Position></Column0></Columns><GroupCondition ID="""" /></RootTable><DisplayMember>TN_Type_PaternName</DisplayMember><ValueMember>TN_Type_PaternID</ValueMember></DropDownLayout>"
-        Me.MultiColumnCombo1.Location = New System.Drawing.Point(160, 258)
+        Me.MultiColumnCombo1.Location = New System.Drawing.Point(160, 244)
         Me.MultiColumnCombo1.Name = "MultiColumnCombo1"
         Me.MultiColumnCombo1.Size = New System.Drawing.Size(250, 20)
         Me.MultiColumnCombo1.TabIndex = 25
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(8, 286)
+        Me.Label12.Location = New System.Drawing.Point(8, 270)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(150, 16)
         Me.Label12.TabIndex = 26
@@ -718,14 +718,14 @@ Partial Class FrmPlanndet
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(160, 282)
+        Me.TextBox6.Location = New System.Drawing.Point(160, 266)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(100, 20)
         Me.TextBox6.TabIndex = 27
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(8, 310)
+        Me.Label20.Location = New System.Drawing.Point(8, 292)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(150, 16)
         Me.Label20.TabIndex = 28
@@ -734,14 +734,14 @@ Partial Class FrmPlanndet
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(160, 306)
+        Me.TextBox1.Location = New System.Drawing.Point(160, 288)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(60, 20)
         Me.TextBox1.TabIndex = 29
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(8, 334)
+        Me.Label4.Location = New System.Drawing.Point(8, 314)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(150, 16)
         Me.Label4.TabIndex = 30
@@ -754,7 +754,7 @@ Partial Class FrmPlanndet
         Me.CalendarCombo3.Nullable = True
         Me.CalendarCombo3.ShowNullButton = True
         Me.CalendarCombo3.IsNullDate = True
-        Me.CalendarCombo3.Location = New System.Drawing.Point(160, 330)
+        Me.CalendarCombo3.Location = New System.Drawing.Point(160, 310)
         Me.CalendarCombo3.Name = "CalendarCombo3"
         Me.CalendarCombo3.Size = New System.Drawing.Size(112, 20)
         Me.CalendarCombo3.TabIndex = 31
@@ -769,7 +769,7 @@ Partial Class FrmPlanndet
         '
         'CheckBox6
         '
-        Me.CheckBox6.Location = New System.Drawing.Point(8, 358)
+        Me.CheckBox6.Location = New System.Drawing.Point(8, 332)
         Me.CheckBox6.Name = "CheckBox6"
         Me.CheckBox6.Size = New System.Drawing.Size(300, 20)
         Me.CheckBox6.TabIndex = 33
@@ -777,7 +777,7 @@ Partial Class FrmPlanndet
         '
         'CheckBox7
         '
-        Me.CheckBox7.Location = New System.Drawing.Point(8, 380)
+        Me.CheckBox7.Location = New System.Drawing.Point(8, 354)
         Me.CheckBox7.Name = "CheckBox7"
         Me.CheckBox7.Size = New System.Drawing.Size(300, 20)
         Me.CheckBox7.TabIndex = 34
@@ -787,9 +787,9 @@ Partial Class FrmPlanndet
         '
         Me.GroupBox9.Controls.Add(Me.Label31)
         Me.GroupBox9.Controls.Add(Me.TextBox12)
-        Me.GroupBox9.Location = New System.Drawing.Point(8, 406)
+        Me.GroupBox9.Location = New System.Drawing.Point(8, 378)
         Me.GroupBox9.Name = "GroupBox9"
-        Me.GroupBox9.Size = New System.Drawing.Size(260, 52)
+        Me.GroupBox9.Size = New System.Drawing.Size(232, 52)
         Me.GroupBox9.TabIndex = 35
         Me.GroupBox9.TabStop = False
         Me.GroupBox9.Text = "เกณฑ์การผ่าน"
@@ -817,34 +817,34 @@ Partial Class FrmPlanndet
         Me.GroupBox18.Controls.Add(Me.Label13)
         Me.GroupBox18.Controls.Add(Me.CalendarCombo5)
         Me.GroupBox18.Controls.Add(Me.CheckBox8)
-        Me.GroupBox18.Location = New System.Drawing.Point(280, 406)
+        Me.GroupBox18.Location = New System.Drawing.Point(248, 378)
         Me.GroupBox18.Name = "GroupBox18"
-        Me.GroupBox18.Size = New System.Drawing.Size(280, 100)
+        Me.GroupBox18.Size = New System.Drawing.Size(248, 84)
         Me.GroupBox18.TabIndex = 36
         Me.GroupBox18.TabStop = False
         Me.GroupBox18.Text = "อบรมซ้ำ"
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(8, 22)
+        Me.Label11.Location = New System.Drawing.Point(8, 20)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(140, 16)
+        Me.Label11.Size = New System.Drawing.Size(120, 16)
         Me.Label11.TabIndex = 0
         Me.Label11.Text = "อายุหลักสูตร (วัน)"
         Me.Label11.BackColor = System.Drawing.Color.Transparent
         '
         'TextBox17
         '
-        Me.TextBox17.Location = New System.Drawing.Point(150, 18)
+        Me.TextBox17.Location = New System.Drawing.Point(128, 16)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Size = New System.Drawing.Size(60, 20)
         Me.TextBox17.TabIndex = 1
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(8, 48)
+        Me.Label13.Location = New System.Drawing.Point(8, 42)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(140, 16)
+        Me.Label13.Size = New System.Drawing.Size(120, 16)
         Me.Label13.TabIndex = 2
         Me.Label13.Text = "วันที่ต้องอบรมซ้ำ"
         Me.Label13.BackColor = System.Drawing.Color.Transparent
@@ -855,16 +855,16 @@ Partial Class FrmPlanndet
         Me.CalendarCombo5.Nullable = True
         Me.CalendarCombo5.ShowNullButton = True
         Me.CalendarCombo5.IsNullDate = True
-        Me.CalendarCombo5.Location = New System.Drawing.Point(150, 44)
+        Me.CalendarCombo5.Location = New System.Drawing.Point(128, 38)
         Me.CalendarCombo5.Name = "CalendarCombo5"
         Me.CalendarCombo5.Size = New System.Drawing.Size(112, 20)
         Me.CalendarCombo5.TabIndex = 3
         '
         'CheckBox8
         '
-        Me.CheckBox8.Location = New System.Drawing.Point(8, 72)
+        Me.CheckBox8.Location = New System.Drawing.Point(8, 60)
         Me.CheckBox8.Name = "CheckBox8"
-        Me.CheckBox8.Size = New System.Drawing.Size(260, 20)
+        Me.CheckBox8.Size = New System.Drawing.Size(232, 20)
         Me.CheckBox8.TabIndex = 4
         Me.CheckBox8.Text = "จัดหลักสูตรอบรมซ้ำแล้ว"
         '
@@ -879,7 +879,7 @@ Partial Class FrmPlanndet
         Me.XpGradientPanel3.StartColor = System.Drawing.Color.White
         Me.XpGradientPanel3.Location = New System.Drawing.Point(0, 0)
         Me.XpGradientPanel3.Name = "XpGradientPanel3"
-        Me.XpGradientPanel3.Size = New System.Drawing.Size(568, 598)
+        Me.XpGradientPanel3.Size = New System.Drawing.Size(504, 462)
         Me.XpGradientPanel3.TabIndex = 0
         '
         'Label17
@@ -887,7 +887,7 @@ Partial Class FrmPlanndet
         Me.Label17.BackColor = System.Drawing.Color.Transparent
         Me.Label17.Location = New System.Drawing.Point(8, 8)
         Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(270, 16)
+        Me.Label17.Size = New System.Drawing.Size(240, 16)
         Me.Label17.TabIndex = 0
         Me.Label17.Text = "รายละเอียดหลักสูตร"
         '
@@ -897,15 +897,15 @@ Partial Class FrmPlanndet
         Me.TextBox5.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.TextBox5.Location = New System.Drawing.Point(8, 28)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(270, 540)
+        Me.TextBox5.Size = New System.Drawing.Size(240, 424)
         Me.TextBox5.TabIndex = 1
         '
         'Label18
         '
         Me.Label18.BackColor = System.Drawing.Color.Transparent
-        Me.Label18.Location = New System.Drawing.Point(288, 8)
+        Me.Label18.Location = New System.Drawing.Point(256, 8)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(270, 16)
+        Me.Label18.Size = New System.Drawing.Size(240, 16)
         Me.Label18.TabIndex = 2
         Me.Label18.Text = "เหตุผลในการอบรม"
         '
@@ -913,9 +913,9 @@ Partial Class FrmPlanndet
         '
         Me.TextBox10.Multiline = True
         Me.TextBox10.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.TextBox10.Location = New System.Drawing.Point(288, 28)
+        Me.TextBox10.Location = New System.Drawing.Point(256, 28)
         Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(270, 540)
+        Me.TextBox10.Size = New System.Drawing.Size(240, 424)
         Me.TextBox10.TabIndex = 3
         '
         'Label21
@@ -935,22 +935,22 @@ Partial Class FrmPlanndet
         Me.MultiColumnCombo3.LayoutData = "<DropDownLayout><RootTable><Columns Collection=""true""><Column0 ID=""Professor_Code""><Caption>รหัส</Caption><DataMember>Professor_Code</DataMember><Key>Professor_Code</Key><Position>0</Position></Column0><Column1 ID=""Professor_NameT""><Caption>ชื่อวิทยากร</Caption><DataMember>Professor_NameT</DataMember><Key>Professor_NameT</Key><Position>1</Position></Column1></Columns><GroupCondition ID="""" /></RootTable><DisplayMember>Professor_NameT</DisplayMember><ValueMember>Professor_ID</ValueMember></DropDownLayout>"
         Me.MultiColumnCombo3.Location = New System.Drawing.Point(72, 12)
         Me.MultiColumnCombo3.Name = "MultiColumnCombo3"
-        Me.MultiColumnCombo3.Size = New System.Drawing.Size(250, 20)
+        Me.MultiColumnCombo3.Size = New System.Drawing.Size(170, 20)
         Me.MultiColumnCombo3.TabIndex = 1
         '
         'Button5
         '
-        Me.Button5.Location = New System.Drawing.Point(330, 8)
+        Me.Button5.Location = New System.Drawing.Point(250, 8)
         Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(110, 28)
+        Me.Button5.Size = New System.Drawing.Size(120, 28)
         Me.Button5.TabIndex = 2
         Me.Button5.Text = "เพิ่มวิทยากร"
         '
         'Button6
         '
-        Me.Button6.Location = New System.Drawing.Point(448, 8)
+        Me.Button6.Location = New System.Drawing.Point(376, 8)
         Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(110, 28)
+        Me.Button6.Size = New System.Drawing.Size(120, 28)
         Me.Button6.TabIndex = 3
         Me.Button6.Text = "ลบวิทยากร"
         '
@@ -964,7 +964,7 @@ Partial Class FrmPlanndet
         Me.GridEX2.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
         Me.GridEX2.Location = New System.Drawing.Point(8, 44)
         Me.GridEX2.Name = "GridEX2"
-        Me.GridEX2.Size = New System.Drawing.Size(550, 540)
+        Me.GridEX2.Size = New System.Drawing.Size(488, 410)
         Me.GridEX2.TabIndex = 4
         '
         'GroupBox10
@@ -976,7 +976,7 @@ Partial Class FrmPlanndet
         Me.GroupBox10.Controls.Add(Me.R_Button18)
         Me.GroupBox10.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox10.Name = "GroupBox10"
-        Me.GroupBox10.Size = New System.Drawing.Size(552, 70)
+        Me.GroupBox10.Size = New System.Drawing.Size(488, 94)
         Me.GroupBox10.TabIndex = 0
         Me.GroupBox10.TabStop = False
         Me.GroupBox10.Text = "เลือกพนักงานจาก"
@@ -986,37 +986,37 @@ Partial Class FrmPlanndet
         Me.RadioButton3.Checked = True
         Me.RadioButton3.Location = New System.Drawing.Point(8, 18)
         Me.RadioButton3.Name = "RadioButton3"
-        Me.RadioButton3.Size = New System.Drawing.Size(160, 20)
+        Me.RadioButton3.Size = New System.Drawing.Size(150, 20)
         Me.RadioButton3.TabIndex = 0
         Me.RadioButton3.Text = "พนักงานทั้งหมด"
         '
         'RadioButton4
         '
-        Me.RadioButton4.Location = New System.Drawing.Point(173, 18)
+        Me.RadioButton4.Location = New System.Drawing.Point(164, 18)
         Me.RadioButton4.Name = "RadioButton4"
-        Me.RadioButton4.Size = New System.Drawing.Size(150, 20)
+        Me.RadioButton4.Size = New System.Drawing.Size(200, 20)
         Me.RadioButton4.TabIndex = 1
         Me.RadioButton4.Text = "พนักงานตามแผนการอบรม"
         '
         'RadioButton5
         '
-        Me.RadioButton5.Location = New System.Drawing.Point(330, 18)
+        Me.RadioButton5.Location = New System.Drawing.Point(8, 42)
         Me.RadioButton5.Name = "RadioButton5"
-        Me.RadioButton5.Size = New System.Drawing.Size(216, 20)
+        Me.RadioButton5.Size = New System.Drawing.Size(240, 20)
         Me.RadioButton5.TabIndex = 2
         Me.RadioButton5.Text = "พนักงานที่ยังไม่เคยอบรมหัวข้อนี้"
         '
         'RadioButton8
         '
-        Me.RadioButton8.Location = New System.Drawing.Point(8, 42)
+        Me.RadioButton8.Location = New System.Drawing.Point(252, 42)
         Me.RadioButton8.Name = "RadioButton8"
-        Me.RadioButton8.Size = New System.Drawing.Size(220, 20)
+        Me.RadioButton8.Size = New System.Drawing.Size(232, 20)
         Me.RadioButton8.TabIndex = 3
         Me.RadioButton8.Text = "พนักงานที่อบรมครั้งก่อนของหัวข้อนี้"
         '
         'R_Button18
         '
-        Me.R_Button18.Location = New System.Drawing.Point(430, 40)
+        Me.R_Button18.Location = New System.Drawing.Point(368, 64)
         Me.R_Button18.Name = "R_Button18"
         Me.R_Button18.Size = New System.Drawing.Size(116, 24)
         Me.R_Button18.TabIndex = 4
@@ -1030,14 +1030,14 @@ Partial Class FrmPlanndet
         Me.GridEX5.RecordNavigator = True
         Me.GridEX5.LayoutData = "<GridEXLayoutData><RootTable><Columns Collection=""true""><Column0 ID=""PersonCode""><Caption>รหัสพนักงาน</Caption><DataMember>PersonCode</DataMember><Key>PersonCode</Key><Position>0</Position><Width>70</Width></Column0><Column1 ID=""FnameT""><Caption>ชื่อ</Caption><DataMember>FnameT</DataMember><Key>FnameT</Key><Position>1</Position><Width>80</Width></Column1><Column2 ID=""LnameT""><Caption>นามสกุล</Caption><DataMember>LnameT</DataMember><Key>LnameT</Key><Position>2</Position><Width>80</Width></Column2><Column3 ID=""PersonID""><Caption>PersonID</Caption><DataMember>PersonID</DataMember><Key>PersonID</Key><Position>3</Position><Visible>False</Visible></Column3></Columns><GroupCondition ID="""" /></RootTable></GridEXLayoutData>"
         Me.GridEX5.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
-        Me.GridEX5.Location = New System.Drawing.Point(8, 80)
+        Me.GridEX5.Location = New System.Drawing.Point(8, 104)
         Me.GridEX5.Name = "GridEX5"
-        Me.GridEX5.Size = New System.Drawing.Size(250, 460)
+        Me.GridEX5.Size = New System.Drawing.Size(210, 308)
         Me.GridEX5.TabIndex = 1
         '
         'Button27
         '
-        Me.Button27.Location = New System.Drawing.Point(264, 200)
+        Me.Button27.Location = New System.Drawing.Point(224, 180)
         Me.Button27.Name = "Button27"
         Me.Button27.Size = New System.Drawing.Size(36, 32)
         Me.Button27.TabIndex = 2
@@ -1045,7 +1045,7 @@ Partial Class FrmPlanndet
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(264, 240)
+        Me.Button13.Location = New System.Drawing.Point(224, 220)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(36, 32)
         Me.Button13.TabIndex = 3
@@ -1053,7 +1053,7 @@ Partial Class FrmPlanndet
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(264, 280)
+        Me.Button14.Location = New System.Drawing.Point(224, 260)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(36, 32)
         Me.Button14.TabIndex = 4
@@ -1061,7 +1061,7 @@ Partial Class FrmPlanndet
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(264, 320)
+        Me.Button15.Location = New System.Drawing.Point(224, 300)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(36, 32)
         Me.Button15.TabIndex = 5
@@ -1075,16 +1075,16 @@ Partial Class FrmPlanndet
         Me.GridEX4.RecordNavigator = True
         Me.GridEX4.LayoutData = "<GridEXLayoutData><RootTable><Columns Collection=""true""><Column0 ID=""PersonCode""><Caption>รหัสพนักงาน</Caption><DataMember>PersonCode</DataMember><Key>PersonCode</Key><Position>0</Position><Width>70</Width></Column0><Column1 ID=""FnameT""><Caption>ชื่อ</Caption><DataMember>FnameT</DataMember><Key>FnameT</Key><Position>1</Position><Width>80</Width></Column1><Column2 ID=""LnameT""><Caption>นามสกุล</Caption><DataMember>LnameT</DataMember><Key>LnameT</Key><Position>2</Position><Width>80</Width></Column2><Column3 ID=""PersonID""><Caption>PersonID</Caption><DataMember>PersonID</DataMember><Key>PersonID</Key><Position>3</Position><Visible>False</Visible></Column3></Columns><GroupCondition ID="""" /></RootTable></GridEXLayoutData>"
         Me.GridEX4.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
-        Me.GridEX4.Location = New System.Drawing.Point(306, 80)
+        Me.GridEX4.Location = New System.Drawing.Point(266, 104)
         Me.GridEX4.Name = "GridEX4"
-        Me.GridEX4.Size = New System.Drawing.Size(254, 460)
+        Me.GridEX4.Size = New System.Drawing.Size(230, 308)
         Me.GridEX4.TabIndex = 6
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(420, 548)
+        Me.Button16.Location = New System.Drawing.Point(356, 418)
         Me.Button16.Name = "Button16"
-        Me.Button16.Size = New System.Drawing.Size(140, 40)
+        Me.Button16.Size = New System.Drawing.Size(140, 36)
         Me.Button16.TabIndex = 7
         Me.Button16.Text = "บันทึกผู้เข้าอบรม"
         '
@@ -1098,12 +1098,12 @@ Partial Class FrmPlanndet
         Me.GridEX3.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
         Me.GridEX3.Location = New System.Drawing.Point(8, 8)
         Me.GridEX3.Name = "GridEX3"
-        Me.GridEX3.Size = New System.Drawing.Size(550, 480)
+        Me.GridEX3.Size = New System.Drawing.Size(488, 400)
         Me.GridEX3.TabIndex = 0
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(358, 496)
+        Me.Button9.Location = New System.Drawing.Point(296, 414)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(200, 40)
         Me.Button9.TabIndex = 1
@@ -1126,12 +1126,12 @@ Partial Class FrmPlanndet
         Me.MultiColumnCombo4.LayoutData = "<DropDownLayout><RootTable><Columns Collection=""true""><Column0 ID=""PersonCode""><Caption>รหัสพนักงาน</Caption><DataMember>PersonCode</DataMember><Key>PersonCode</Key><Position>0</Position></Column0><Column1 ID=""FnameT""><Caption>ชื่อ</Caption><DataMember>FnameT</DataMember><Key>FnameT</Key><Position>1</Position></Column1></Columns><GroupCondition ID="""" /></RootTable><DisplayMember>FnameT</DisplayMember><ValueMember>PersonID</ValueMember></DropDownLayout>"
         Me.MultiColumnCombo4.Location = New System.Drawing.Point(72, 12)
         Me.MultiColumnCombo4.Name = "MultiColumnCombo4"
-        Me.MultiColumnCombo4.Size = New System.Drawing.Size(220, 20)
+        Me.MultiColumnCombo4.Size = New System.Drawing.Size(170, 20)
         Me.MultiColumnCombo4.TabIndex = 1
         '
         'Label24
         '
-        Me.Label24.Location = New System.Drawing.Point(300, 14)
+        Me.Label24.Location = New System.Drawing.Point(250, 14)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(50, 16)
         Me.Label24.TabIndex = 2
@@ -1144,14 +1144,14 @@ Partial Class FrmPlanndet
         Me.MultiColumnCombo5.DisplayMember = "typename"
         Me.MultiColumnCombo5.ValueMember = "idtype"
         Me.MultiColumnCombo5.LayoutData = "<DropDownLayout><RootTable><Columns Collection=""true""><Column0 ID=""typename""><Caption>หน้าที่</Caption><DataMember>typename</DataMember><Key>typename</Key><Position>0</Position></Column0></Columns><GroupCondition ID="""" /></RootTable><DisplayMember>typename</DisplayMember><ValueMember>idtype</ValueMember></DropDownLayout>"
-        Me.MultiColumnCombo5.Location = New System.Drawing.Point(352, 12)
+        Me.MultiColumnCombo5.Location = New System.Drawing.Point(300, 12)
         Me.MultiColumnCombo5.Name = "MultiColumnCombo5"
-        Me.MultiColumnCombo5.Size = New System.Drawing.Size(206, 20)
+        Me.MultiColumnCombo5.Size = New System.Drawing.Size(196, 20)
         Me.MultiColumnCombo5.TabIndex = 3
         '
         'Button11
         '
-        Me.Button11.Location = New System.Drawing.Point(330, 40)
+        Me.Button11.Location = New System.Drawing.Point(268, 40)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New System.Drawing.Size(110, 28)
         Me.Button11.TabIndex = 4
@@ -1159,7 +1159,7 @@ Partial Class FrmPlanndet
         '
         'Button12
         '
-        Me.Button12.Location = New System.Drawing.Point(448, 40)
+        Me.Button12.Location = New System.Drawing.Point(386, 40)
         Me.Button12.Name = "Button12"
         Me.Button12.Size = New System.Drawing.Size(110, 28)
         Me.Button12.TabIndex = 5
@@ -1175,12 +1175,12 @@ Partial Class FrmPlanndet
         Me.GridEX6.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
         Me.GridEX6.Location = New System.Drawing.Point(8, 76)
         Me.GridEX6.Name = "GridEX6"
-        Me.GridEX6.Size = New System.Drawing.Size(550, 460)
+        Me.GridEX6.Size = New System.Drawing.Size(488, 330)
         Me.GridEX6.TabIndex = 6
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(358, 544)
+        Me.Button17.Location = New System.Drawing.Point(296, 414)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(200, 40)
         Me.Button17.TabIndex = 7
@@ -1189,7 +1189,7 @@ Partial Class FrmPlanndet
         'FrmPlanndet
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(1000, 640)
+        Me.ClientSize = New System.Drawing.Size(776, 500)
         Me.Controls.Add(Me.XpGradientPanel1)
         Me.Name = "FrmPlanndet"
         Me.Text = "กำหนดตารางการฝึกอบรมประจำปี"
