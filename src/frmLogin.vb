@@ -427,7 +427,7 @@ Partial Public Class frmLogin
         End Try
     End Sub
 
-    ''' <summary>After a log-in (either window, after its own Load_Com): the names of the six levels, the leave names and the company's OT settings into LoginTime.</summary>
+    ''' <summary>After a log-in (either window, after its own Load_Com): the chosen company's name, the names of the six levels, the leave names and the company's OT settings into LoginTime.</summary>
     Friend Shared Sub LoadLoginTime(ByVal f As Form)
         Dim ds_con As New DataSet
 
@@ -454,6 +454,7 @@ Partial Public Class frmLogin
             End If
         Next
         With LoginTime
+            .Company_Name = Company
             .L_Cmb1 = StrC1(1)
             .L_Cmb2 = StrC1(2)
             .L_Cmb3 = StrC1(3)

@@ -9,7 +9,7 @@ Public Class ReportDialogTests
     Public Sub New()
         TestDb.Connect()
         CompanyID = Co : companygao = Co : Mixcompany = False
-        Company = "บริษัท h" : LoginTime.Company_Name = "บริษัท h"
+        Company = "บริษัท h"
         WhereUser = "" : wheregenforcom = "" : rptTR1 = ""
         ' What the login's SQL Anywhere DDL makes for these dialogs.
         For Each s As String In New String() {
@@ -67,13 +67,25 @@ Public Class ReportDialogTests
         Dim w As ReportWindow = ReportWindow.LastShown
         Assert.EndsWith("\Report\reporttraining\RptTrainingattendance2.rpt", w.ReportFileName)
         Assert.Contains("TXT_ReportName = 'Training attendance2'", w.Formulas)
-        Assert.Contains("TXT_Company = 'บริษัท h'", w.Formulas)
         Assert.StartsWith("FROM TN_TrainPerson AS TN_TrainPerson INNER JOIN PNT_Person", w.SqlText)
         Assert.Contains(" Where PNT_Person.CompanyID = 11 and ( PNM_Cmb1.Cmb1code = 'D1' )", w.SqlText)
         Assert.Contains("( TN_Patern__Course.Patern_Date BETWEEN '2024-Jan-01' AND '2024-Jun-30')", w.SqlText)
         Assert.Contains("TN_Patern__Course.Patern_Name = 'Excel O''Neil'", w.SqlText)
         Assert.Contains("TN_Patern__Course.Type_CourseID = " & typeId, w.SqlText)
         Assert.DoesNotContain("TN_Patern__Course.CompanyID", w.SqlText)
+    End Sub
+
+    ''' <summary>The company chosen at the log-in heads the report.</summary>
+    <Fact>
+    Public Sub FrmReport_NamesTheCompanyChosenAtTheLogIn()
+        Exec("delete from COM_Company where ID_Company = ?", Co)
+        Exec("insert into COM_Company (ID_Company, Company_Code, Company_NameT) values (?, 'H11', 'บริษัท h11')", Co)
+        StartTests.LogIn(Co)
+        Using f As FrmReport = OpenReport("Training attendance2")
+            f.Mcccaserpt.Value = 1
+            f.Button1.PerformClick()
+        End Using
+        Assert.Contains("TXT_Company = 'บริษัท h11'", ReportWindow.LastShown.Formulas)
     End Sub
 
     <Fact>
