@@ -15,25 +15,22 @@ Public Class BudgetTests
         f.Show()
         f.cmbGroup.Value = 1
         Assert.Equal("2", Scalar("select count(*) from TN_Budget where Cmb1ID in (9171, 9172) and oy is null"))
+        PickRow(f, 9171)
+        Assert.Equal("ฝ่ายทดสอบก", f.GridEX1.CurrentRow.Cells("Column1").FormattedValue)
 
         Using d As New Dialogs()
             d.OnForm(Of Frminsertyeart)(Sub(y)
                                             y.ccmYear.Value = New Date(2041, 1, 1)
                                             y.Button1.PerformClick()
                                         End Sub)
-            f.Button3.PerformClick()
+            ClickCell(f.GridEX1, "Column3")
         End Using
         Assert.Equal("2", Scalar("select count(*) from TN_Budget where Cmb1ID in (9171, 9172) and oy = 2041"))
         Assert.True(f.MultiColumnCombo1.Items.Contains("2041"))
 
         f.MultiColumnCombo1.Value = 2041
-        Dim row As Integer = -1
-        For i As Integer = 0 To f.GridEX1.RecordCount - 1
-            f.GridEX1.Row = i
-            If CInt(f.GridEX1.GetValue("Cmb1ID")) = 9171 Then row = i
-        Next
-        f.GridEX1.Row = row
-        f.GridEX1.SetValue("Budget_Value", 150000)
+        PickRow(f, 9171)
+        f.GridEX1.SetValue("Column2", 150000)
         f.GridEX1.UpdateData()
         Assert.Equal(150000D, CDec(Scalar("select Budget_Value from TN_Budget where Cmb1ID = 9171 and oy = 2041")))
 
@@ -44,6 +41,18 @@ Public Class BudgetTests
         End Using
         Assert.Equal(shown, f.GridEX1.RecordCount)
         f.Close()
+    End Sub
+
+    Private Shared Sub PickRow(ByVal f As FrmBudget, ByVal cmb1 As Integer)
+        For i As Integer = 0 To f.GridEX1.RecordCount - 1
+            f.GridEX1.Row = i
+            If CInt(f.GridEX1.GetValue("Column1")) = cmb1 Then Return
+        Next
+    End Sub
+
+    ''' <summary>A click on the current row's cell of a grid column (by its layout key), as the DataGridView passes it on.</summary>
+    Friend Shared Sub ClickCell(ByVal g As Janus.Windows.GridEX.GridEX, ByVal key As String)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.Columns(key).Index, g.CurrentCellAddress.Y)})
     End Sub
 End Class
 
@@ -106,8 +115,7 @@ Public Class St21NumberTests
             f.Show()
             Assert.Equal(1, f.GridEX2.RecordCount)
             Assert.Equal(2, f.GridEX5.RecordCount)
-            Dim columnButton As [Delegate] = GetType(Janus.Windows.GridEX.GridEX).GetField("ColumnButtonClickEvent", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f.GridEX5)
-            columnButton.DynamicInvoke(f.GridEX5, New Janus.Windows.GridEX.ColumnActionEventArgs(Nothing))
+            BudgetTests.ClickCell(f.GridEX5, "Column4")
             f.TextBox3.Text = "สท-0042"
             f.TextBox2.Text = "กรมพัฒนาฝีมือแรงงาน"
             f.CalendarCombo3.Value = New Date(2030, 2, 14)
