@@ -219,7 +219,7 @@ Public Class frmTimeURU
                 TextBox1.Text = dv(0)("personcode") & ""
                 ' An after-training scan is accepted only if the person is already in Lastgrid,
                 ' meaning Tmp_status = 1 for this course. Lastgrid is filled by getLastgrid, which
-                ' runs when a course is picked in the combo or after a successful scan.
+                ' runs when a course is picked (combo or Frmfind) or after a successful scan.
                 If ds.Tables("Lastgrid").Select("personid = " & CDec(dv(0)("PersonID") & "")).Length = 0 Then
                     MsgBox("คุณไม่ได้แสกนเวลาเข้า จึงไม่สามารถแสกนเวลาหลังอบรมได้!!!")
                     Return
@@ -399,6 +399,7 @@ Public Class frmTimeURU
         ' throws, so ID must be a plain number.
         ds = dac.FindNavigation(Me, "patern_id", Val(ID), ds, "Namedis")
         MultiColumnCombo3.Value = CDec(ID)
+        MultiColumnCombo3_CloseUp(MultiColumnCombo3, EventArgs.Empty)
         kk = ""
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click

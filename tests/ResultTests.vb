@@ -133,6 +133,9 @@ Public Class FingerScanTests
         Next
         Dim run As Integer = AddRun(co, "H9 หลักสูตรสแกนนิ้ว", Today)
         Enrol(911901, run)
+        Dim other As Integer = AddRun(co, "H9 หลักสูตรสแกนนิ้วรอบสอง", Today)
+        Enrol(911902, other)
+        Chkpaty1 = "" ' no year chosen before in another window (Frmfind would list only its runs)
 
         Using d As New Dialogs()
             Dim f As New frmTimeURU
@@ -148,8 +151,18 @@ Public Class FingerScanTests
             f.ZKFPEngX1.RaiseOnCapture(New IZKFPEngXEvents_OnCaptureEvent("TPL-H9S3"))
             Assert.Equal("คุณไม่ได้แสกนเวลาเข้า จึงไม่สามารถแสกนเวลาหลังอบรมได้!!!", d.Messages(shown))
             Assert.Equal(2, f.GridEX4.RecordCount)
+            ' The next run is picked through Frmfind; an arrival there is recorded, as when picked in the combo.
+            d.OnForm(Of Frmfind)(Sub(x)
+                                     x.txtFind.Text = "H9 หลักสูตรสแกนนิ้วรอบสอง"
+                                     x.bttFind.PerformClick()
+                                     GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(x.gexfind, {EventArgs.Empty})
+                                 End Sub)
+            f.Button4.PerformClick()
+            f.RadioButton1.Checked = True
+            f.ZKFPEngX1.RaiseOnCapture(New IZKFPEngXEvents_OnCaptureEvent("TPL-H9S2"))
             f.Close()
         End Using
+        Assert.EndsWith("แสกนนิ้วมือเข้าร่วมการอบรม", Scalar("select Reason from TN_TrainPerson where PersonID = 911902 and Patern_ID = ?", other))
         Assert.EndsWith("แสกนนิ้วมือเข้าร่วมการอบรม", Scalar("select Reason from TN_TrainPerson where PersonID = 911901 and Tmp_status = true"))
         Assert.EndsWith("แสกนนิ้วมือหลังการอบรม", Scalar("select Out_time from TN_TrainPerson where PersonID = 911901"))
         Assert.EndsWith("แสกนนิ้วมือเข้าร่วมการอบรม", Scalar("select Reason from TN_TrainPerson where PersonID = 911902 and Patern_ID = ? and Tmp_status = true", run))
