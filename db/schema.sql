@@ -293,6 +293,11 @@ CREATE TABLE IF NOT EXISTS TN_RefeedBack (
   Keyindicator varchar(1000), Period varchar(1000), Weight float, Result float, Rating float, Resultscore float,
   Remark varchar(1000), personid integer, patern_id integer, rnum integer, Recupdateby varchar(1000));
 
+-- Functions of the HR database the code calls: date1(start date, today), the work age (อายุงาน) in whole years, as text;
+-- the login's view oldyear is made of it
+CREATE OR REPLACE FUNCTION date1(timestamp, timestamp) RETURNS varchar
+  AS 'SELECT extract(year FROM age($2, $1))::integer::varchar' LANGUAGE sql IMMUTABLE;
+
 -- Rows the start needs: settings, the six level labels plus position, one company and one user with the TR right
 INSERT INTO PNM_Config (CalWorkOld, NumEmpID, NumCardID, NumIdentID, NumSSFID, NumTaxID, NumPFID, NumContactNo)
   SELECT 0, 0, 0, 0, 0, 0, 0, 0 WHERE NOT EXISTS (SELECT 1 FROM PNM_Config);

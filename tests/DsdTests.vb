@@ -334,9 +334,13 @@ Public Class DsdForm3Tests
         End Using
     End Sub
 
+    ''' <summary>The report joins the log-in's view oldyear for the trainees' work age.</summary>
     <Fact>
     Public Sub Form22_PrintsThePeriodsOutsideTraining_WithTheSigner()
         Reset()
+        StartTests.LogIn(Co)
+        Person(921201, Co, 1)
+        Exec("update TN_Patern__Course set Type_CourseID = 2 where Patern_ID = ?", Run(Co, "H12 แบบ 2-2", 2, 6, 3, True, 921201))
         Using f = Open("Y")
             f.TextBox1.Text = "ผู้รับรอง h12"
             f.MultiColumnCombo1.Value = 9212
@@ -345,6 +349,7 @@ Public Class DsdForm3Tests
             Assert.EndsWith("f2-21.rpt", w.ReportFileName)
             Assert.Equal({"ผู้รับรอง h12", "หัวหน้า h12", "1"}, {Formula(w, "fn1"), Formula(w, "fn2"), Formula(w, "xcll1")})
             Assert.Contains("TN_Patern__Course.CompanyID = " & Co, w.SqlText)
+            Assert.Equal({CStr(Y - 2015)}, Rows("oldyear.oo", w))
         End Using
     End Sub
 
