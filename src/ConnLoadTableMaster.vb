@@ -12,9 +12,11 @@ Public Class ConnLoadTableMaster
     ''' <summary>"TAM_Month": ID 1 to 12 as DATEPART(month) gives them, M_Name in the chosen language.</summary>
     Public Function TAM_Month(ByVal ds_Table As DataSet) As DataSet
         Dim tb As DataTable = NewTable(ds_Table, "TAM_Month", GetType(Integer))
-        Dim culture As New Globalization.CultureInfo(If(LangRe = "E", "en-US", "th-TH"))
+        Dim culture As New Globalization.CultureInfo("en-US")
+        ' Mono's th-TH culture has no month names: the Thai ones are written out, as the forms beside write them.
+        Dim thai() As String = {"มกราคม", "กุมภาพันธ์", "มีนาคม", "เมษายน", "พฤษภาคม", "มิถุนายน", "กรกฎาคม", "สิงหาคม", "กันยายน", "ตุลาคม", "พฤศจิกายน", "ธันวาคม"}
         For i As Integer = 1 To 12
-            tb.Rows.Add(i, culture.DateTimeFormat.GetMonthName(i))
+            tb.Rows.Add(i, If(LangRe = "E", culture.DateTimeFormat.GetMonthName(i), thai(i - 1)))
         Next
         Return ds_Table
     End Function
