@@ -528,7 +528,7 @@ Partial Public Class FrmMain
         d1 = True
         Dim a As New FrmAbort
         a.StartPosition = FormStartPosition.CenterParent
-        a.ShowDialog()
+        a.ShowDialog(Me)
         
     End Sub
     Private Sub งบประมาณการจดอบรมToolStripMenuItem_Click(Byval sender as System.Object, Byval e as System.EventArgs) Handles งบประมาณการจดอบรมToolStripMenuItem.Click
