@@ -60,12 +60,12 @@ Public Class StartTests
         End Using
     End Function
 
-    ''' <summary>admin logs in to a company through frmLogin_Eco, as a start does; the registry keys it writes are put back.</summary>
+    ''' <summary>A user with the TR right logs in to a company through frmLogin_Eco, as a start does; the user's rows and the registry keys it writes go again.</summary>
     Friend Shared Sub LogIn(ByVal company As Integer)
         Using New StartTests
-            Exec("insert into ADM_ckCompany (ID_User, ID_Company) values (1, ?) on conflict do nothing", company)
+            Exec("insert into ADM_ckCompany (ID_User, ID_Company) values (501, ?) on conflict do nothing", company)
             RunDialog(New frmLogin_Eco, Sub(f)
-                                               f.mcc_Company.Value = company : f.txtId_emp.Text = "admin" : f.txtPass.Text = "admin" : f.Button1.PerformClick()
+                                               f.mcc_Company.Value = company : f.txtId_emp.Text = "h5_limited" : f.txtPass.Text = "p501" : f.Button1.PerformClick()
                                            End Sub)
         End Using
     End Sub
