@@ -466,9 +466,10 @@ Namespace Janus.Windows.GridEX
     ''' Events: SelectionChanged when the current record changes (also on binding); CellValueChanged
     ''' when the user changes a cell (check boxes at once); AddingRecord/UpdatingRecord then
     ''' RecordAdded/RecordUpdated when an edited record is committed (UpdateData, Update, moving by
-    ''' code, or the user leaving the row; in the last case the "after" event runs once the grid has
-    ''' finished moving, as the handlers reload the grid); FormattingRow for every record loaded;
-    ''' DropDown when a drop-down cell is opened; ColumnButtonClick for button columns.
+    ''' code, Enter on a new record, the focus leaving the grid, or the user leaving the row; in the
+    ''' last case the commit and the "after" event come once the grid has finished moving, as the
+    ''' handlers reload the grid); FormattingRow for every record loaded; DropDown when a drop-down
+    ''' cell is opened; ColumnButtonClick for button columns.
     ''' </summary>
     Public Class GridEX
         Inherits DataGridView
@@ -479,7 +480,7 @@ Namespace Janus.Windows.GridEX
         Friend AutoCols As Boolean = True
         Private _dirty As Boolean, _building As Boolean, _quiet As Boolean
         Private _lastSel As Object = New Object, _lastPos As Integer = -2
-        Private _post As Integer, _postItem As Object
+        Private _post As Integer, _postItem As Object, _postTo As Object
         Private _bold As Font
         Private ReadOnly _rows As New Dictionary(Of Object, GridEXRow)
         Private _addNew As InheritableBoolean, _delete As InheritableBoolean, _edit As InheritableBoolean
@@ -850,11 +851,11 @@ Namespace Janus.Windows.GridEX
 
         ''' <summary>
         ''' Starts a new record at the end of the grid (when adding is allowed). It is added by
-        ''' UpdateData or by leaving it once a value is in it; left empty, it is dropped. (The
-        ''' DataGridView's own new-row line is not used: it does not work under Mono.)
+        ''' UpdateData, Enter, leaving it or the grid once a value is in it, or starting another; left
+        ''' empty, it is dropped. (The DataGridView's own new-row line is not used: it does not work under Mono.)
         ''' </summary>
         Public Sub MoveToNewRecord()
-            If Not CanAddNew() OrElse IsNewItem(CurrentItem()) OrElse Not CommitRow(True) Then Return
+            If Not CanAddNew() OrElse (IsNewItem(CurrentItem()) AndAlso Not _dirty) OrElse Not CommitRow(True) Then Return
             _bl.AddNew()
             _cm.Position = _cm.Count - 1
             ReportSelection()
@@ -874,9 +875,25 @@ Namespace Janus.Windows.GridEX
             If CanAddNew() AndAlso HitTest(e.X, e.Y).Type = DataGridViewHitTestType.None Then MoveToNewRecord()
         End Sub
 
+        ''' <summary>Enter on a new record adds it (the cell being edited first).</summary>
+        Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+            If e.KeyCode <> Keys.Enter OrElse Not IsNewItem(CurrentItem()) Then Return MyBase.ProcessDataGridViewKey(e)
+            CommitRow(False)
+            Return True
+        End Function
+
+        ''' <summary>Focus leaving the grid (to a button, say) commits the record typed.</summary>
+        Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+            MyBase.OnLeave(e)
+            If _dirty Then CommitRow(False)
+        End Sub
+
+        ''' <summary>Mono's Columns.GetFirstColumn finds no visible column, so they are looked through.</summary>
         Private Function FirstVisibleColumn() As Integer
-            Dim dc As DataGridViewColumn = MyBase.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
-            Return If(dc Is Nothing, -1, dc.Index)
+            For Each dc As DataGridViewColumn In MyBase.Columns
+                If dc.Visible Then Return dc.Index
+            Next
+            Return -1
         End Function
 
         Public Property CurrentColumn As GridEXColumn
@@ -1005,14 +1022,15 @@ Namespace Janus.Windows.GridEX
             If _quiet Then Return
             Dim item As Object = CurrentItem()
             Dim pos As Integer = Row
-            If RowKey(item) Is _lastSel AndAlso pos = _lastPos Then Return
-            _lastSel = RowKey(item) : _lastPos = pos : _dirty = False
+            ' The view may get the record's row after the record was reported (a new record), so it is put on it each time.
             If Not IsDropDown AndAlso pos >= 0 AndAlso pos < MyBase.Rows.Count AndAlso CurrentCellAddress.Y <> pos AndAlso FirstVisibleColumn() >= 0 Then
                 Try
                     MyBase.CurrentCell = MyBase.Rows(pos).Cells(If(CurrentCellAddress.X >= 0, CurrentCellAddress.X, FirstVisibleColumn()))
                 Catch ex As InvalidOperationException
                 End Try
             End If
+            If RowKey(item) Is _lastSel AndAlso pos = _lastPos Then Return
+            _lastSel = RowKey(item) : _lastPos = pos : _dirty = False
             RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
 
@@ -1135,8 +1153,9 @@ Namespace Janus.Windows.GridEX
 
         ''' <summary>
         ''' The user moving to another row (also what moving the CurrencyManager does): an edited row
-        ''' being left gets its "before" event now (cancel keeps the user on it) and its "after" event
-        ''' once the grid has finished moving, since those handlers reload the grid.
+        ''' being left gets its "before" event now (cancel keeps the user on it); the grid's own move is
+        ''' refused, and the row is committed, its "after" event raised and the move made once
+        ''' DataGridView is done, since committing can re-sort the rows and those handlers reload the grid.
         ''' </summary>
         Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
             If rowIndex <> CurrentCellAddress.Y AndAlso CurrentCellAddress.Y >= 0 AndAlso _post = 0 Then
@@ -1150,23 +1169,27 @@ Namespace Janus.Windows.GridEX
                         If isNew Then RaiseEvent AddingRecord(Me, ce) Else RaiseEvent UpdatingRecord(Me, ce)
                         If ce.Cancel Then Return False
                         _dirty = False
-                        _post = If(isNew, 1, 2) : _postItem = item
+                        _post = If(isNew, 1, 2) : _postItem = item : _postTo = RowKey(ItemAt(rowIndex))
+                        If IsHandleCreated Then BeginInvoke(New Action(AddressOf RaisePost)) Else RaisePost()
+                        Return False
                     ElseIf IsNewItem(item) Then
                         _cm.CancelCurrentEdit()
                         rowIndex = Math.Min(rowIndex, MyBase.Rows.Count - 1)
                     End If
                 End If
             End If
-            Dim ok As Boolean = MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
-            If _post <> 0 Then
-                If IsHandleCreated Then BeginInvoke(New Action(AddressOf RaisePost)) Else RaisePost()
-            End If
-            Return ok
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
         End Function
 
+        ''' <summary>Mono moves the current cell off a removed row before taking the row away, so the record ends up one below the row shown current: it is put back on that row.</summary>
+        Protected Overrides Sub OnRowsRemoved(ByVal e As DataGridViewRowsRemovedEventArgs)
+            MyBase.OnRowsRemoved(e)
+            If _cm IsNot Nothing AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex <> _cm.Position Then _cm.Position = CurrentCell.RowIndex
+        End Sub
+
         Private Sub RaisePost()
-            Dim k As Integer = _post, item As Object = _postItem
-            _post = 0 : _postItem = Nothing
+            Dim k As Integer = _post, item As Object = _postItem, target As Object = _postTo
+            _post = 0 : _postItem = Nothing : _postTo = Nothing
             If k = 0 Then Return
             If TypeOf item Is IEditableObject Then CType(item, IEditableObject).EndEdit()
             If k = 1 Then
@@ -1175,6 +1198,9 @@ Namespace Janus.Windows.GridEX
             Else
                 RaiseEvent RecordUpdated(Me, EventArgs.Empty)
             End If
+            For i As Integer = 0 To RowCount - 1
+                If RowKey(ItemAt(i)) Is target Then MoveTo(i) : Exit For
+            Next
         End Sub
 
         ''' <summary>Mono's DataView reports a committed new row as added a second time; refreshing puts the view's rows right again.</summary>

@@ -214,6 +214,17 @@ Public Class MasterTests
     End Sub
 
     <Fact>
+    Public Sub Frmimportant_FirstRowOfAnEmptyList_IsSavedByEnter()
+        Exec("delete from TN_TrainImporttant")
+        Through(Of Frmimportant)(OpenAddCourse().Button10, Sub(f)
+                                                              User.Press(f.GridEX1, Keys.Insert)
+                                                              User.TypeIn(f.GridEX1, "importtantName", tag)
+                                                              User.Press(f.GridEX1.EditingControl, Keys.Enter)
+                                                          End Sub)
+        Assert.Equal("1", Scalar("select count(*) from TN_TrainImporttant where importtantName = ?", tag))
+    End Sub
+
+    <Fact>
     Public Sub FrmTmpperson_StaysThai_AddsEditsAndGuardsDeleteOnTmpPersonID()
         Exec("insert into TN_Tmppass (Tmp_PassName) values ('filler')")
         Dim msgs = Through(Of FrmTmpperson)(OpenAddCourse().Button3,

@@ -80,11 +80,14 @@ Public Class ReportDialogTests
     Public Sub FrmReport_GroupButton_SavesAGroup_ThatGroupsTheYearlyCourseReport()
         Using f As FrmReport = OpenReport("รายงานหลักสูตรการอบรมประจำปี")
             Using d As New Dialogs()
+                ' The first group of the empty list is added by Enter, the next by Up to the row above.
                 d.OnForm(Of FrmGroupReport)(Sub(g)
-                                               g.GridEX1.MoveToNewRecord()
-                                               g.GridEX1.SetValue("Group1", "2")
-                                               g.GridEX1.SetValue("Group2", "1")
-                                               g.GridEX1.UpdateData()
+                                               For Each k As Keys In {Keys.Enter, Keys.Up}
+                                                   User.Press(g.GridEX1, Keys.Insert)
+                                                   User.TypeIn(g.GridEX1, "Group1", If(k = Keys.Enter, "2", "3"))
+                                                   User.TypeIn(g.GridEX1, "Group2", "1")
+                                                   User.Press(g.GridEX1.EditingControl, k)
+                                               Next
                                                g.Close()
                                            End Sub)
                 f.Button3.PerformClick()
@@ -94,7 +97,7 @@ Public Class ReportDialogTests
             f.ccmYear.Value = New Date(2023, 5, 1)
             f.Button1.PerformClick()
         End Using
-        Assert.Equal("1", Scalar("select Group2 from TN_GroupReport where ID_Company = ? and Group1 = '2'", Co))
+        Assert.Equal("2 3", Scalar("select string_agg(Group1, ' ' order by ID_GroupReport) from TN_GroupReport where ID_Company = ? and Group2 = '1'", Co))
         Dim w As ReportWindow = ReportWindow.LastShown
         Assert.EndsWith("\RptPaternyear.rpt", w.ReportFileName)
         Assert.Contains("_Group1 ='' &  {PNM_Cmb2.Cmb2Code} & ' : " & LoginTime.L_Cmb2 & " : ' & {PNM_Cmb2.Cmb2NameT}", w.Formulas)
@@ -154,14 +157,15 @@ Public Class ReportDialogTests
         rptTR = "รายงานประวัติการฝึกอบรม แยกตามพนักงาน"
         Using f As New FrmReportNew
             f.Show()
-            f.gexLoanDetail.MoveToNewRecord()
+            ' A click below the rows starts a condition; its lists are picked, its operator typed; then a click on print.
+            User.Click(f.gexLoanDetail, New Drawing.Point(20, f.gexLoanDetail.Height - 20))
             f.gexLoanDetail.SetValue("Col", 1)
-            f.gexLoanDetail.SetValue("Select2", "<")
             f.gexLoanDetail.SetValue("Begin", "E001")
             f.gexLoanDetail.SetValue("End", "E009")
-            f.gexLoanDetail.UpdateData()
+            User.TypeIn(f.gexLoanDetail, "Select2", "<")
             f.CheckBox10.Checked = True
             f.ccb1.Value = New Date(2024, 2, 1) : f.ccb2.Value = New Date(2024, 2, 29)
+            f.Button1.Focus()
             f.Button1.PerformClick()
         End Using
         Dim w As ReportWindow = ReportWindow.LastShown

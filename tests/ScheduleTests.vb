@@ -157,8 +157,10 @@ Public Class ScheduleTests
         f.MultiColumnCombo3.Value = prof
         f.Button5.PerformClick()
         f.TabControl1.SelectedTab = f.TabPage6
-        Pick(f.GridEX5, 880802)
+        ' ">" twice from the top moves the first two; the third stays until ">>".
         f.Button27.PerformClick()
+        f.Button27.PerformClick()
+        Assert.Equal(880803, CInt(f.GridEX5.GetValue("PersonID")))
         f.Button13.PerformClick()
         Using d As New Dialogs()
             f.Button16.PerformClick()
