@@ -89,6 +89,7 @@ Public Class FrmPlanndet
         CheckBox8.DataBindings.Add("Checked", ds, "TN_Patern__Course.Chkretrain")
         TextBox5.DataBindings.Add("Text", ds, "TN_Patern__Course.Patern_descrition")
         TextBox10.DataBindings.Add("Text", ds, "TN_Patern__Course.Patern_Reason")
+        EmptyAsNull(Me)
     End Sub
 
     Private Function getcol(ByVal col As String) As String

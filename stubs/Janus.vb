@@ -1564,16 +1564,18 @@ Namespace Janus.Windows.CalendarCombo
     ''' A DateTimePicker with a null state (IsNullDate; shown blank, Text "" or the format's
     ''' separators only, BindableValue DBNull). ValueChanged/BindableValueChanged are raised for
     ''' changes made once the control is created (not while the designer sets it up) and when the
-    ''' user picks a date; CloseUp and Click are the picker's own.
+    ''' user picks a date; CloseUp when the drop-down calendar closes (a blank picker then takes the
+    ''' date shown in it), Click is the picker's own.
     ''' </summary>
     Public Class CalendarCombo
         Inherits DateTimePicker
-        Private _fmt As DateFormat = DateFormat.Short, _custom As String = "", _null As Boolean, _asTime As Boolean
+        Private _fmt As DateFormat = DateFormat.Short, _custom As String = "", _null As Boolean, _asTime As Boolean, _dropped As Boolean
 
         Public Event BindableValueChanged As EventHandler
 
         Public Sub New()
             ApplyFormat()
+            AddHandler DropDown, Sub() _dropped = True
         End Sub
 
         Public ReadOnly Property DropDownCalendar As New CalendarDropDown
@@ -1620,6 +1622,7 @@ Namespace Janus.Windows.CalendarCombo
             Else
                 MyBase.CustomFormat = If(_fmt = DateFormat.Long, p.LongDatePattern, If(_fmt = DateFormat.TimeOnly, p.LongTimePattern, p.ShortDatePattern))
             End If
+            Invalidate() ' Mono repaints a picker on a change of value, not of format
         End Sub
 
         Public Shadows Property Value As Date
@@ -1676,6 +1679,22 @@ Namespace Janus.Windows.CalendarCombo
         Protected Overrides Sub OnCloseUp(ByVal e As EventArgs)
             If _null Then IsNullDate = False
             MyBase.OnCloseUp(e)
+        End Sub
+
+        ''' <summary>
+        ''' Mono's picker never raises CloseUp: its calendar, once closed, gives the focus back to the picker,
+        ''' and that raises it here. Other focus selects the first part of the date (as the Right key does),
+        ''' since Mono's keys and up-down buttons change only a selected part and it selects none.
+        ''' </summary>
+        Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
+            MyBase.OnGotFocus(e)
+            If _dropped Then _dropped = False : OnCloseUp(EventArgs.Empty) Else MyBase.OnKeyDown(New KeyEventArgs(Keys.Right))
+        End Sub
+
+        ''' <summary>Up or Down on a blank picker shows its date, for the keys to change.</summary>
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If _null AndAlso (e.KeyCode = Keys.Up OrElse e.KeyCode = Keys.Down) Then IsNullDate = False
+            MyBase.OnKeyDown(e)
         End Sub
     End Class
 

@@ -190,9 +190,15 @@ Public Class ScheduleTests
             f.MccCourse.Value = course
             f.TextBox4.Text = "ไม่มีวันที่"
             f.Button2.PerformClick()
-            Assert.Equal({"กรุณาเลือก หมวดการอบรม", "กรุณากำหนดวันที่!!!"}, d.Messages)
+            ' Up on the blank start date and time gives them the date shown; the run is then saved.
+            User.Press(f.CalendarCombo1, Keys.Up)
+            User.Press(f.Caltime, Keys.Up)
+            f.Mcctype1.Value = typ
+            Typed(f.MultiColumnCombo2, f.MccCourse, f.TextBox4, f.CalendarCombo1, f.Caltime, f.Mcctype1)
+            f.Button2.PerformClick()
+            Assert.Equal({"กรุณาเลือก หมวดการอบรม", "กรุณากำหนดวันที่!!!", "บันทึกเรียบร้อย"}, d.Messages)
         End Using
-        Assert.Equal("0", Scalar("select count(*) from TN_Patern__Course where CompanyID = 8808"))
+        Assert.Equal(f.CalendarCombo1.Value.ToString("yyyy-MM-dd"), Scalar("select to_char(Patern_Date, 'YYYY-MM-DD') from TN_Patern__Course where CompanyID = 8808"))
         f.Close()
 
         f = Open(2032)
@@ -212,7 +218,10 @@ Public Class ScheduleTests
         End Using
         Assert.Equal(1, f.GridEX4.RowCount)
         Assert.Equal("1", Scalar("select count(*) from TN_TrainPerson where Patern_ID = ?", RunID()))
-        f.Close()
+        ' A new run left unsaved does not keep ออก from closing the screen.
+        f.Button1.PerformClick()
+        f.Button4.PerformClick()
+        Assert.True(f.IsDisposed)
     End Sub
 
     <Fact>
