@@ -367,11 +367,22 @@ Namespace Janus.Windows.GridEX
             Columns = New GridEXColumnCollection(Me)
         End Sub
         Public ReadOnly Property Columns As GridEXColumnCollection
-        Public ReadOnly Property ChildTables As New GridEXAutoList(Of GridEXTable)(Function(i) New GridEXTable)
+        Public ReadOnly Property ChildTables As New GridEXAutoList(Of GridEXTable)(Function(i) New GridEXTable With {.ParentTable = Me})
         Public ReadOnly Property FormatConditions As New List(Of GridEXFormatCondition)
         Public ReadOnly Property Groups As New List(Of GridEXGroup)
         Public ReadOnly Property SortKeys As New List(Of GridEXColumn)
+        Friend ParentTable As GridEXTable
+        Private _dataMember As String
+        ''' <summary>A child table's DataMember is the relation whose rows the grid shows under the current record.</summary>
         Public Property DataMember As String
+            Get
+                Return _dataMember
+            End Get
+            Set(ByVal v As String)
+                _dataMember = v
+                If ParentTable IsNot Nothing AndAlso ParentTable.Grid IsNot Nothing Then ParentTable.Grid.BindChildren(v)
+            End Set
+        End Property
         Public Property AllowAddNew As InheritableBoolean
             Get
                 Return _addNew
@@ -469,7 +480,8 @@ Namespace Janus.Windows.GridEX
     ''' code, Enter on a new record, the focus leaving the grid, or the user leaving the row; in the
     ''' last case the commit and the "after" event come once the grid has finished moving, as the
     ''' handlers reload the grid); FormattingRow for every record loaded; DropDown when a drop-down
-    ''' cell is opened; ColumnButtonClick for button columns.
+    ''' cell is opened; ColumnButtonClick for button columns. A child table's rows (ChildTables(0)
+    ''' .DataMember, a relation) are listed under the current record's.
     ''' </summary>
     Public Class GridEX
         Inherits DataGridView
@@ -485,6 +497,7 @@ Namespace Janus.Windows.GridEX
         Private ReadOnly _rows As New Dictionary(Of Object, GridEXRow)
         Private _addNew As InheritableBoolean, _delete As InheritableBoolean, _edit As InheritableBoolean
         Private _layoutData As String, _designLayout As GridEXLayout
+        Private _child As DataGridView, _relation As String
 
         Public Shadows Event SelectionChanged As EventHandler
         Public Shadows Event CellValueChanged As EventHandler(Of ColumnActionEventArgs)
@@ -672,6 +685,31 @@ Namespace Janus.Windows.GridEX
             RaiseDataChanged()
             RaiseRows()
             ReportSelection()
+        End Sub
+
+        ''' <summary>
+        ''' Shows the current record's child rows (through the relation) in a list in the lower half of the
+        ''' grid; a tick in it reaches its row at once. (Mono's related CurrencyManager throws on an empty
+        ''' parent list, so the list shows the record's child view.)
+        ''' </summary>
+        Friend Sub BindChildren(ByVal relation As String)
+            _relation = relation
+            If _child Is Nothing Then
+                _child = New DataGridView With {.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersVisible = False, .BackgroundColor = SystemColors.Window}
+                AddHandler _child.CellContentClick, Sub()
+                                                        If _child.IsCurrentCellInEditMode Then _child.EndEdit()
+                                                        _child.BindingContext(_child.DataSource, "").EndCurrentEdit()
+                                                    End Sub
+                Controls.Add(_child)
+            End If
+            Dim v As DataRowView = TryCast(CurrentItem(), DataRowView)
+            _child.DataSource = If(v Is Nothing, Nothing, v.CreateChildView(relation))
+        End Sub
+
+        ''' <summary>DataGridView's layout places only its own scroll bars, so the child rows' list is placed here.</summary>
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            If _child IsNot Nothing Then _child.SetBounds(0, Height \ 2, ClientSize.Width, ClientSize.Height - Height \ 2)
         End Sub
 
         Private Function ItemProps() As PropertyDescriptorCollection
@@ -1031,6 +1069,7 @@ Namespace Janus.Windows.GridEX
             End If
             If RowKey(item) Is _lastSel AndAlso pos = _lastPos Then Return
             _lastSel = RowKey(item) : _lastPos = pos : _dirty = False
+            If _child IsNot Nothing Then BindChildren(_relation)
             RaiseEvent SelectionChanged(Me, EventArgs.Empty)
         End Sub
 

@@ -232,13 +232,17 @@ Public Class DsdForm21Tests
         Next
         Using f As New frmf2_1
             f.Show()
+            ' The course's checklist shows under it; a click ticks its first item.
+            Dim items As DataGridView = f.GridEX3.Controls.OfType(Of DataGridView)().Single()
+            Dim cell As Drawing.Rectangle = items.GetCellDisplayRectangle(items.Columns("Q1").Index, 0, False)
+            User.Click(items, New Drawing.Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
             f.MultiColumnCombo3.Text = "H12 ภายใน"
             Dim w = Reports(Sub() f.Button2.PerformClick()).Single()
             Assert.EndsWith("f2-1year.rpt", w.ReportFileName)
             Assert.Equal({"9", CStr(Y * 100), CStr(Y * 100 + 12)}, {Formula(w, "Hour"), Formula(w, "TestSM"), Formula(w, "TestEM")})
             Assert.Equal({CStr(a), CStr(b)}, Rows("TN_Patern__Course.Patern_ID", w))
         End Using
-        Assert.Equal("falsetrue", Scalar("select cast(Q1 as varchar) || cast(Q2 as varchar) from TN_tmpReportF21 where Patern_Name = 'H12 ภายใน' and ComName = ?", Environment.MachineName))
+        Assert.Equal("truetrue", Scalar("select cast(Q1 as varchar) || cast(Q2 as varchar) from TN_tmpReportF21 where Patern_Name = 'H12 ภายใน' and ComName = ?", Environment.MachineName))
     End Sub
 
     <Fact>
