@@ -1,14 +1,14 @@
 #!/usr/bin/env bash
 # Makes this machine ready to build, test and run the program: Mono with WinForms (mono-devel brings the assemblies
-# the test host loads), Xvfb and PostgreSQL 15 from Debian (installed when missing), a running cluster, the role
-# "tiger" and the database given as $1 (default hr) with the SQL Anywhere prelude and db/schema.sql applied; --fresh
-# as $2 makes that database anew.
+# the test host loads), Xvfb (and libxtst6, which the tests click through) and PostgreSQL 15 from Debian (installed
+# when missing), a running cluster, the role "tiger" and the database given as $1 (default hr) with the SQL Anywhere
+# prelude and db/schema.sql applied; --fresh as $2 makes that database anew.
 set -euo pipefail
 db="${1:-hr}"
 here="$(cd "$(dirname "$0")" && pwd)"
 need=()
 for p in mono-runtime mono-devel libmono-system-windows-forms4.0-cil \
-         libmono-system-data4.0-cil libgdiplus xvfb xauth fonts-thai-tlwg postgresql; do
+         libmono-system-data4.0-cil libgdiplus xvfb xauth libxtst6 fonts-thai-tlwg postgresql; do
   dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done
 if [ ${#need[@]} -gt 0 ]; then

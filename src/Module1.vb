@@ -84,6 +84,7 @@ Module Module1
     <STAThread()> _
     Sub main()
         Application.EnableVisualStyles()
+        AddHandler Application.ThreadException, AddressOf MonoThreadException.ShowDialog
 
         ' Must run first: it fills adoConn, TDBName and the connection strings that the user-count
         ' check and login rely on. If it fails, it opens frmConfig and ends the process, so

@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Linq
 Imports WindowsApplication1
 
 ''' <summary>J17: the annual budget per group level (FrmBudget, with Frminsertyeart for a new budget year).</summary>
@@ -120,5 +121,35 @@ Public Class St21NumberTests
         End Using
         Assert.Equal("2", Scalar("select count(*) from TN_TrainPerson where Patern_ID = ? and noapp = 'สท-0042' and bookapp = 'กรมพัฒนาฝีมือแรงงาน' and dateapp = '2030-02-14'", run))
         Assert.Equal("", Scalar("select noapp from TN_TrainPerson where PersonID = 911803"))
+    End Sub
+
+    ''' <summary>Issue 22: saving with a trainee's date left empty throws in the click's handler; the dialog Sub main joins shows it, and Continue keeps the program's windows.</summary>
+    <Fact>
+    Public Sub AnErrorInAClick_IsShown_AndTheProgramGoesOn()
+        Dim co As Integer = NewCompany(9119)
+        AddPerson(911901, co, "H9D1")
+        Dim run As Integer = AddRun(co, "H9 หลักสูตรไม่มีวันที่", Today)
+        Exec("update TN_Patern__Course set TN_Type_PaternID = 2, Ftfy1 = true, Ftfy2 = true where Patern_ID = ?", run)
+        Enrol(911901, run, True)
+        UserID = "1"
+        Dim shown As String = Nothing
+        AddHandler Application.ThreadException, AddressOf MonoThreadException.ShowDialog ' as Sub main does
+        Try
+            Using main As New frmMainEco, d As New Dialogs()
+                d.OnForm(Of ThreadExceptionDialog)(Sub(x)
+                                                       shown = String.Join("|", x.Controls.OfType(Of Label)().Select(Function(l) l.Text))
+                                                       x.Controls.OfType(Of Button)().First(Function(b) b.DialogResult = DialogResult.Ignore).PerformClick()
+                                                   End Sub)
+                main.Show()
+                main.TR1_5.PerformClick()
+                Dim f As Formst2_1 = main.MdiChildren.OfType(Of Formst2_1)().Single()
+                Dialogs.MouseClick(f.Button3)
+                Assert.True(Dialogs.WaitFor(Function() shown IsNot Nothing AndAlso Application.OpenForms.OfType(Of ThreadExceptionDialog)().Count = 0))
+                Assert.True(main.Visible AndAlso f.Visible)
+            End Using
+        Finally
+            RemoveHandler Application.ThreadException, AddressOf MonoThreadException.ShowDialog
+        End Try
+        Assert.Contains("DBNull", shown)
     End Sub
 End Class

@@ -63,6 +63,20 @@ Public Class Dialogs
         Return True
     End Function
 
+    ''' <summary>Clicks the middle of a control with the mouse through the X server (XTEST), as a user does: the click reaches it as a window message.</summary>
+    Public Shared Sub MouseClick(ByVal c As Control)
+        Dim p As Drawing.Point = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
+        Dim x As IntPtr = XOpenDisplay(IntPtr.Zero)
+        XTestFakeMotionEvent(x, -1, p.X, p.Y, 0)
+        XTestFakeButtonEvent(x, 1, 1, 0)
+        XTestFakeButtonEvent(x, 1, 0, 0)
+        XCloseDisplay(x)
+    End Sub
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal display As IntPtr) As Integer
+    Private Declare Function XTestFakeMotionEvent Lib "libXtst.so.6" (ByVal display As IntPtr, ByVal screen As Integer, ByVal x As Integer, ByVal y As Integer, ByVal delay As ULong) As Integer
+    Private Declare Function XTestFakeButtonEvent Lib "libXtst.so.6" (ByVal display As IntPtr, ByVal button As Integer, ByVal press As Integer, ByVal delay As ULong) As Integer
+
     Public Sub Dispose() Implements IDisposable.Dispose
         timer.Stop()
         timer.Dispose()
