@@ -193,6 +193,7 @@ Public Class SettingsTests
         End Try
     End Sub
 
+    ''' <summary>The first role in Thai, the second in English (where App.SetCtrl reads the item lists' columns, issue 22).</summary>
     <Fact>
     Public Sub WebRoles_TakeTheChosenGroupAndItem_AndAreSaved()
         Exec("delete from TN_rsit")
@@ -201,16 +202,20 @@ Public Class SettingsTests
         Next
         Exec("delete from PNM_Cmb1 where Cmb1ID = 9150")
         Exec("insert into PNM_Cmb1 (Cmb1ID, Cmb1Code, Cmb1NameT, Cmb1NameE) values (9150, 'H15', 'ฝ่ายทดสอบ', 'Test dept')")
-        Using f As Frmconfigtool = OpenConfig(), d As New Dialogs()
-            f.GridEX3.Row = 0
-            f.cmbGroup.Value = 1
-            f.cmbLimit1.Text = "ฝ่ายทดสอบ"
-            f.Button2.PerformClick()
-            f.Button8.PerformClick()
-            Assert.Empty(d.Messages)
-        End Using
+        For Each role In {New With {.Row = 0, .Lang = "T", .Item = "ฝ่ายทดสอบ"}, New With {.Row = 1, .Lang = "E", .Item = "Test dept"}}
+            LangRe = role.Lang
+            Using f As Frmconfigtool = OpenConfig(), d As New Dialogs()
+                f.GridEX3.Row = role.Row
+                f.cmbGroup.Value = 1
+                f.cmbLimit1.Text = role.Item
+                f.Button2.PerformClick()
+                f.Button8.PerformClick()
+                Assert.Empty(d.Messages)
+            End Using
+        Next
         Assert.Equal(Scalar("select tblLabelT from ADM_tblLabel where ID = 1") & "|ฝ่ายทดสอบ", Scalar("select rsit_name1 || '|' || rsit_name2 from TN_rsit where rsit_namereal = 'ระดับตัวแทน'"))
-        Assert.Equal("", Scalar("select rsit_name1 from TN_rsit where rsit_namereal = 'ระดับผู้ประเมิน'"))
+        Assert.Equal(Scalar("select tblLabelE from ADM_tblLabel where ID = 1") & "|Test dept", Scalar("select rsit_name1 || '|' || rsit_name2 from TN_rsit where rsit_namereal = 'ระดับผู้ประเมิน'"))
+        Assert.Equal("", Scalar("select rsit_name1 from TN_rsit where rsit_namereal = 'ข้อมูลที่เลือก'"))
     End Sub
 
     <Fact>
