@@ -234,6 +234,7 @@ Public Class DsdForm21Tests
             f.Show()
             ' The course's checklist shows under it; a click ticks its first item.
             Dim items As DataGridView = f.GridEX3.Controls.OfType(Of DataGridView)().Single()
+            Application.DoEvents()
             Dim cell As Drawing.Rectangle = items.GetCellDisplayRectangle(items.Columns("Q1").Index, 0, False)
             User.Click(items, New Drawing.Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
             f.MultiColumnCombo3.Text = "H12 ภายใน"

@@ -176,8 +176,7 @@ Public Class StartTests
             Using d As New Dialogs("No", "No"), main As New FrmMain
                 d.OnForm(Of FrmApporch)(Sub(a) a.Close())
                 main.Show()
-                ' A click on the menu bar, as the strip raises it (Mono's X11 mouse can't reach it reliably here).
-                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.MenuStrip1, {EventArgs.Empty})
+                User.Click(main.MenuStrip1, New Drawing.Point(main.MenuStrip1.Width - 5, 5))
                 Assert.Equal("1", Scalar("select count(*) from TN_Alert where CompanyID = 1 and Vad = '1' and Vt_N = 1"))
             End Using
         Finally
