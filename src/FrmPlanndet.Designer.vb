@@ -235,7 +235,7 @@ Partial Class FrmPlanndet
         Me.XpGradientPanel1.EndColor = System.Drawing.Color.MediumPurple
         Me.XpGradientPanel1.Location = New System.Drawing.Point(0, 0)
         Me.XpGradientPanel1.Name = "XpGradientPanel1"
-        Me.XpGradientPanel1.Size = New System.Drawing.Size(776, 500)
+        Me.XpGradientPanel1.Size = New System.Drawing.Size(776, 460)
         Me.XpGradientPanel1.StartColor = System.Drawing.Color.White
         Me.XpGradientPanel1.TabIndex = 0
         '
@@ -251,7 +251,7 @@ Partial Class FrmPlanndet
         Me.GroupBox1.BackColor = System.Drawing.Color.Transparent
         Me.GroupBox1.Location = New System.Drawing.Point(8, 8)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(240, 488)
+        Me.GroupBox1.Size = New System.Drawing.Size(240, 448)
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "ตารางการฝึกอบรมประจำปี"
@@ -283,12 +283,12 @@ Partial Class FrmPlanndet
         Me.GridEX1.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
         Me.GridEX1.Location = New System.Drawing.Point(8, 62)
         Me.GridEX1.Name = "GridEX1"
-        Me.GridEX1.Size = New System.Drawing.Size(224, 358)
+        Me.GridEX1.Size = New System.Drawing.Size(224, 318)
         Me.GridEX1.TabIndex = 2
         '
         'Button1
         '
-        Me.Button1.Location = New System.Drawing.Point(8, 428)
+        Me.Button1.Location = New System.Drawing.Point(8, 388)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(108, 24)
         Me.Button1.TabIndex = 3
@@ -296,7 +296,7 @@ Partial Class FrmPlanndet
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(124, 428)
+        Me.Button2.Location = New System.Drawing.Point(124, 388)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(108, 24)
         Me.Button2.TabIndex = 4
@@ -304,7 +304,7 @@ Partial Class FrmPlanndet
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(8, 456)
+        Me.Button3.Location = New System.Drawing.Point(8, 416)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(108, 24)
         Me.Button3.TabIndex = 5
@@ -312,7 +312,7 @@ Partial Class FrmPlanndet
         '
         'Button4
         '
-        Me.Button4.Location = New System.Drawing.Point(124, 456)
+        Me.Button4.Location = New System.Drawing.Point(124, 416)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(108, 24)
         Me.Button4.TabIndex = 6
@@ -328,7 +328,7 @@ Partial Class FrmPlanndet
         Me.TabControl1.Controls.Add(Me.TabPage5)
         Me.TabControl1.Location = New System.Drawing.Point(256, 8)
         Me.TabControl1.Name = "TabControl1"
-        Me.TabControl1.Size = New System.Drawing.Size(512, 488)
+        Me.TabControl1.Size = New System.Drawing.Size(512, 448)
         Me.TabControl1.TabIndex = 1
         '
         'TabPage1
@@ -370,7 +370,7 @@ Partial Class FrmPlanndet
         Me.TabPage1.BackColor = System.Drawing.Color.Lavender
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.Size = New System.Drawing.Size(504, 462)
+        Me.TabPage1.Size = New System.Drawing.Size(504, 422)
         Me.TabPage1.TabIndex = 0
         Me.TabPage1.Text = "หลักสูตร"
         '
@@ -380,7 +380,7 @@ Partial Class FrmPlanndet
         Me.TabPage2.BackColor = System.Drawing.Color.Lavender
         Me.TabPage2.Location = New System.Drawing.Point(4, 22)
         Me.TabPage2.Name = "TabPage2"
-        Me.TabPage2.Size = New System.Drawing.Size(504, 462)
+        Me.TabPage2.Size = New System.Drawing.Size(504, 422)
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Text = "รายละเอียด"
         '
@@ -394,7 +394,7 @@ Partial Class FrmPlanndet
         Me.TabPage3.BackColor = System.Drawing.Color.Lavender
         Me.TabPage3.Location = New System.Drawing.Point(4, 22)
         Me.TabPage3.Name = "TabPage3"
-        Me.TabPage3.Size = New System.Drawing.Size(504, 462)
+        Me.TabPage3.Size = New System.Drawing.Size(504, 422)
         Me.TabPage3.TabIndex = 2
         Me.TabPage3.Text = "วิทยากร"
         '
@@ -411,7 +411,7 @@ Partial Class FrmPlanndet
         Me.TabPage6.BackColor = System.Drawing.Color.Lavender
         Me.TabPage6.Location = New System.Drawing.Point(4, 22)
         Me.TabPage6.Name = "TabPage6"
-        Me.TabPage6.Size = New System.Drawing.Size(504, 462)
+        Me.TabPage6.Size = New System.Drawing.Size(504, 422)
         Me.TabPage6.TabIndex = 3
         Me.TabPage6.Text = "ผู้เข้าอบรม"
         '
@@ -422,7 +422,7 @@ Partial Class FrmPlanndet
         Me.TabPage4.BackColor = System.Drawing.Color.Lavender
         Me.TabPage4.Location = New System.Drawing.Point(4, 22)
         Me.TabPage4.Name = "TabPage4"
-        Me.TabPage4.Size = New System.Drawing.Size(504, 462)
+        Me.TabPage4.Size = New System.Drawing.Size(504, 422)
         Me.TabPage4.TabIndex = 4
         Me.TabPage4.Text = "เกณฑ์คะแนน-เกรด"
         '
@@ -439,7 +439,7 @@ Partial Class FrmPlanndet
         Me.TabPage5.BackColor = System.Drawing.Color.Lavender
         Me.TabPage5.Location = New System.Drawing.Point(4, 22)
         Me.TabPage5.Name = "TabPage5"
-        Me.TabPage5.Size = New System.Drawing.Size(504, 462)
+        Me.TabPage5.Size = New System.Drawing.Size(504, 422)
         Me.TabPage5.TabIndex = 5
         Me.TabPage5.Text = "ผู้ประเมิน"
         '
@@ -725,23 +725,23 @@ Partial Class FrmPlanndet
         '
         'Label20
         '
-        Me.Label20.Location = New System.Drawing.Point(8, 292)
+        Me.Label20.Location = New System.Drawing.Point(270, 270)
         Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(150, 16)
+        Me.Label20.Size = New System.Drawing.Size(124, 16)
         Me.Label20.TabIndex = 28
         Me.Label20.Text = "คะแนนเต็ม Defult 100"
         Me.Label20.BackColor = System.Drawing.Color.Transparent
         '
         'TextBox1
         '
-        Me.TextBox1.Location = New System.Drawing.Point(160, 288)
+        Me.TextBox1.Location = New System.Drawing.Point(400, 266)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(60, 20)
         Me.TextBox1.TabIndex = 29
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(8, 314)
+        Me.Label4.Location = New System.Drawing.Point(8, 292)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(150, 16)
         Me.Label4.TabIndex = 30
@@ -754,7 +754,7 @@ Partial Class FrmPlanndet
         Me.CalendarCombo3.Nullable = True
         Me.CalendarCombo3.ShowNullButton = True
         Me.CalendarCombo3.IsNullDate = True
-        Me.CalendarCombo3.Location = New System.Drawing.Point(160, 310)
+        Me.CalendarCombo3.Location = New System.Drawing.Point(160, 288)
         Me.CalendarCombo3.Name = "CalendarCombo3"
         Me.CalendarCombo3.Size = New System.Drawing.Size(112, 20)
         Me.CalendarCombo3.TabIndex = 31
@@ -769,17 +769,17 @@ Partial Class FrmPlanndet
         '
         'CheckBox6
         '
-        Me.CheckBox6.Location = New System.Drawing.Point(8, 332)
+        Me.CheckBox6.Location = New System.Drawing.Point(8, 310)
         Me.CheckBox6.Name = "CheckBox6"
-        Me.CheckBox6.Size = New System.Drawing.Size(300, 20)
+        Me.CheckBox6.Size = New System.Drawing.Size(250, 20)
         Me.CheckBox6.TabIndex = 33
         Me.CheckBox6.Text = "กำหนดให้มองเห็นหลักสูตรนี้ในเข้าเว็ป"
         '
         'CheckBox7
         '
-        Me.CheckBox7.Location = New System.Drawing.Point(8, 354)
+        Me.CheckBox7.Location = New System.Drawing.Point(262, 310)
         Me.CheckBox7.Name = "CheckBox7"
-        Me.CheckBox7.Size = New System.Drawing.Size(300, 20)
+        Me.CheckBox7.Size = New System.Drawing.Size(234, 20)
         Me.CheckBox7.TabIndex = 34
         Me.CheckBox7.Text = "เห็นทุกบริษัทบนเว็ป"
         '
@@ -787,7 +787,7 @@ Partial Class FrmPlanndet
         '
         Me.GroupBox9.Controls.Add(Me.Label31)
         Me.GroupBox9.Controls.Add(Me.TextBox12)
-        Me.GroupBox9.Location = New System.Drawing.Point(8, 378)
+        Me.GroupBox9.Location = New System.Drawing.Point(8, 334)
         Me.GroupBox9.Name = "GroupBox9"
         Me.GroupBox9.Size = New System.Drawing.Size(232, 52)
         Me.GroupBox9.TabIndex = 35
@@ -817,7 +817,7 @@ Partial Class FrmPlanndet
         Me.GroupBox18.Controls.Add(Me.Label13)
         Me.GroupBox18.Controls.Add(Me.CalendarCombo5)
         Me.GroupBox18.Controls.Add(Me.CheckBox8)
-        Me.GroupBox18.Location = New System.Drawing.Point(248, 378)
+        Me.GroupBox18.Location = New System.Drawing.Point(248, 334)
         Me.GroupBox18.Name = "GroupBox18"
         Me.GroupBox18.Size = New System.Drawing.Size(248, 84)
         Me.GroupBox18.TabIndex = 36
@@ -879,7 +879,7 @@ Partial Class FrmPlanndet
         Me.XpGradientPanel3.StartColor = System.Drawing.Color.White
         Me.XpGradientPanel3.Location = New System.Drawing.Point(0, 0)
         Me.XpGradientPanel3.Name = "XpGradientPanel3"
-        Me.XpGradientPanel3.Size = New System.Drawing.Size(504, 462)
+        Me.XpGradientPanel3.Size = New System.Drawing.Size(504, 422)
         Me.XpGradientPanel3.TabIndex = 0
         '
         'Label17
@@ -897,7 +897,7 @@ Partial Class FrmPlanndet
         Me.TextBox5.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.TextBox5.Location = New System.Drawing.Point(8, 28)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(240, 424)
+        Me.TextBox5.Size = New System.Drawing.Size(240, 384)
         Me.TextBox5.TabIndex = 1
         '
         'Label18
@@ -915,7 +915,7 @@ Partial Class FrmPlanndet
         Me.TextBox10.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.TextBox10.Location = New System.Drawing.Point(256, 28)
         Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Size = New System.Drawing.Size(240, 424)
+        Me.TextBox10.Size = New System.Drawing.Size(240, 384)
         Me.TextBox10.TabIndex = 3
         '
         'Label21
@@ -964,7 +964,7 @@ Partial Class FrmPlanndet
         Me.GridEX2.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
         Me.GridEX2.Location = New System.Drawing.Point(8, 44)
         Me.GridEX2.Name = "GridEX2"
-        Me.GridEX2.Size = New System.Drawing.Size(488, 410)
+        Me.GridEX2.Size = New System.Drawing.Size(488, 370)
         Me.GridEX2.TabIndex = 4
         '
         'GroupBox10
@@ -1032,12 +1032,12 @@ Partial Class FrmPlanndet
         Me.GridEX5.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
         Me.GridEX5.Location = New System.Drawing.Point(8, 104)
         Me.GridEX5.Name = "GridEX5"
-        Me.GridEX5.Size = New System.Drawing.Size(210, 308)
+        Me.GridEX5.Size = New System.Drawing.Size(210, 268)
         Me.GridEX5.TabIndex = 1
         '
         'Button27
         '
-        Me.Button27.Location = New System.Drawing.Point(224, 180)
+        Me.Button27.Location = New System.Drawing.Point(224, 160)
         Me.Button27.Name = "Button27"
         Me.Button27.Size = New System.Drawing.Size(36, 32)
         Me.Button27.TabIndex = 2
@@ -1045,7 +1045,7 @@ Partial Class FrmPlanndet
         '
         'Button13
         '
-        Me.Button13.Location = New System.Drawing.Point(224, 220)
+        Me.Button13.Location = New System.Drawing.Point(224, 200)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New System.Drawing.Size(36, 32)
         Me.Button13.TabIndex = 3
@@ -1053,7 +1053,7 @@ Partial Class FrmPlanndet
         '
         'Button14
         '
-        Me.Button14.Location = New System.Drawing.Point(224, 260)
+        Me.Button14.Location = New System.Drawing.Point(224, 240)
         Me.Button14.Name = "Button14"
         Me.Button14.Size = New System.Drawing.Size(36, 32)
         Me.Button14.TabIndex = 4
@@ -1061,7 +1061,7 @@ Partial Class FrmPlanndet
         '
         'Button15
         '
-        Me.Button15.Location = New System.Drawing.Point(224, 300)
+        Me.Button15.Location = New System.Drawing.Point(224, 280)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New System.Drawing.Size(36, 32)
         Me.Button15.TabIndex = 5
@@ -1077,12 +1077,12 @@ Partial Class FrmPlanndet
         Me.GridEX4.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
         Me.GridEX4.Location = New System.Drawing.Point(266, 104)
         Me.GridEX4.Name = "GridEX4"
-        Me.GridEX4.Size = New System.Drawing.Size(230, 308)
+        Me.GridEX4.Size = New System.Drawing.Size(230, 268)
         Me.GridEX4.TabIndex = 6
         '
         'Button16
         '
-        Me.Button16.Location = New System.Drawing.Point(356, 418)
+        Me.Button16.Location = New System.Drawing.Point(356, 378)
         Me.Button16.Name = "Button16"
         Me.Button16.Size = New System.Drawing.Size(140, 36)
         Me.Button16.TabIndex = 7
@@ -1098,12 +1098,12 @@ Partial Class FrmPlanndet
         Me.GridEX3.AllowAddNew = Janus.Windows.GridEX.InheritableBoolean.True
         Me.GridEX3.Location = New System.Drawing.Point(8, 8)
         Me.GridEX3.Name = "GridEX3"
-        Me.GridEX3.Size = New System.Drawing.Size(488, 400)
+        Me.GridEX3.Size = New System.Drawing.Size(488, 360)
         Me.GridEX3.TabIndex = 0
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(296, 414)
+        Me.Button9.Location = New System.Drawing.Point(296, 374)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(200, 40)
         Me.Button9.TabIndex = 1
@@ -1175,12 +1175,12 @@ Partial Class FrmPlanndet
         Me.GridEX6.AllowEdit = Janus.Windows.GridEX.InheritableBoolean.False
         Me.GridEX6.Location = New System.Drawing.Point(8, 76)
         Me.GridEX6.Name = "GridEX6"
-        Me.GridEX6.Size = New System.Drawing.Size(488, 330)
+        Me.GridEX6.Size = New System.Drawing.Size(488, 290)
         Me.GridEX6.TabIndex = 6
         '
         'Button17
         '
-        Me.Button17.Location = New System.Drawing.Point(296, 414)
+        Me.Button17.Location = New System.Drawing.Point(296, 374)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New System.Drawing.Size(200, 40)
         Me.Button17.TabIndex = 7
@@ -1189,7 +1189,7 @@ Partial Class FrmPlanndet
         'FrmPlanndet
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(776, 500)
+        Me.ClientSize = New System.Drawing.Size(776, 460)
         Me.Controls.Add(Me.XpGradientPanel1)
         Me.Name = "FrmPlanndet"
         Me.Text = "กำหนดตารางการฝึกอบรมประจำปี"

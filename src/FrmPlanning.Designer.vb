@@ -131,7 +131,7 @@ Partial Class FrmPlanning
         Me.XpGradientPanel1.EndColor = System.Drawing.Color.MediumPurple
         Me.XpGradientPanel1.Location = New System.Drawing.Point(0, 0)
         Me.XpGradientPanel1.Name = "XpGradientPanel1"
-        Me.XpGradientPanel1.Size = New System.Drawing.Size(784, 500)
+        Me.XpGradientPanel1.Size = New System.Drawing.Size(784, 470)
         Me.XpGradientPanel1.StartColor = System.Drawing.Color.White
         Me.XpGradientPanel1.TabIndex = 0
         '
@@ -250,7 +250,7 @@ Partial Class FrmPlanning
         Me.TabControl1.Location = New System.Drawing.Point(8, 84)
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.SelectedIndex = 0
-        Me.TabControl1.Size = New System.Drawing.Size(768, 380)
+        Me.TabControl1.Size = New System.Drawing.Size(768, 350)
         Me.TabControl1.TabIndex = 1
         '
         'TabPage1
@@ -265,7 +265,7 @@ Partial Class FrmPlanning
         Me.TabPage1.Controls.Add(Me.Button2)
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.Size = New System.Drawing.Size(760, 354)
+        Me.TabPage1.Size = New System.Drawing.Size(760, 324)
         Me.TabPage1.TabIndex = 0
         Me.TabPage1.Text = "พนักงานตามแผน"
         '
@@ -276,7 +276,7 @@ Partial Class FrmPlanning
         Me.GroupBox2.Controls.Add(Me.GridEX1)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 4)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(344, 308)
+        Me.GroupBox2.Size = New System.Drawing.Size(344, 278)
         Me.GroupBox2.TabIndex = 0
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "พนักงาน"
@@ -307,7 +307,7 @@ Partial Class FrmPlanning
         Me.GridEX1.Location = New System.Drawing.Point(8, 44)
         Me.GridEX1.Name = "GridEX1"
         Me.GridEX1.RecordNavigator = True
-        Me.GridEX1.Size = New System.Drawing.Size(328, 256)
+        Me.GridEX1.Size = New System.Drawing.Size(328, 226)
         Me.GridEX1.TabIndex = 1
         '
         'Button27
@@ -355,7 +355,7 @@ Partial Class FrmPlanning
         Me.GroupBox3.Controls.Add(Me.GridEX2)
         Me.GroupBox3.Location = New System.Drawing.Point(416, 4)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(344, 308)
+        Me.GroupBox3.Size = New System.Drawing.Size(344, 278)
         Me.GroupBox3.TabIndex = 5
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "พนักงานในแผน"
@@ -370,13 +370,13 @@ Partial Class FrmPlanning
         Me.GridEX2.Location = New System.Drawing.Point(8, 20)
         Me.GridEX2.Name = "GridEX2"
         Me.GridEX2.RecordNavigator = True
-        Me.GridEX2.Size = New System.Drawing.Size(328, 280)
+        Me.GridEX2.Size = New System.Drawing.Size(328, 250)
         Me.GridEX2.TabIndex = 0
         '
         'Button2
         '
         Me.Button2.BackColor = System.Drawing.Color.LightBlue
-        Me.Button2.Location = New System.Drawing.Point(656, 320)
+        Me.Button2.Location = New System.Drawing.Point(656, 290)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(104, 24)
         Me.Button2.TabIndex = 6
@@ -389,7 +389,7 @@ Partial Class FrmPlanning
         Me.TabPage2.Controls.Add(Me.GroupBox4)
         Me.TabPage2.Location = New System.Drawing.Point(4, 22)
         Me.TabPage2.Name = "TabPage2"
-        Me.TabPage2.Size = New System.Drawing.Size(760, 354)
+        Me.TabPage2.Size = New System.Drawing.Size(760, 324)
         Me.TabPage2.TabIndex = 1
         Me.TabPage2.Text = "งบประมาณตามแผน"
         '
@@ -531,7 +531,7 @@ Partial Class FrmPlanning
         'Button7
         '
         Me.Button7.BackColor = System.Drawing.Color.LightBlue
-        Me.Button7.Location = New System.Drawing.Point(672, 470)
+        Me.Button7.Location = New System.Drawing.Point(672, 440)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(104, 24)
         Me.Button7.TabIndex = 2
@@ -550,7 +550,7 @@ Partial Class FrmPlanning
         'FrmPlanning
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(784, 500)
+        Me.ClientSize = New System.Drawing.Size(784, 470)
         Me.Controls.Add(Me.XpGradientPanel1)
         Me.Name = "FrmPlanning"
         Me.Text = "จัดทำแผนการฝึกอบรม ประจำปี/เดือน"
