@@ -9,7 +9,7 @@ here="$(cd "$(dirname "$0")" && pwd)"
 need=()
 for p in mono-runtime mono-devel libmono-system-windows-forms4.0-cil \
          libmono-system-data4.0-cil libgdiplus xvfb xauth libxtst6 fonts-noto-ui-core fonts-urw-base35 postgresql; do
-  dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
+  dpkg -s "$p" 2>/dev/null | grep -q "ok installed" || need+=("$p")
 done
 if [ ${#need[@]} -gt 0 ]; then
   apt-get update -qq
