@@ -51,9 +51,11 @@ Public Class BudgetTests
         Next
     End Sub
 
-    ''' <summary>A click on the current row's cell of a grid column (by its layout key), as the DataGridView passes it on.</summary>
+    ''' <summary>A click on the current row's cell of a grid column (by its layout key), as the mouse gives it.</summary>
     Friend Shared Sub ClickCell(ByVal g As Janus.Windows.GridEX.GridEX, ByVal key As String)
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.Columns(key).Index, g.CurrentCellAddress.Y)})
+        Application.DoEvents()
+        Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(g.Columns(key).Index, g.CurrentCellAddress.Y, False)
+        User.Click(g, New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
     End Sub
 End Class
 
