@@ -551,7 +551,7 @@ Partial Class FrmPlanndet
         '
         Me.Label3.Location = New System.Drawing.Point(230, 116)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(88, 16)
+        Me.Label3.Size = New System.Drawing.Size(66, 16)
         Me.Label3.TabIndex = 10
         Me.Label3.Text = "ถึงวันที่"
         Me.Label3.BackColor = System.Drawing.Color.Transparent
@@ -593,7 +593,7 @@ Partial Class FrmPlanndet
         '
         Me.Label6.Location = New System.Drawing.Point(230, 138)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(88, 16)
+        Me.Label6.Size = New System.Drawing.Size(66, 16)
         Me.Label6.TabIndex = 14
         Me.Label6.Text = "ถึงเวลา"
         Me.Label6.BackColor = System.Drawing.Color.Transparent

@@ -492,9 +492,9 @@ Public Class FrmReportNew
             _TorE = "E"
         End If
 
-        _Group(1) = _getGroupFomulareport(CType(mcc_GroupReport.DropDownList, Janus.Windows.GridEX.GridEX).GetValue("Group1"))
-        _Group(2) = _getGroupFomulareport(CType(mcc_GroupReport.DropDownList, Janus.Windows.GridEX.GridEX).GetValue("Group2"))
-        _Group(3) = _getGroupFomulareport(CType(mcc_GroupReport.DropDownList, Janus.Windows.GridEX.GridEX).GetValue("Group3"))
+        _Group(1) = _getGroupFomulareport(CType(mcc_GroupReport.DropDownList, Janus.Windows.GridEX.GridEX).GetValue("Group1") & "")
+        _Group(2) = _getGroupFomulareport(CType(mcc_GroupReport.DropDownList, Janus.Windows.GridEX.GridEX).GetValue("Group2") & "")
+        _Group(3) = _getGroupFomulareport(CType(mcc_GroupReport.DropDownList, Janus.Windows.GridEX.GridEX).GetValue("Group3") & "")
 
 
         If cknewp1.Checked = True Then
@@ -526,8 +526,8 @@ Public Class FrmReportNew
             _SGroup(3) = 1
         End If
 
-        SQLWhere(1) = _getGroupOrderby(CType(mcc_GroupReport.DropDownList, Janus.Windows.GridEX.GridEX).GetValue("Group1"))
-        SQLWhere(2) = _getGroupOrderby(CType(mcc_GroupReport.DropDownList, Janus.Windows.GridEX.GridEX).GetValue("Group2"))
+        SQLWhere(1) = _getGroupOrderby(CType(mcc_GroupReport.DropDownList, Janus.Windows.GridEX.GridEX).GetValue("Group1") & "")
+        SQLWhere(2) = _getGroupOrderby(CType(mcc_GroupReport.DropDownList, Janus.Windows.GridEX.GridEX).GetValue("Group2") & "")
 
         If SQLWhere(2) <> "" Then
             SQLWhere(1) = SQLWhere(1) & "," & SQLWhere(2)

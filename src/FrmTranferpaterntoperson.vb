@@ -118,7 +118,7 @@ Public Class FrmTranferpaterntoperson
         End If
         TextBox3.Text = " " & ds.Tables("per1").Rows(0)("personcode") & "  " & ds.Tables("per1").Rows(0)("fnamet") & "  " & ds.Tables("per1").Rows(0)("lnamet") & "   Autonum = " & ds.Tables("per1").Rows(0)("personid") & "  "
         dperson1 = ds.Tables("per1").Rows(0)("personid")
-        id1 = ds.Tables("per1").Rows(0)("IdentityID")
+        id1 = ds.Tables("per1").Rows(0)("IdentityID") & ""
 
         If ds.Tables("per1").Rows.Count > 0 Then
             GroupBox14.Text = "เลือกพนักงานต้นทาง"
@@ -150,7 +150,7 @@ Public Class FrmTranferpaterntoperson
         End If
         TextBox4.Text = " " & ds.Tables("per2").Rows(0)("personcode") & "  " & ds.Tables("per2").Rows(0)("fnamet") & "  " & ds.Tables("per2").Rows(0)("lnamet") & "   Autonum = " & ds.Tables("per2").Rows(0)("personid") & "  "
         dperson2 = ds.Tables("per2").Rows(0)("personid")
-        id2 = ds.Tables("per2").Rows(0)("IdentityID")
+        id2 = ds.Tables("per2").Rows(0)("IdentityID") & ""
         If ds.Tables("per2").Rows.Count > 0 Then
             GroupBox2.Text = "เลือกพนักงานปลายทาง"
             GroupBox2.Visible = True

@@ -492,7 +492,7 @@ Namespace Janus.Windows.GridEX
         Friend AutoCols As Boolean = True
         Private _dirty As Boolean, _building As Boolean, _quiet As Boolean
         Private _lastSel As Object = New Object, _lastPos As Integer = -2
-        Private _post As Integer, _postItem As Object, _postTo As Object
+        Private _post As Integer, _postItem As Object, _postTo As Object, _downTick As Integer, _paired As Boolean
         Private _bold As Font
         Private ReadOnly _rows As New Dictionary(Of Object, GridEXRow)
         Private _addNew As InheritableBoolean, _delete As InheritableBoolean, _edit As InheritableBoolean
@@ -677,6 +677,8 @@ Namespace Janus.Windows.GridEX
                     MyBase.DataSource = Nothing
                     MyBase.DataSource = _src
                     MyBase.DataMember = _member
+                    ' Mono's view binds to (source, "") on the way and keeps listening to that list: a DataSet gaining a table would clear its rows.
+                    If _member <> "" AndAlso _src IsNot Nothing Then RemoveHandler CType(BindingContext(_src, ""), CurrencyManager).ListChanged, CType([Delegate].CreateDelegate(GetType(ListChangedEventHandler), Me, GetType(DataGridView).GetMethod("OnListChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)), ListChangedEventHandler)
                 Finally
                     _quiet = False
                 End Try
@@ -909,6 +911,7 @@ Namespace Janus.Windows.GridEX
             End If
         End Sub
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            _downTick = Environment.TickCount
             MyBase.OnMouseDown(e)
             If CanAddNew() AndAlso HitTest(e.X, e.Y).Type = DataGridViewHitTestType.None Then MoveToNewRecord()
         End Sub
@@ -1182,6 +1185,26 @@ Namespace Janus.Windows.GridEX
             Next
             Dim rc As Rectangle = GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False)
             menu.Show(Me, New Point(rc.Left, rc.Bottom))
+        End Sub
+
+        ''' <summary>A double-click on a cell being edited, or one whose first click started the editing, is the grid's DoubleClick, as anywhere else on the grid.</summary>
+        Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
+            MyBase.OnEditingControlShowing(e)
+            RemoveHandler e.Control.MouseDown, AddressOf Editor_MouseDown
+            AddHandler e.Control.MouseDown, AddressOf Editor_MouseDown
+        End Sub
+        Private Sub Editor_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+            If e.Button <> MouseButtons.Left Then Return
+            Dim second As Boolean = If(e.Clicks > 1, Not _paired, Environment.TickCount - _downTick <= SystemInformation.DoubleClickTime)
+            _paired = second AndAlso e.Clicks = 1
+            _downTick = Environment.TickCount
+            If second Then OnDoubleClick(EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Mono leaves a cell's editor where it was when the rows scroll, over another row: the edit ends instead.</summary>
+        Protected Overrides Sub OnScroll(ByVal e As ScrollEventArgs)
+            If IsCurrentCellInEditMode Then MyBase.EndEdit()
+            MyBase.OnScroll(e)
         End Sub
 
         Protected Overrides Sub OnCellClick(ByVal e As DataGridViewCellEventArgs)
@@ -1646,7 +1669,8 @@ Namespace Janus.Windows.CalendarCombo
             Set(ByVal v As Boolean)
                 If v = _null Then Return
                 _null = v : ApplyFormat()
-                OnValueChanged(EventArgs.Empty)
+                ' Leaving the blank state, a picker that shows no time gives the date alone (Mono's keeps the clock time it was made at).
+                If Not v AndAlso MyBase.CustomFormat.IndexOfAny("Hhms".ToCharArray()) < 0 AndAlso MyBase.Value <> MyBase.Value.Date Then MyBase.Value = MyBase.Value.Date Else OnValueChanged(EventArgs.Empty)
             End Set
         End Property
 

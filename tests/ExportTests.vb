@@ -74,6 +74,47 @@ Public Class ExportTests
         Assert.Equal("X9160|ส่งออก", back.Tables(0).Rows(0)("รหัสพนักงาน") & "|" & back.Tables(0).Rows(0)("ชื่อ(ไทย)"))
     End Sub
 
+    ''' <summary>Double-clicks the row of a pick list that shows the text, scrolled into view by the scroll bar's arrows; a click on it first, when asked.</summary>
+    Private Shared Sub DoubleClickRow(ByVal g As Janus.Windows.GridEX.GridEX, ByVal column As String, ByVal text As String, Optional ByVal clickFirst As Boolean = False)
+        Dim t As DataTable = CType(g.DataSource, DataSet).Tables(g.DataMember)
+        Dim i As Integer = t.Rows.IndexOf(t.Select(column & " = '" & text & "'")(0))
+        Dim v As DataGridView = g
+        Dim x As Integer = v.GetCellDisplayRectangle(v.Columns(g.RootTable.Columns(column).Key).Index, 0, False).X + 10
+        Dim top As Func(Of Integer) = Function() Enumerable.Range(0, v.ClientSize.Height - 40).FirstOrDefault(Function(y) v.HitTest(x, y).RowIndex = i)
+        Dim bar As VScrollBar = v.Controls.OfType(Of VScrollBar)().First()
+        For k As Integer = 1 To 10
+            If top() > 0 Then Exit For
+            User.Click(bar, New Drawing.Point(8, If(i < v.HitTest(x, v.ColumnHeadersHeight + 2).RowIndex, 8, bar.Height - 8)))
+        Next
+        Dim p As New Drawing.Point(x, top() + 8)
+        If clickFirst Then User.Click(g, p)
+        User.DoubleClick(g, p)
+    End Sub
+
+    ''' <summary>The value list fills without emptying the column list (they share a DataSet); an operator clicked before its double-click, whose cell is then being edited, is still taken.</summary>
+    <Fact>
+    Public Sub Condition_IsBuiltByDoubleClicks_AndListsItsRows()
+        Dim rows As Integer = -1
+        Using f As New frmExcel, d As New Dialogs()
+            d.OnForm(Of frmShowExcelandSave)(Sub(s)
+                                                rows = s.gdxExport.RowCount
+                                                s.Close()
+                                            End Sub)
+            f.Show()
+            Pick(f, "PNT_Person.PersonCode")
+            DoubleClickRow(f.gexCase, "Columns_Excel", "PNT_Person.FnameT")
+            DoubleClickRow(f.GridEX1, "P_Name", "=", True)
+            DoubleClickRow(f.GridEX3, "Data", "ส่งออก")
+            DoubleClickRow(f.GridEX1, "P_Name", "AND")
+            DoubleClickRow(f.gexCase, "Columns_Excel", "PNT_Person.PersonCode")
+            DoubleClickRow(f.GridEX1, "P_Name", "=")
+            Assert.Equal("PNT_Person.FnameT = 'ส่งออก' AND PNT_Person.PersonCode =", String.Join(" ", f.txtCase.Text.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)))
+            f.txtCase.Text &= " 'X9160'"
+            f.Button1.PerformClick()
+        End Using
+        Assert.Equal(1, rows)
+    End Sub
+
     <Fact>
     Public Sub Selection_IsSavedAndOpenedAgain_AndTheChecksShowADoubleEnrolment()
         Dim dir As String = IO.Path.Combine(Application.StartupPath, "TmpSelectReport")

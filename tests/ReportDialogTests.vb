@@ -163,12 +163,14 @@ Public Class ReportDialogTests
         Assert.EndsWith(" Where PNT_Person.CompanyID = 11 and TN_TrainPersonAllow.Course_ID = " & courseId & " and TN_TrainPersonAllow.Year = 2031 and TN_TrainPersonAllow.one12 = 4 and TN_TrainPersonAllow.PersonID not in ( select PersonID from TN_TrainPerson where Patern_ID = " & paternId & " ) ", w.SqlText)
     End Sub
 
-    ''' <summary>frmMainEco TRR1_10: a code range (its operator ignored, as Ckcol does), staff who left included, the date window.</summary>
+    ''' <summary>frmMainEco TRR1_10: a code range (its operator ignored, as Ckcol does), staff who left included, the date window, a report group with no third level.</summary>
     <Fact>
     Public Sub FrmReportNew_HistoryByEmployee()
         rptTR = "รายงานประวัติการฝึกอบรม แยกตามพนักงาน"
+        Exec("insert into TN_GroupReport (ID_Company, Group1, Group2) values (?, '1,4', '6')", Co)
         Using f As New FrmReportNew
             f.Show()
+            f.mcc_GroupReport.SelectedIndex = 0
             ' A click below the rows starts a condition; its lists are picked, its operator typed; then a click on print.
             User.Click(f.gexLoanDetail, New Drawing.Point(20, f.gexLoanDetail.Height - 20))
             f.gexLoanDetail.SetValue("Col", 1)

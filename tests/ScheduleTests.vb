@@ -183,6 +183,7 @@ Public Class ScheduleTests
     <Fact>
     Public Sub Refusals_OfRunsAndParticipants()
         Dim f = Open(2032)
+        Assert.True(f.Label3.Right <= f.CalendarCombo2.Left AndAlso f.Label6.Right <= f.Caltimeend.Left) ' the end date and time show whole
         f.Button1.PerformClick()
         Using d As New Dialogs()
             f.Button2.PerformClick()
@@ -198,7 +199,8 @@ Public Class ScheduleTests
             f.Button2.PerformClick()
             Assert.Equal({"กรุณาเลือก หมวดการอบรม", "กรุณากำหนดวันที่!!!", "บันทึกเรียบร้อย"}, d.Messages)
         End Using
-        Assert.Equal(f.CalendarCombo1.Value.ToString("yyyy-MM-dd"), Scalar("select to_char(Patern_Date, 'YYYY-MM-DD') from TN_Patern__Course where CompanyID = 8808"))
+        ' The date alone; the time picker keeps its time.
+        Assert.Equal(f.CalendarCombo1.Value.ToString("yyyy-MM-dd 00:00|") & f.Caltime.Value.ToString("HH:mm"), Scalar("select to_char(Patern_Date, 'YYYY-MM-DD HH24:MI|') || to_char(Patern_Time, 'HH24:MI') from TN_Patern__Course where CompanyID = 8808"))
         f.Close()
 
         f = Open(2032)

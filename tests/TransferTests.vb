@@ -8,18 +8,20 @@ Public Class TransferTests
         Exec("delete from PNT_Person where PersonID in (9301, 9302, 9303)")
         Exec("insert into PNT_Person (PersonID, PersonCode, IdentityID, FnameT, LnameT, CompanyID) values (9301, 'T9301', '3100000000001', 'สมชาย', 'ใจดี', 1)")
         Exec("insert into PNT_Person (PersonID, PersonCode, IdentityID, FnameT, LnameT, CompanyID) values (9302, 'T9301', '3100000000001', 'สมชาย', 'ใจดี', 2)")
-        Exec("insert into PNT_Person (PersonID, PersonCode, IdentityID, FnameT, LnameT, CompanyID) values (9303, 'T9303', '3999999999999', 'สมหญิง', 'ใจดี', 2)")
+        Exec("insert into PNT_Person (PersonID, PersonCode, IdentityID, FnameT, LnameT, CompanyID) values (9303, 'T9303', NULL, 'สมหญิง', 'ใจดี', 2)")
         Exec("insert into TN_TrainPerson (PersonID, Patern_ID) values (9301, 1)")
         Exec("insert into TN_TrainPerson (PersonID, Patern_ID) values (9301, 2)")
     End Sub
 
-    ''' <summary>One code with a record in each of two companies: each side's record is double-clicked in its picker.</summary>
+    ''' <summary>One code with a record in each of two companies: each side's record is double-clicked in its picker. A target with no ID card, typed after one with the same card, is refused.</summary>
     <Fact>
-    Public Sub Records_MoveToTheRecordPickedWithTheSameIdCard_AndAnotherCardIsRefused()
+    Public Sub Records_MoveToTheRecordPickedWithTheSameIdCard_AndABlankCardIsRefused()
         Using f As New FrmTranferpaterntoperson, d As New Dialogs()
             f.Show()
             f.TextBox1.Text = "T9301"
             Pick(f.GridEX9, 9301)
+            f.TextBox2.Text = "T9301"
+            Pick(f.GridEX1, 9302)
             f.TextBox2.Text = "T9303"
             f.Button1.PerformClick()
             Assert.False(f.Button2.Enabled)

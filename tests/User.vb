@@ -17,6 +17,19 @@ Public Module User
         Send(c, &H202, 0, (p.Y << 16) Or p.X)
     End Sub
 
+    ''' <summary>A double-click at a point of the control; each click goes to the window that lies there then (a cell's editor, once a click has opened it).</summary>
+    Public Sub DoubleClick(ByVal c As Control, ByVal p As Point)
+        For Each down As Integer In {&H201, &H203}
+            Dim at As Control = c, q As Point = p
+            Do While at.GetChildAtPoint(q, GetChildAtPointSkip.Invisible) IsNot Nothing
+                at = at.GetChildAtPoint(q, GetChildAtPointSkip.Invisible)
+                q.Offset(-at.Left, -at.Top)
+            Loop
+            Send(at, down, 1, (q.Y << 16) Or q.X)
+            Send(at, &H202, 0, (q.Y << 16) Or q.X)
+        Next
+    End Sub
+
     ''' <summary>A click on a cell of the grid's current row, F2, and the text typed into the cell.</summary>
     Public Sub TypeIn(ByVal g As Janus.Windows.GridEX.GridEX, ByVal column As String, ByVal text As String)
         Dim r As Rectangle = g.GetCellDisplayRectangle(CType(g, DataGridView).Columns(g.RootTable.Columns(column).Key).Index, g.CurrentCellAddress.Y, False)
