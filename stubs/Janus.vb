@@ -492,7 +492,7 @@ Namespace Janus.Windows.GridEX
         Friend AutoCols As Boolean = True
         Private _dirty As Boolean, _building As Boolean, _quiet As Boolean
         Private _lastSel As Object = New Object, _lastPos As Integer = -2
-        Private _post As Integer, _postItem As Object, _postTo As Object, _downTick As Integer, _paired As Boolean
+        Private _post As Integer, _postItem As Object, _postTo As Object, _downTick As Integer, _paired As Boolean, _postTick As Integer = -1
         Private _bold As Font
         Private ReadOnly _rows As New Dictionary(Of Object, GridEXRow)
         Private _addNew As InheritableBoolean, _delete As InheritableBoolean, _edit As InheritableBoolean
@@ -1152,8 +1152,12 @@ Namespace Janus.Windows.GridEX
             If c IsNot Nothing AndAlso item IsNot Nothing AndAlso _rows.TryGetValue(RowKey(item), r) AndAlso r.CellMap.TryGetValue(c, cell) AndAlso cell.ToolTipText <> "" Then e.ToolTipText = cell.ToolTipText
         End Sub
 
-        ''' <summary>A check box click reaches the record (and CellValueChanged) at once.</summary>
+        ''' <summary>A check box click reaches the record (and CellValueChanged) at once; one in a row the grid is still moving to (the row left is committed first) is made once it is there.</summary>
         Protected Overrides Sub OnCellContentClick(ByVal e As DataGridViewCellEventArgs)
+            If e.RowIndex >= 0 AndAlso e.RowIndex <> CurrentCellAddress.Y AndAlso TypeOf MyBase.Rows(e.RowIndex).Cells(e.ColumnIndex) Is DataGridViewCheckBoxCell Then
+                If _post <> 0 Then _postTick = e.ColumnIndex
+                Return
+            End If
             MyBase.OnCellContentClick(e)
             If TypeOf CurrentCell Is DataGridViewCheckBoxCell AndAlso IsCurrentCellInEditMode Then MyBase.EndEdit()
         End Sub
@@ -1260,8 +1264,14 @@ Namespace Janus.Windows.GridEX
             Else
                 RaiseEvent RecordUpdated(Me, EventArgs.Empty)
             End If
+            Dim tick As Integer = _postTick
+            _postTick = -1
             For i As Integer = 0 To RowCount - 1
-                If RowKey(ItemAt(i)) Is target Then MoveTo(i) : Exit For
+                If RowKey(ItemAt(i)) Is target Then
+                    MoveTo(i)
+                    If tick >= 0 AndAlso CurrentCellAddress.Y = i Then MyBase.CurrentCell = MyBase.Rows(i).Cells(tick) : OnCellContentClick(New DataGridViewCellEventArgs(tick, i))
+                    Exit For
+                End If
             Next
         End Sub
 

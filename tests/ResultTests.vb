@@ -116,6 +116,31 @@ Public Class TrainingPassTests
         End Using
         Assert.Equal("40|A|ดีมาก", Scalar("select cast(pretest_point as integer) || '|' || PersonTrain_Grade || '|' || Reason from TN_TrainPerson where PersonID = 911501"))
     End Sub
+
+    ''' <summary>A remark typed in one row, then at once a click on another row's "attended" box: both are saved.</summary>
+    <Fact>
+    Public Sub RemarkBeingTyped_ThenAnotherRowsBoxClicked_BothAreSaved()
+        Dim co As Integer = NewCompany(9126)
+        AddPerson(912601, co, "H26A")
+        AddPerson(912602, co, "H26B")
+        Dim run As Integer = AddRun(co, "H26 หลักสูตร", New Date(2031, 4, 5))
+        Enrol(912601, run)
+        Enrol(912602, run)
+        Using mdi As New Form With {.IsMdiContainer = True}, d As New Dialogs()
+            mdi.Show()
+            Dim f As New FrmTrainingPass With {.MdiParent = mdi}
+            f.Show()
+            f.MultiColumnCombo1.Value = run
+            f.GridEX1.Row = 0
+            User.TypeIn(f.GridEX1, "Reason", "Z")
+            Dim r As Drawing.Rectangle = f.GridEX1.GetCellDisplayRectangle(CType(f.GridEX1, DataGridView).Columns(f.GridEX1.RootTable.Columns("Tmp_status").Key).Index, 1, False)
+            User.Click(f.GridEX1, New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2), True)
+            f.Button1.PerformClick()
+            f.Close()
+        End Using
+        Assert.Equal("Z|false", Scalar("select Reason || '|' || coalesce(Tmp_status, false) from TN_TrainPerson where PersonID = 912601"))
+        Assert.Equal("true", Scalar("select Tmp_status::text from TN_TrainPerson where PersonID = 912602"))
+    End Sub
 End Class
 
 ''' <summary>J19: attendance by fingerprint (frmTimeURU) through the reader stand-in's capture event.</summary>

@@ -11,9 +11,9 @@ Public Module User
         Send(c, &H101, CInt(key), 0)
     End Sub
 
-    ''' <summary>A left click at a point of the control.</summary>
-    Public Sub Click(ByVal c As Control, ByVal p As Point)
-        Send(c, &H201, 1, (p.Y << 16) Or p.X)
+    ''' <summary>A left click at a point of the control; a fast one lets go before the program has handled what the press set going.</summary>
+    Public Sub Click(ByVal c As Control, ByVal p As Point, Optional ByVal fast As Boolean = False)
+        Send(c, &H201, 1, (p.Y << 16) Or p.X, Not fast)
         Send(c, &H202, 0, (p.Y << 16) Or p.X)
     End Sub
 
@@ -38,9 +38,9 @@ Public Module User
         g.EditingControl.Text = text
     End Sub
 
-    Private Sub Send(ByVal c As Control, ByVal msg As Integer, ByVal w As Integer, ByVal l As Integer)
+    Private Sub Send(ByVal c As Control, ByVal msg As Integer, ByVal w As Integer, ByVal l As Integer, Optional ByVal pump As Boolean = True)
         Dim m As Message = Message.Create(c.Handle, msg, New IntPtr(w), New IntPtr(l))
         If msg > &H101 OrElse Not c.PreProcessMessage(m) Then c.WindowTarget.OnMessage(m)
-        Application.DoEvents()
+        If pump Then Application.DoEvents()
     End Sub
 End Module
