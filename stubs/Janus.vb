@@ -232,7 +232,8 @@ Namespace Janus.Windows.GridEX
                 Return _visible
             End Get
             Set(ByVal v As Boolean)
-                _visible = v : Changed(False)
+                Dim was As Boolean = _visible
+                _visible = v : Changed(was <> v)
             End Set
         End Property
         Public Property FormatString As String
@@ -492,7 +493,7 @@ Namespace Janus.Windows.GridEX
         Friend AutoCols As Boolean = True
         Private _dirty As Boolean, _building As Boolean, _quiet As Boolean
         Private _lastSel As Object = New Object, _lastPos As Integer = -2
-        Private _post As Integer, _postItem As Object, _postTo As Object, _downTick As Integer, _paired As Boolean, _postTick As Integer = -1
+        Private _post As Integer, _postItem As Object, _postTo As Object, _downTick As Integer, _paired As Boolean, _postTick As Integer = -1, _postCol As Integer
         Private _bold As Font
         Private ReadOnly _rows As New Dictionary(Of Object, GridEXRow)
         Private _addNew As InheritableBoolean, _delete As InheritableBoolean, _edit As InheritableBoolean
@@ -765,13 +766,16 @@ Namespace Janus.Windows.GridEX
             Return ItemProps().Find(c.DataMember, True)
         End Function
 
-        ''' <summary>Makes the DataGridView's columns from RootTable.Columns, in layout Position order (the view only; values live in the bound list).</summary>
+        ''' <summary>Makes the DataGridView's columns from RootTable.Columns, in layout Position order, hidden ones last (the view only; values live in the bound list).</summary>
         Private Sub BuildGridColumns()
             If IsDropDown Then Return
             MyBase.Columns.Clear()
             Dim ordered As New List(Of GridEXColumn)(RootTable.Columns)
             ordered.Sort(Function(a, b) If(a.Position < 0 OrElse b.Position < 0, a.Index.CompareTo(b.Index), a.Position.CompareTo(b.Position)))
-            For Each c As GridEXColumn In ordered
+            ' Hidden columns go last: Mono's horizontal scrolling counts them where they stand and then cannot reach the last columns.
+            Dim shown As List(Of GridEXColumn) = ordered.FindAll(Function(c) c.Visible)
+            shown.AddRange(ordered.FindAll(Function(c) Not c.Visible))
+            For Each c As GridEXColumn In shown
                 Dim pd As PropertyDescriptor = PropOf(c)
                 Dim isCheck As Boolean = c.IsCheck OrElse (pd IsNot Nothing AndAlso pd.PropertyType Is GetType(Boolean))
                 Dim dc As DataGridViewColumn = If(isCheck, CType(New DataGridViewCheckBoxColumn, DataGridViewColumn), New DataGridViewTextBoxColumn)
@@ -1235,7 +1239,7 @@ Namespace Janus.Windows.GridEX
                         If isNew Then RaiseEvent AddingRecord(Me, ce) Else RaiseEvent UpdatingRecord(Me, ce)
                         If ce.Cancel Then Return False
                         _dirty = False
-                        _post = If(isNew, 1, 2) : _postItem = item : _postTo = RowKey(ItemAt(rowIndex))
+                        _post = If(isNew, 1, 2) : _postItem = item : _postTo = RowKey(ItemAt(rowIndex)) : _postCol = columnIndex
                         If IsHandleCreated Then BeginInvoke(New Action(AddressOf RaisePost)) Else RaisePost()
                         Return False
                     ElseIf IsNewItem(item) Then
@@ -1268,6 +1272,8 @@ Namespace Janus.Windows.GridEX
             _postTick = -1
             For i As Integer = 0 To RowCount - 1
                 If RowKey(ItemAt(i)) Is target Then
+                    ' The grid keeps its column when the record moves: it is put on the pressed one first, so that nothing scrolls before the release.
+                    If CurrentCellAddress.Y >= 0 AndAlso _postCol >= 0 AndAlso _postCol < MyBase.ColumnCount AndAlso MyBase.Columns(_postCol).Visible Then MyBase.CurrentCell = MyBase.Rows(CurrentCellAddress.Y).Cells(_postCol)
                     MoveTo(i)
                     If tick >= 0 AndAlso CurrentCellAddress.Y = i Then MyBase.CurrentCell = MyBase.Rows(i).Cells(tick) : OnCellContentClick(New DataGridViewCellEventArgs(tick, i))
                     Exit For
@@ -1679,8 +1685,11 @@ Namespace Janus.Windows.CalendarCombo
             Set(ByVal v As Boolean)
                 If v = _null Then Return
                 _null = v : ApplyFormat()
-                ' Leaving the blank state, a picker that shows no time gives the date alone (Mono's keeps the clock time it was made at).
-                If Not v AndAlso MyBase.CustomFormat.IndexOfAny("Hhms".ToCharArray()) < 0 AndAlso MyBase.Value <> MyBase.Value.Date Then MyBase.Value = MyBase.Value.Date Else OnValueChanged(EventArgs.Empty)
+                ' Leaving the blank state, a picker gives no finer time than its format shows (Mono's keeps the clock time it was made at):
+                ' the date alone when it shows no time, whole minutes when it shows no seconds.
+                Dim f As String = MyBase.CustomFormat, t As Date = MyBase.Value
+                t = If(f.IndexOfAny("Hhms".ToCharArray()) < 0, t.Date, If(f.Contains("s"), t, t.Date.AddMinutes(Math.Floor(t.TimeOfDay.TotalMinutes))))
+                If Not v AndAlso MyBase.Value <> t Then MyBase.Value = t Else OnValueChanged(EventArgs.Empty)
             End Set
         End Property
 

@@ -1,3 +1,4 @@
+Imports System.Linq
 Imports System.Reflection
 Imports AxZKFPEngXControl
 Imports WindowsApplication1
@@ -117,29 +118,68 @@ Public Class TrainingPassTests
         Assert.Equal("40|A|ดีมาก", Scalar("select cast(pretest_point as integer) || '|' || PersonTrain_Grade || '|' || Reason from TN_TrainPerson where PersonID = 911501"))
     End Sub
 
-    ''' <summary>A remark typed in one row, then at once a click on another row's "attended" box: both are saved.</summary>
+    ''' <summary>Edition 1's main window as it starts, the MDI parent the form is shown in.</summary>
+    Private Shared ReadOnly MainSize As New Drawing.Size(792, 566)
+
+    ''' <summary>A remark typed in one row, then at once a click on another row's "attended" box, a score typed in a third row, and the first row's box clicked with a release that comes before the move: all are saved.</summary>
     <Fact>
     Public Sub RemarkBeingTyped_ThenAnotherRowsBoxClicked_BothAreSaved()
         Dim co As Integer = NewCompany(9126)
         AddPerson(912601, co, "H26A")
         AddPerson(912602, co, "H26B")
+        AddPerson(912603, co, "H26C")
         Dim run As Integer = AddRun(co, "H26 หลักสูตร", New Date(2031, 4, 5))
         Enrol(912601, run)
         Enrol(912602, run)
-        Using mdi As New Form With {.IsMdiContainer = True}, d As New Dialogs()
+        Enrol(912603, run)
+        Using mdi As New Form With {.IsMdiContainer = True, .Size = MainSize}, d As New Dialogs()
             mdi.Show()
             Dim f As New FrmTrainingPass With {.MdiParent = mdi}
             f.Show()
+            f.Dock = DockStyle.Fill
             f.MultiColumnCombo1.Value = run
             f.GridEX1.Row = 0
             User.TypeIn(f.GridEX1, "Reason", "Z")
-            Dim r As Drawing.Rectangle = f.GridEX1.GetCellDisplayRectangle(CType(f.GridEX1, DataGridView).Columns(f.GridEX1.RootTable.Columns("Tmp_status").Key).Index, 1, False)
+            Dim r As Drawing.Rectangle = f.GridEX1.GetCellDisplayRectangle(CType(f.GridEX1, DataGridView).Columns("Tmp_status").Index, 1, False)
+            User.Click(f.GridEX1, New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+            r = f.GridEX1.GetCellDisplayRectangle(CType(f.GridEX1, DataGridView).Columns("pretest_point").Index, 2, False)
+            User.Click(f.GridEX1, New Drawing.Point(r.X + 3, r.Y + 3))
+            User.TypeIn(f.GridEX1, "pretest_point", "60")
+            r = f.GridEX1.GetCellDisplayRectangle(CType(f.GridEX1, DataGridView).Columns("Tmp_status").Index, 0, False)
             User.Click(f.GridEX1, New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2), True)
             f.Button1.PerformClick()
             f.Close()
         End Using
-        Assert.Equal("Z|false", Scalar("select Reason || '|' || coalesce(Tmp_status, false) from TN_TrainPerson where PersonID = 912601"))
+        Assert.Equal("Z|true", Scalar("select Reason || '|' || Tmp_status::text from TN_TrainPerson where PersonID = 912601"))
         Assert.Equal("true", Scalar("select Tmp_status::text from TN_TrainPerson where PersonID = 912602"))
+        Assert.Equal(60.0, CDbl(Scalar("select pretest_point from TN_TrainPerson where PersonID = 912603")))
+    End Sub
+
+    ''' <summary>At the main window's size the last column, the remark, is brought into view with the scroll bar's arrow, then typed in and saved.</summary>
+    <Fact>
+    Public Sub RemarkColumn_IsReachedWithTheScrollBar()
+        Dim co As Integer = NewCompany(9129)
+        AddPerson(912901, co, "H29A")
+        Dim run As Integer = AddRun(co, "H29 หลักสูตร", New Date(2031, 4, 6))
+        Enrol(912901, run)
+        Using mdi As New Form With {.IsMdiContainer = True, .Size = MainSize}, d As New Dialogs()
+            mdi.Show()
+            Dim f As New FrmTrainingPass With {.MdiParent = mdi}
+            f.Show()
+            f.Dock = DockStyle.Fill
+            f.MultiColumnCombo1.Value = run
+            Dim g As DataGridView = f.GridEX1
+            Dim bar As HScrollBar = g.Controls.OfType(Of HScrollBar)().First()
+            For i As Integer = 1 To 15
+                User.Click(bar, New Drawing.Point(bar.Width - 5, bar.Height \ 2))
+            Next
+            Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(g.Columns("Reason").Index, 0, False)
+            Assert.InRange(r.Right, 1, bar.Right)
+            User.TypeIn(f.GridEX1, "Reason", "R29")
+            f.Button1.PerformClick()
+            f.Close()
+        End Using
+        Assert.Equal("R29", Scalar("select Reason from TN_TrainPerson where PersonID = 912901"))
     End Sub
 End Class
 

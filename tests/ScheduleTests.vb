@@ -199,8 +199,8 @@ Public Class ScheduleTests
             f.Button2.PerformClick()
             Assert.Equal({"กรุณาเลือก หมวดการอบรม", "กรุณากำหนดวันที่!!!", "บันทึกเรียบร้อย"}, d.Messages)
         End Using
-        ' The date alone; the time picker keeps its time.
-        Assert.Equal(f.CalendarCombo1.Value.ToString("yyyy-MM-dd 00:00|") & f.Caltime.Value.ToString("HH:mm"), Scalar("select to_char(Patern_Date, 'YYYY-MM-DD HH24:MI|') || to_char(Patern_Time, 'HH24:MI') from TN_Patern__Course where CompanyID = 8808"))
+        ' The date alone; the time picker keeps its time, in whole minutes as its format shows.
+        Assert.Equal(f.CalendarCombo1.Value.ToString("yyyy-MM-dd 00:00|") & f.Caltime.Value.ToString("HH:mm:00"), Scalar("select to_char(Patern_Date, 'YYYY-MM-DD HH24:MI|') || to_char(Patern_Time, 'HH24:MI:SS') from TN_Patern__Course where CompanyID = 8808"))
         f.Close()
 
         f = Open(2032)
