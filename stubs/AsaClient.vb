@@ -1,6 +1,6 @@
 ' Stand-in for iAnywhere.Data.AsaClient (the SQL Anywhere .NET provider, not available here): the classes Mydata and
 ' connExecute use, handing on to Npgsql and a local PostgreSQL. prelude.sql teaches PostgreSQL what it can be taught;
-' Rewrite changes only what it can't: ? parameters, TOP n, autoincrement/identity columns, bit as boolean, ALTER ... MODIFY, PRIMARY KEY CLUSTERED, {oj}/{fn} escapes, DATEPART(part, x), CONVERT(datetime, 'literal'), the T-SQL '> =' / '< ='.
+' Rewrite changes only what it can't: ? parameters, TOP n, autoincrement/identity columns, bit as boolean, ALTER ... MODIFY, PRIMARY KEY CLUSTERED, {oj}/{fn} escapes, DATEPART(part, x), CONVERT(datetime, 'literal'), CONVERT(varchar(8), x, 108) (hh:mm:ss), the T-SQL '> =' / '< ='.
 Imports System.Text.RegularExpressions
 Imports Npgsql
 Imports NpgsqlTypes
@@ -240,6 +240,7 @@ Namespace iAnywhere.Data.AsaClient
             sql = Regex.Replace(sql, "\{\s*(?:oj|fn)\s+((?:[^{}']|'(?:[^']|'')*')*)\}", "$1", RegexOptions.IgnoreCase)
             sql = Regex.Replace(sql, "\bdatepart\s*\(\s*(\w+)\s*,", "date_part('$1',", RegexOptions.IgnoreCase)
             sql = Regex.Replace(sql, "\bconvert\s*\(\s*(datetime|date)\s*,\s*('(?:[^']|'')*')\s*\)", "cast($2 as $1)", RegexOptions.IgnoreCase)
+            sql = Regex.Replace(sql, "\bconvert\s*\(\s*varchar\s*\(\s*8\s*\)\s*,\s*([\w.]+)\s*,\s*108\s*\)", "to_char($1, 'HH24:MI:SS')", RegexOptions.IgnoreCase)
             sql = Regex.Replace(sql, "([<>])\s+=", "$1=")
             sql = Regex.Replace(sql, "\bAS\s+\[([^\[\]']*)\]", "AS ""$1""", RegexOptions.IgnoreCase)
             If Regex.IsMatch(sql, "^\s*(create|alter)\s+table\b", RegexOptions.IgnoreCase) Then

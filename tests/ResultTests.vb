@@ -181,6 +181,35 @@ Public Class TrainingPassTests
         End Using
         Assert.Equal("R29", Scalar("select Reason from TN_TrainPerson where PersonID = 912901"))
     End Sub
+
+    ''' <summary>A run is found by its start time through the form's search (Frmfind, by time) and picked with a double-click.</summary>
+    <Fact>
+    Public Sub RunFoundByStartTime_IsPicked()
+        Dim co As Integer = NewCompany(9130)
+        Dim run As Integer = AddRun(co, "H30 หลักสูตร", New Date(2031, 4, 7))
+        Dim ids As New List(Of Object)
+        For Each t As String In {"TN_InstitueTrain (InstitueTrainNameT) values ('h30') returning InstitueTrainID", "TN_Organize (Organize_NameT) values ('h30') returning Organize_ID",
+                                 "TN_Type_Patern (TN_Type_PaternName) values ('h30') returning TN_Type_PaternID", "TN_Type_Course (Type_CourseNameT) values ('h30') returning Type_CourseID"}
+            ids.Add(Scalar("insert into " & t))
+        Next
+        Exec("update TN_Patern__Course set Patern_Time = '2031-04-07 09:00:00', InstitueTrainID = ?, Organize_ID = ?, TN_Type_PaternID = ?, Type_CourseID = ? where Patern_ID = ?", ids(0), ids(1), ids(2), ids(3), run)
+        Chkpaty1 = "2031"
+        Using mdi As New Form With {.IsMdiContainer = True}, d As New Dialogs()
+            mdi.Show()
+            Dim f As New FrmTrainingPass With {.MdiParent = mdi}
+            f.Show()
+            d.OnForm(Of Frmfind)(Sub(x)
+                                     x.mccSelect.Value = 13
+                                     x.Caltime.Value = New Date(2031, 1, 1, 9, 0, 0)
+                                     x.bttFind.PerformClick()
+                                     Assert.Equal(1, x.gexfind.RecordCount)
+                                     User.DoubleClick(x.gexfind, New Drawing.Point(10, x.gexfind.ColumnHeadersHeight + 5))
+                                 End Sub)
+            f.Button4.PerformClick()
+            Assert.Equal(run, CInt(f.MultiColumnCombo1.Value))
+            f.Close()
+        End Using
+    End Sub
 End Class
 
 ''' <summary>J19: attendance by fingerprint (frmTimeURU) through the reader stand-in's capture event.</summary>
