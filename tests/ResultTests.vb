@@ -121,6 +121,16 @@ Public Class TrainingPassTests
     ''' <summary>Edition 1's main window as it starts, the MDI parent the form is shown in.</summary>
     Private Shared ReadOnly MainSize As New Drawing.Size(792, 566)
 
+    ''' <summary>FrmTrainingPass docked in the main window, as the menus open it, on a run.</summary>
+    Private Shared Function ShowRun(ByVal mdi As Form, ByVal run As Integer) As FrmTrainingPass
+        mdi.Show()
+        Dim f As New FrmTrainingPass With {.MdiParent = mdi}
+        f.Show()
+        f.Dock = DockStyle.Fill
+        f.MultiColumnCombo1.Value = run
+        Return f
+    End Function
+
     ''' <summary>A remark typed in one row, then at once a click on another row's "attended" box, a score typed in a third row, and the first row's box clicked with a release that comes before the move: all are saved.</summary>
     <Fact>
     Public Sub RemarkBeingTyped_ThenAnotherRowsBoxClicked_BothAreSaved()
@@ -133,11 +143,7 @@ Public Class TrainingPassTests
         Enrol(912602, run)
         Enrol(912603, run)
         Using mdi As New Form With {.IsMdiContainer = True, .Size = MainSize}, d As New Dialogs()
-            mdi.Show()
-            Dim f As New FrmTrainingPass With {.MdiParent = mdi}
-            f.Show()
-            f.Dock = DockStyle.Fill
-            f.MultiColumnCombo1.Value = run
+            Dim f As FrmTrainingPass = ShowRun(mdi, run)
             f.GridEX1.Row = 0
             User.TypeIn(f.GridEX1, "Reason", "Z")
             Dim r As Drawing.Rectangle = f.GridEX1.GetCellDisplayRectangle(CType(f.GridEX1, DataGridView).Columns("Tmp_status").Index, 1, False)
@@ -163,11 +169,7 @@ Public Class TrainingPassTests
         Dim run As Integer = AddRun(co, "H29 หลักสูตร", New Date(2031, 4, 6))
         Enrol(912901, run)
         Using mdi As New Form With {.IsMdiContainer = True, .Size = MainSize}, d As New Dialogs()
-            mdi.Show()
-            Dim f As New FrmTrainingPass With {.MdiParent = mdi}
-            f.Show()
-            f.Dock = DockStyle.Fill
-            f.MultiColumnCombo1.Value = run
+            Dim f As FrmTrainingPass = ShowRun(mdi, run)
             Dim g As DataGridView = f.GridEX1
             Dim bar As HScrollBar = g.Controls.OfType(Of HScrollBar)().First()
             For i As Integer = 1 To 15
