@@ -349,7 +349,7 @@ Partial Public Class FrmReport
                 ' deleted. The row then starts the expression.
                 If Str = "" Then
                     Str = S_W(dr("Col"), 4) & Ckcol(dr)
-                    s = dr("Select1")
+                    s = dr("Select1") & ""
                 Else
                     ' An empty Select1 keeps the previous connector for the following row.
                     If dr("Select1") & "" = "" Then

@@ -127,7 +127,7 @@ Public Class Frmfind
                     sflid = sflid + " =  '" + CalendarCombo1.Value.Date.ToString("s") + "'"
                 End If
                 tCOndit1 = "  FROM  TN_Patern__Course,TN_InstitueTrain,TN_Organize,TN_Type_Patern,TN_Type_Course"
-                sqlStr = "SELECT distinct TN_Patern__Course.patern_id,TN_Patern__Course.Patern_Name,TN_Patern__Course.Patern_N,TN_Patern__Course.Patern_Code," & tCOndit & tCOndit1 & "  Where DATEPART ( year  , TN_Patern__Course.Patern_Date  ) = '" + Chkpaty1 + "'  and  TN_Patern__Course.CompanyID = " & CompanyID & "  and TN_Patern__Course.InstitueTrainID =  TN_InstitueTrain.InstitueTrainID and TN_Organize.Organize_ID = TN_Patern__Course.Organize_ID And TN_Type_Patern.TN_Type_PaternID = TN_Patern__Course.TN_Type_PaternID and TN_Patern__Course.Type_CourseID = TN_Type_Course.Type_CourseID and " & sflid
+                sqlStr = "SELECT distinct TN_Patern__Course.patern_id,TN_Patern__Course.Patern_Name,TN_Patern__Course.Patern_N,TN_Patern__Course.Patern_Code," & tCOndit & tCOndit1 & "  Where " & If(Chkpaty1 = "", "TN_Patern__Course.trainstatus = 0", "DATEPART ( year  , TN_Patern__Course.Patern_Date  ) = '" + Chkpaty1 + "'") & "  and  TN_Patern__Course.CompanyID = " & CompanyID & "  and TN_Patern__Course.InstitueTrainID =  TN_InstitueTrain.InstitueTrainID and TN_Organize.Organize_ID = TN_Patern__Course.Organize_ID And TN_Type_Patern.TN_Type_PaternID = TN_Patern__Course.TN_Type_PaternID and TN_Patern__Course.Type_CourseID = TN_Type_Course.Type_CourseID and " & sflid
                 da_Find.GetDataset(ds_Find, sqlStr, "FindPerson")
                 gexfind.SetDataBinding(ds_Find, "FindPerson")
                 If ds_Find.Tables("FindPerson").Rows.Count > 0 Then
@@ -149,7 +149,7 @@ Public Class Frmfind
                     sflid = sflid + " convert(varchar(8),Patern_Time,108) =  '" + Caltime.Value.TimeOfDay.ToString + "'"
                 End If
                 tCOndit1 = "  FROM  TN_Patern__Course,TN_InstitueTrain,TN_Organize,TN_Type_Patern,TN_Type_Course"
-                sqlStr = "SELECT distinct TN_Patern__Course.patern_id,TN_Patern__Course.Patern_Name,TN_Patern__Course.Patern_N,TN_Patern__Course.Patern_Code" & tCOndit & tCOndit1 & "  Where DATEPART ( year  , TN_Patern__Course.Patern_Date  ) = '" + Chkpaty1 + "'  and  TN_Patern__Course.CompanyID = " & CompanyID & "  and TN_Patern__Course.InstitueTrainID =  TN_InstitueTrain.InstitueTrainID and TN_Organize.Organize_ID = TN_Patern__Course.Organize_ID And TN_Type_Patern.TN_Type_PaternID = TN_Patern__Course.TN_Type_PaternID and TN_Patern__Course.Type_CourseID = TN_Type_Course.Type_CourseID and " & sflid
+                sqlStr = "SELECT distinct TN_Patern__Course.patern_id,TN_Patern__Course.Patern_Name,TN_Patern__Course.Patern_N,TN_Patern__Course.Patern_Code" & tCOndit & tCOndit1 & "  Where " & If(Chkpaty1 = "", "TN_Patern__Course.trainstatus = 0", "DATEPART ( year  , TN_Patern__Course.Patern_Date  ) = '" + Chkpaty1 + "'") & "  and  TN_Patern__Course.CompanyID = " & CompanyID & "  and TN_Patern__Course.InstitueTrainID =  TN_InstitueTrain.InstitueTrainID and TN_Organize.Organize_ID = TN_Patern__Course.Organize_ID And TN_Type_Patern.TN_Type_PaternID = TN_Patern__Course.TN_Type_PaternID and TN_Patern__Course.Type_CourseID = TN_Type_Course.Type_CourseID and " & sflid
                 da_Find.GetDataset(ds_Find, sqlStr, "FindPerson")
                 gexfind.SetDataBinding(ds_Find, "FindPerson")
                 If ds_Find.Tables("FindPerson").Rows.Count > 0 Then

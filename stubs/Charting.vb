@@ -67,16 +67,19 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             MyBase.OnPaint(e)
             Dim g As Graphics = e.Graphics
             Dim n As Integer = 0
-            Dim max As Double = 0
+            Dim max As Double = 0, min As Double = 0
             For Each s As Series In Series
                 n = Math.Max(n, s.Points.Count)
                 For Each p As DataPoint In s.Points
                     max = Math.Max(max, p.YValues(0))
+                    min = Math.Min(min, p.YValues(0))
                 Next
             Next
-            If n = 0 OrElse max <= 0 Then Return
+            If n = 0 OrElse max = min Then Return
             Dim plot As New Rectangle(50, 30, Width - 70, Height - 80)
-            g.DrawLine(Pens.Black, plot.Left, plot.Bottom, plot.Right, plot.Bottom)
+            ' Bars stand on the zero line: above it for positive values, below it for negative ones; labels sit above the line.
+            Dim zero As Single = CSng(plot.Bottom + plot.Height * min / (max - min))
+            g.DrawLine(Pens.Black, plot.Left, zero, plot.Right, zero)
             g.DrawLine(Pens.Black, plot.Left, plot.Top, plot.Left, plot.Bottom)
             Dim slot As Single = CSng(plot.Width / n)
             Dim bar As Single = slot * 0.8F / Series.Count
@@ -85,8 +88,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 Dim s As Series = Series(si)
                 Using b As New SolidBrush(Colors(si Mod Colors.Length)), shade As New SolidBrush(ControlPaint.Dark(Colors(si Mod Colors.Length)))
                     For i As Integer = 0 To s.Points.Count - 1
-                        Dim h As Single = CSng(plot.Height * s.Points(i).YValues(0) / max)
-                        Dim r As New RectangleF(plot.Left + i * slot + slot * 0.1F + si * bar, plot.Bottom - h, bar, h)
+                        Dim h As Single = CSng(plot.Height * s.Points(i).YValues(0) / (max - min))
+                        Dim r As New RectangleF(plot.Left + i * slot + slot * 0.1F + si * bar, zero - Math.Max(h, 0), bar, Math.Abs(h))
                         If depth > 0 Then g.FillRectangle(shade, r.X + depth, r.Y - depth, r.Width, r.Height)
                         g.FillRectangle(b, r)
                         If s.IsValueShownAsLabel Then g.DrawString(s.Points(i).YValues(0).ToString(), Font, Brushes.Black, r.X, r.Y - 14 - depth)

@@ -916,8 +916,10 @@ Namespace Janus.Windows.GridEX
         End Sub
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
             _downTick = Environment.TickCount
+            ' Hit-tested before Mono scrolls a cut-off cell into view, which moves the point past the columns.
+            Dim below As Boolean = CanAddNew() AndAlso HitTest(e.X, e.Y).Type = DataGridViewHitTestType.None
             MyBase.OnMouseDown(e)
-            If CanAddNew() AndAlso HitTest(e.X, e.Y).Type = DataGridViewHitTestType.None Then MoveToNewRecord()
+            If below Then MoveToNewRecord()
         End Sub
 
         ''' <summary>Enter on a new record adds it (the cell being edited first).</summary>

@@ -235,6 +235,27 @@ Public Class MasterTests
         Assert.Equal({InUse}, msgs)
     End Sub
 
+    ''' <summary>A click on the English cell, cut off at the grid's right edge, edits that row and starts no record.</summary>
+    <Fact>
+    Public Sub FrmTmpperson_ClickOnTheCutOffLastCell_EditsThatRow()
+        Exec("insert into TN_Tmppass (Tmp_PassName, Tmp_PassNamee) values ('filler', 'Pass')")
+        Exec("insert into TN_Tmppass (Tmp_PassName, Tmp_PassNamee) values (?, 'Fail')", tag)
+        Dim rows As String = Scalar("select count(*) from TN_Tmppass")
+        Through(Of FrmTmpperson)(OpenAddCourse().Button3,
+            Sub(f)
+                Dim g As DataGridView = f.GridEX1
+                Sel(f.GridEX1, Scalar("select Tmp_PersonID from TN_Tmppass where Tmp_PassName = ?", tag))
+                Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(g.Columns("Column3").Index, g.CurrentCellAddress.Y, False)
+                User.Press(g, Keys.Up)
+                Assert.True(r.Right > g.ClientSize.Width, "cell not cut off")
+                User.Click(g, New Drawing.Point((r.X + g.ClientSize.Width) \ 2, r.Y + 3))
+                User.TypeIn(f.GridEX1, "Column3", "Failed")
+                User.Press(f.GridEX1.EditingControl, Keys.Up)
+            End Sub)
+        Assert.Equal(rows, Scalar("select count(*) from TN_Tmppass"))
+        Assert.Equal("Failed", Scalar("select Tmp_PassNamee from TN_Tmppass where Tmp_PassName = ?", tag))
+    End Sub
+
     <Fact>
     Public Sub FrmSetNameDocument_AddsOnEnter_EditsAndDeletesAfterAsking()
         Dim enter = Sub(g As GridEX) GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New KeyEventArgs(Keys.Enter)})

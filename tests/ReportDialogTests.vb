@@ -75,6 +75,23 @@ Public Class ReportDialogTests
         Assert.DoesNotContain("TN_Patern__Course.CompanyID", w.SqlText)
     End Sub
 
+    ''' <summary>A condition row started and dropped takes P_ID 1: the one row left still starts the condition.</summary>
+    <Fact>
+    Public Sub FrmReport_OnlyConditionRowAfterADroppedOne_IsInTheReport()
+        Using f As FrmReport = OpenReport("Training attendance2")
+            Dim g As Janus.Windows.GridEX.GridEX = f.gexLoanDetail
+            User.Press(g, Keys.Insert)
+            User.Click(g, New Drawing.Point(g.RowHeadersWidth + 5, 5))
+            User.Press(g, Keys.Insert)
+            g.SetValue("Col", 3)
+            g.SetValue("Begin", "D1")
+            g.UpdateData()
+            f.Mcccaserpt.Value = 1
+            f.Button1.PerformClick()
+        End Using
+        Assert.Contains(" Where PNT_Person.CompanyID = 11 and ( PNM_Cmb1.Cmb1code = 'D1' )", ReportWindow.LastShown.SqlText)
+    End Sub
+
     ''' <summary>The company chosen at the log-in heads the report.</summary>
     <Fact>
     Public Sub FrmReport_NamesTheCompanyChosenAtTheLogIn()

@@ -50,6 +50,18 @@ Friend Module TrainingLoginDdl
         Return CInt(Scalar("select Patern_ID from TN_Patern__Course where Patern_Name = ? and CompanyID = ?", name, company))
     End Function
 
+    ''' <summary>A run at 09:00 with the venue, organiser and types that Frmfind's searches by date and time join.</summary>
+    Friend Function AddTimedRun(ByVal company As Integer, ByVal name As String, ByVal day As Date) As Integer
+        Dim run As Integer = AddRun(company, name, day)
+        Dim ids As New List(Of Object)
+        For Each t As String In {"TN_InstitueTrain (InstitueTrainNameT) values ('h30') returning InstitueTrainID", "TN_Organize (Organize_NameT) values ('h30') returning Organize_ID",
+                                 "TN_Type_Patern (TN_Type_PaternName) values ('h30') returning TN_Type_PaternID", "TN_Type_Course (Type_CourseNameT) values ('h30') returning Type_CourseID"}
+            ids.Add(Scalar("insert into " & t))
+        Next
+        Exec("update TN_Patern__Course set Patern_Time = Patern_Date + time '09:00', InstitueTrainID = ?, Organize_ID = ?, TN_Type_PaternID = ?, Type_CourseID = ? where Patern_ID = ?", ids(0), ids(1), ids(2), ids(3), run)
+        Return run
+    End Function
+
     Friend Sub Enrol(ByVal person As Integer, ByVal run As Integer, Optional ByVal attended As Boolean = False)
         Exec("insert into TN_TrainPerson (PersonID, Patern_ID, Tmp_status) values (?, ?, " & If(attended, "true", "false") & ")", person, run)
     End Sub
@@ -188,13 +200,7 @@ Public Class TrainingPassTests
     <Fact>
     Public Sub RunFoundByStartTime_IsPicked()
         Dim co As Integer = NewCompany(9130)
-        Dim run As Integer = AddRun(co, "H30 หลักสูตร", New Date(2031, 4, 7))
-        Dim ids As New List(Of Object)
-        For Each t As String In {"TN_InstitueTrain (InstitueTrainNameT) values ('h30') returning InstitueTrainID", "TN_Organize (Organize_NameT) values ('h30') returning Organize_ID",
-                                 "TN_Type_Patern (TN_Type_PaternName) values ('h30') returning TN_Type_PaternID", "TN_Type_Course (Type_CourseNameT) values ('h30') returning Type_CourseID"}
-            ids.Add(Scalar("insert into " & t))
-        Next
-        Exec("update TN_Patern__Course set Patern_Time = '2031-04-07 09:00:00', InstitueTrainID = ?, Organize_ID = ?, TN_Type_PaternID = ?, Type_CourseID = ? where Patern_ID = ?", ids(0), ids(1), ids(2), ids(3), run)
+        Dim run As Integer = AddTimedRun(co, "H30 หลักสูตร", New Date(2031, 4, 7))
         Chkpaty1 = "2031"
         Using mdi As New Form With {.IsMdiContainer = True}, d As New Dialogs()
             mdi.Show()
@@ -263,5 +269,35 @@ Public Class FingerScanTests
         Assert.EndsWith("แสกนนิ้วมือหลังการอบรม", Scalar("select Out_time from TN_TrainPerson where PersonID = 911901"))
         Assert.EndsWith("แสกนนิ้วมือเข้าร่วมการอบรม", Scalar("select Reason from TN_TrainPerson where PersonID = 911902 and Patern_ID = ? and Tmp_status = true", run))
         Assert.Equal("0", Scalar("select count(*) from TN_TrainPerson where PersonID = 911903"))
+    End Sub
+
+    ''' <summary>frmTimeURU lists runs of any year: Frmfind finds the run by its date and by its start time.</summary>
+    <Fact>
+    Public Sub RunFoundByDateAndByTime_IsPicked()
+        Dim co As Integer = NewCompany(9132)
+        Dim run As Integer = AddTimedRun(co, "H32 หลักสูตร", New Date(2032, 5, 3))
+        Dim found As New List(Of Integer)
+        Using d As New Dialogs()
+            Dim f As New frmTimeURU
+            f.Show()
+            d.OnForm(Of Frmfind)(Sub(x)
+                                     Try
+                                         x.CalendarCombo1.Value = New Date(2032, 5, 3)
+                                         x.Caltime.Value = New Date(2032, 1, 1, 9, 0, 0)
+                                         For Each way As Integer In {12, 13}
+                                             x.mccSelect.Value = way
+                                             x.bttFind.PerformClick()
+                                             found.Add(x.gexfind.RecordCount)
+                                         Next
+                                         User.DoubleClick(x.gexfind, New Drawing.Point(10, x.gexfind.ColumnHeadersHeight + 5))
+                                     Finally
+                                         x.Close() ' also when the search fails, so that the test goes on to its checks
+                                     End Try
+                                 End Sub)
+            f.Button4.PerformClick()
+            Assert.Equal({1, 1}, found)
+            Assert.Equal(run, CInt(f.MultiColumnCombo3.Value))
+            f.Close()
+        End Using
     End Sub
 End Class
