@@ -62,6 +62,29 @@ Friend Module TrainingLoginDdl
         Return run
     End Function
 
+    ''' <summary>
+    ''' On the next Frmfind: searches by each way given (12 by date, 13 by start time) for a run on day at 09:00, keeps the
+    ''' number found each time and double-clicks the first row. The dialog is closed also when a search fails, so the test goes on to its checks.
+    ''' </summary>
+    Friend Function FindAndPick(ByVal d As Dialogs, ByVal day As Date, ParamArray ways() As Integer) As List(Of Integer)
+        Dim found As New List(Of Integer)
+        d.OnForm(Of Frmfind)(Sub(x)
+                                 Try
+                                     x.CalendarCombo1.Value = day
+                                     x.Caltime.Value = day.Date.AddHours(9)
+                                     For Each way As Integer In ways
+                                         x.mccSelect.Value = way
+                                         x.bttFind.PerformClick()
+                                         found.Add(x.gexfind.RecordCount)
+                                     Next
+                                     User.DoubleClick(x.gexfind, New Drawing.Point(10, x.gexfind.ColumnHeadersHeight + 5))
+                                 Finally
+                                     x.Close()
+                                 End Try
+                             End Sub)
+        Return found
+    End Function
+
     Friend Sub Enrol(ByVal person As Integer, ByVal run As Integer, Optional ByVal attended As Boolean = False)
         Exec("insert into TN_TrainPerson (PersonID, Patern_ID, Tmp_status) values (?, ?, " & If(attended, "true", "false") & ")", person, run)
     End Sub
@@ -206,14 +229,9 @@ Public Class TrainingPassTests
             mdi.Show()
             Dim f As New FrmTrainingPass With {.MdiParent = mdi}
             f.Show()
-            d.OnForm(Of Frmfind)(Sub(x)
-                                     x.mccSelect.Value = 13
-                                     x.Caltime.Value = New Date(2031, 1, 1, 9, 0, 0)
-                                     x.bttFind.PerformClick()
-                                     Assert.Equal(1, x.gexfind.RecordCount)
-                                     User.DoubleClick(x.gexfind, New Drawing.Point(10, x.gexfind.ColumnHeadersHeight + 5))
-                                 End Sub)
+            Dim found As List(Of Integer) = FindAndPick(d, New Date(2031, 4, 7), 13)
             f.Button4.PerformClick()
+            Assert.Equal({1}, found)
             Assert.Equal(run, CInt(f.MultiColumnCombo1.Value))
             f.Close()
         End Using
@@ -276,24 +294,10 @@ Public Class FingerScanTests
     Public Sub RunFoundByDateAndByTime_IsPicked()
         Dim co As Integer = NewCompany(9132)
         Dim run As Integer = AddTimedRun(co, "H32 หลักสูตร", New Date(2032, 5, 3))
-        Dim found As New List(Of Integer)
         Using d As New Dialogs()
             Dim f As New frmTimeURU
             f.Show()
-            d.OnForm(Of Frmfind)(Sub(x)
-                                     Try
-                                         x.CalendarCombo1.Value = New Date(2032, 5, 3)
-                                         x.Caltime.Value = New Date(2032, 1, 1, 9, 0, 0)
-                                         For Each way As Integer In {12, 13}
-                                             x.mccSelect.Value = way
-                                             x.bttFind.PerformClick()
-                                             found.Add(x.gexfind.RecordCount)
-                                         Next
-                                         User.DoubleClick(x.gexfind, New Drawing.Point(10, x.gexfind.ColumnHeadersHeight + 5))
-                                     Finally
-                                         x.Close() ' also when the search fails, so that the test goes on to its checks
-                                     End Try
-                                 End Sub)
+            Dim found As List(Of Integer) = FindAndPick(d, New Date(2032, 5, 3), 12, 13)
             f.Button4.PerformClick()
             Assert.Equal({1, 1}, found)
             Assert.Equal(run, CInt(f.MultiColumnCombo3.Value))
