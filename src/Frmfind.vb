@@ -168,7 +168,7 @@ Public Class Frmfind
         Else
             sflid += " Like  '" & Replace(Trim(txtFind.Text), "'", "''") + "'"
         End If
-        If tSeach = "Y" Then
+        If Chkpaty1 = "" Then
             tCOndit1 = "  FROM  TN_Patern__Course,TN_InstitueTrain,TN_Organize,TN_Type_Patern,TN_Type_Course"
             sqlStr = "SELECT distinct TN_Patern__Course.patern_id,TN_Patern__Course.Patern_Name,TN_Patern__Course.Patern_N,TN_Patern__Course.Patern_Code," & tCOndit & tCOndit1 & "  Where   TN_Patern__Course.CompanyID = " & CompanyID & " and TN_Patern__Course.Trainstatus = 0  and TN_Patern__Course.InstitueTrainID =  TN_InstitueTrain.InstitueTrainID and TN_Organize.Organize_ID = TN_Patern__Course.Organize_ID And TN_Type_Patern.TN_Type_PaternID = TN_Patern__Course.TN_Type_PaternID and TN_Patern__Course.Type_CourseID = TN_Type_Course.Type_CourseID and " & sflid
         Else

@@ -916,8 +916,10 @@ Namespace Janus.Windows.GridEX
         End Sub
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
             _downTick = Environment.TickCount
-            ' Hit-tested before Mono scrolls a cut-off cell into view, which moves the point past the columns.
-            Dim below As Boolean = CanAddNew() AndAlso HitTest(e.X, e.Y).Type = DataGridViewHitTestType.None
+            ' Hit-tested before Mono scrolls a cut-off cell into view, which moves the point past the columns;
+            ' blank space right of the columns, on a row's line, is not below the rows.
+            Dim below As Boolean = CanAddNew() AndAlso HitTest(e.X, e.Y).Type = DataGridViewHitTestType.None AndAlso
+                (RowCount = 0 OrElse e.Y >= GetRowDisplayRectangle(RowCount - 1, False).Bottom)
             MyBase.OnMouseDown(e)
             If below Then MoveToNewRecord()
         End Sub

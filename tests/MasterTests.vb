@@ -248,7 +248,10 @@ Public Class MasterTests
                 Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(g.Columns("Column3").Index, g.CurrentCellAddress.Y, False)
                 User.Press(g, Keys.Up)
                 Assert.True(r.Right > g.ClientSize.Width, "cell not cut off")
-                User.Click(g, New Drawing.Point((r.X + g.ClientSize.Width) \ 2, r.Y + 3))
+                ' The second click lands right of the columns once the first has scrolled the cell into view.
+                Dim p As New Drawing.Point((r.X + g.ClientSize.Width) \ 2, r.Y + 3)
+                User.Click(g, p)
+                User.Click(g, p)
                 User.TypeIn(f.GridEX1, "Column3", "Failed")
                 User.Press(f.GridEX1.EditingControl, Keys.Up)
             End Sub)

@@ -63,7 +63,7 @@ Friend Module TrainingLoginDdl
     End Function
 
     ''' <summary>
-    ''' On the next Frmfind: searches by each way given (12 by date, 13 by start time) for a run on day at 09:00, keeps the
+    ''' On the next Frmfind: searches by each way given (12 by date, 13 by start time, 8 by venue) for a run on day at 09:00, keeps the
     ''' number found each time and double-clicks the first row. The dialog is closed also when a search fails, so the test goes on to its checks.
     ''' </summary>
     Friend Function FindAndPick(ByVal d As Dialogs, ByVal day As Date, ParamArray ways() As Integer) As List(Of Integer)
@@ -72,6 +72,7 @@ Friend Module TrainingLoginDdl
                                  Try
                                      x.CalendarCombo1.Value = day
                                      x.Caltime.Value = day.Date.AddHours(9)
+                                     x.txtFind.Text = "h30"
                                      For Each way As Integer In ways
                                          x.mccSelect.Value = way
                                          x.bttFind.PerformClick()
@@ -289,7 +290,7 @@ Public Class FingerScanTests
         Assert.Equal("0", Scalar("select count(*) from TN_TrainPerson where PersonID = 911903"))
     End Sub
 
-    ''' <summary>frmTimeURU lists runs of any year: Frmfind finds the run by its date and by its start time.</summary>
+    ''' <summary>frmTimeURU lists runs of any year: Frmfind finds the run by its date, by its start time and, twice in a row, by its venue.</summary>
     <Fact>
     Public Sub RunFoundByDateAndByTime_IsPicked()
         Dim co As Integer = NewCompany(9132)
@@ -297,9 +298,9 @@ Public Class FingerScanTests
         Using d As New Dialogs()
             Dim f As New frmTimeURU
             f.Show()
-            Dim found As List(Of Integer) = FindAndPick(d, New Date(2032, 5, 3), 12, 13)
+            Dim found As List(Of Integer) = FindAndPick(d, New Date(2032, 5, 3), 12, 13, 8, 8)
             f.Button4.PerformClick()
-            Assert.Equal({1, 1}, found)
+            Assert.Equal({1, 1, 1, 1}, found)
             Assert.Equal(run, CInt(f.MultiColumnCombo3.Value))
             f.Close()
         End Using
