@@ -122,7 +122,8 @@ Public Class FGsetRatio
                 MsgBox("คะแนนรวม เกิน 100คะแนน!!!กรุณาระบุใหม่")
             End If
         Catch ex As Exception
-
+            App.msgBoxNew.msgSaveUnComplete()
+            e.Cancel = True
         End Try
     End Sub
 
