@@ -84,7 +84,7 @@ Partial Class Form1
         Me.GridEX3.GroupByBoxVisible = False
         Me.GridEX3.Location = New System.Drawing.Point(256, 64)
         Me.GridEX3.Name = "GridEX3"
-        Me.GridEX3.SelectedFormatStyle.BackColor = System.Drawing.Color.Red
+        Me.GridEX3.SelectedFormatStyle.BackColor = System.Drawing.Color.Crimson
         Me.GridEX3.SelectedInactiveFormatStyle.BackColor = System.Drawing.Color.MistyRose
         Me.GridEX3.SelectedInactiveFormatStyle.BackColorGradient = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.GridEX3.Size = New System.Drawing.Size(192, 296)
