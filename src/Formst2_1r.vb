@@ -68,9 +68,9 @@ Public Class Formst2_1r
         cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\st2-1.rpt"
         ' Each formula slot number must stay unique; giving two formulas the same index makes the
         ' later one replace the earlier.
-        cry1.Formulas(12) = "outh =  '" & Textcom.Text & "'   "
-        cry1.Formulas(13) = "J2 =  '" & Textuser.Text & "'   "
-        cry1.Formulas(14) = "J3 =  '" & MultiColumnCombo1.Text & "'   "
+        cry1.Formulas(12) = "outh =  '" & Textcom.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(13) = "J2 =  '" & Textuser.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(14) = "J3 =  '" & MultiColumnCombo1.Text.Replace("'", "''") & "'   "
         ' The month name follows the current culture, so it prints in Thai under th-TH.
         cry1.Formulas(91) = "date3 = '" & CalendarCombo5.Value.ToString("MMMM") & "'"
         cry1.Formulas(93) = "date2 = '" & CalendarCombo5.Value.Day & "'"
