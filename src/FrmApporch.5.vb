@@ -130,6 +130,15 @@ Partial Public Class FrmApporch
                     personid = GridEX1.GetValue(9)
                     course_id = GridEX4.GetValue(1)
 
+                    sql = "select * from TN_Newbang where patern_id = " & patern_id & " and personid = " & personid & " "
+                    Try
+                        ds.Tables("ddd").Clear()
+                    Catch ex As Exception
+
+                    End Try
+                    daappco.GetDataset(ds, sql, "ddd")
+
+                    If ds.Tables("ddd").Rows.Count = 0 Then
                     cmdsqlStr = " insert into TN_Newbang ( PersonID,Patern_ID,Course_id , pT,cT,copyt)   values (?,?,?,?,?,?)"
                     cExecute.sqlStr = cmdsqlStr
                     cExecute.cmdConnection()
@@ -141,6 +150,13 @@ Partial Public Class FrmApporch
                     cExecute.sqlParameter_Value("@p5", "B", 1)
                     cExecute.sqlParameter_Value("@p6", "B", 0)
                     cExecute.ExecuteNonQuery()
+                    Else
+                        sql = "Update  TN_Newbang set pT = 1, cT = 1   Where Patern_ID = " & patern_id & " and PersonID =  " & personid & " "
+                        cExecute.sqlStr = sql
+                        cExecute.cmdConnection()
+                        cExecute.Transaction()
+                        cExecute.ExecuteNonQuery()
+                    End If
 
                 Else
                     Dim patern_id, personid, course_id As Integer
@@ -295,12 +311,12 @@ Partial Public Class FrmApporch
         End Try
 
         Try
-            ds.Tables("TN_Course").Clear()
+            ds.Tables("TN_Course2").Clear()
         Catch ex As Exception
 
         End Try
-        da33.GetDataset(ds, sql, "TN_Course")
-        MultiColumnCombo4.DataSource = ds.Tables("TN_Course")
+        da33.GetDataset(ds, sql, "TN_Course2")
+        MultiColumnCombo4.DataSource = ds.Tables("TN_Course2")
     End Sub
     Private Sub getcourse()
         sql = "select *  from TN_Course  "
