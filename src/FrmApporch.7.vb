@@ -104,7 +104,8 @@ Partial Public Class FrmApporch
                     End Try
 
 
-                    If dt.Rows(0).Item("personf01") = 0 Then
+                    If IsDBNull(dt.Rows(0).Item("personf01")) OrElse dt.Rows(0).Item("personf01") = 0 Then
+                        Label44.Text = ""
                     Else
                         Dim sql_107 As String = "select * from Pnt_person where personid = " & dt.Rows(0).Item("personf01") & "  "
                         dt1 = da.GetDataTable(sql_107, "table1")
@@ -133,7 +134,8 @@ Partial Public Class FrmApporch
 
                     End Try
 
-                    If dt.Rows(0).Item("personf1") = 0 Then
+                    If IsDBNull(dt.Rows(0).Item("personf1")) OrElse dt.Rows(0).Item("personf1") = 0 Then
+                        Label45.Text = ""
                     Else
                         Dim sql_107 As String = "select * from Pnt_person where personid = " & dt.Rows(0).Item("personf1") & "  "
                         dt1 = da.GetDataTable(sql_107, "table1")
@@ -161,7 +163,8 @@ Partial Public Class FrmApporch
 
                     End Try
 
-                    If dt.Rows(0).Item("personf02") = 0 Then
+                    If IsDBNull(dt.Rows(0).Item("personf02")) OrElse dt.Rows(0).Item("personf02") = 0 Then
+                        Label46.Text = ""
                     Else
                         Dim sql_107 As String = "select * from Pnt_person where personid = " & dt.Rows(0).Item("personf02") & "  "
                         dt1 = da.GetDataTable(sql_107, "table1")
@@ -179,9 +182,10 @@ Partial Public Class FrmApporch
                         trp2.Checked = False
                         fp2.Checked = True
                     End If
-                    Tp2.Text = dt.Rows(0).Item("Ap2")
+                    Tp2.Text = dt.Rows(0).Item("Ap2") & ""
 
-                    If dt.Rows(0).Item("Lperson") = 0 Then
+                    If IsDBNull(dt.Rows(0).Item("Lperson")) OrElse dt.Rows(0).Item("Lperson") = 0 Then
+                        Label47.Text = ""
                     Else
                         Dim sql_107 As String = "select * from Pnt_person where personid = " & dt.Rows(0).Item("Lperson") & "  "
                         dt1 = da.GetDataTable(sql_107, "table1")
@@ -284,7 +288,8 @@ Partial Public Class FrmApporch
                     cExecute.Transaction()
                     cExecute.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
+                    Exit Sub
                 End Try
                 cmdsqlStr = " insert into TN_TrainPerson (" & _
                                     " PersonID,Patern_ID,Tmp_status" & _
