@@ -44,14 +44,15 @@ Partial Public Class FrmApporch
                         fh1.Checked = True
                         TH1.Text = ("ไม่ได้ลงความเห็น")
                     End Try
-                    If (dt.Rows(0).Item("personf01") = 0) Then
+                    Label44.Text = ""
+                    If IsDBNull(dt.Rows(0).Item("personf01")) OrElse (dt.Rows(0).Item("personf01") = 0) Then
                     Else
                         Dim sql1 As String
                         sql1 = "select * from Pnt_person where personid = " & dt.Rows(0).Item("personf01") & "  "
                         dt1 = da.GetDataTable(sql1, "table1")
 
                         Label44.Text = ""
-                        Label44.Text = "" & Label44.Text & "  " & dt.Rows(0).Item("dApq1") & " ชื่อ ผู้แสดงความเห็น: " & dt1.Rows(0).Item("Fnamet") & "  " & dt1.Rows(0).Item("Lnamet") & ""
+                        If dt1.Rows.Count > 0 Then Label44.Text = "" & Label44.Text & "  " & dt.Rows(0).Item("dApq1") & " ชื่อ ผู้แสดงความเห็น: " & dt1.Rows(0).Item("Fnamet") & "  " & dt1.Rows(0).Item("Lnamet") & ""
                     End If
                     Try
                         If dt.Rows(0).Item("Rq0") = True Then
@@ -67,14 +68,15 @@ Partial Public Class FrmApporch
                         fp1.Checked = True
                         Tp1.Text = ("ไม่ได้ลงความเห็น")
                     End Try
-                    If (dt.Rows(0).Item("personf1") = 0) Then
+                    Label45.Text = ""
+                    If IsDBNull(dt.Rows(0).Item("personf1")) OrElse (dt.Rows(0).Item("personf1") = 0) Then
 
                     Else
                         Dim sql1r As String
                         sql1r = "select * from Pnt_person where personid = " & dt.Rows(0).Item("personf1") & "  "
                         dt1 = da.GetDataTable(sql1r, "table1")
                         Label45.Text = ""
-                        Label45.Text = "" & Label45.Text & "  " & dt.Rows(0).Item("dApq0") & " ชื่อ ผู้ประเมิน: " & dt1.Rows(0).Item("Fnamet") & "  " & dt1.Rows(0).Item("Lnamet") & ""
+                        If dt1.Rows.Count > 0 Then Label45.Text = "" & Label45.Text & "  " & dt.Rows(0).Item("dApq0") & " ชื่อ ผู้ประเมิน: " & dt1.Rows(0).Item("Fnamet") & "  " & dt1.Rows(0).Item("Lnamet") & ""
                     End If
 
 
@@ -95,13 +97,14 @@ Partial Public Class FrmApporch
                     End Try
 
 
-                    If (dt.Rows(0).Item("personf02") = 0) Then
+                    Label46.Text = ""
+                    If IsDBNull(dt.Rows(0).Item("personf02")) OrElse (dt.Rows(0).Item("personf02") = 0) Then
                     Else
                         Dim sql12 As String
                         sql12 = "select * from Pnt_person where personid = " & dt.Rows(0).Item("personf02") & "  "
                         dt1 = da.GetDataTable(sql12, "table1")
                         Label46.Text = ""
-                        Label46.Text = "" & Label46.Text & "  " & dt.Rows(0).Item("dApq02") & " ชื่อ ผู้แสดงความเห็น: " & dt1.Rows(0).Item("Fnamet") & "  " & dt1.Rows(0).Item("Lnamet") & ""
+                        If dt1.Rows.Count > 0 Then Label46.Text = "" & Label46.Text & "  " & dt.Rows(0).Item("dApq02") & " ชื่อ ผู้แสดงความเห็น: " & dt1.Rows(0).Item("Fnamet") & "  " & dt1.Rows(0).Item("Lnamet") & ""
                     End If
 
 
@@ -113,9 +116,10 @@ Partial Public Class FrmApporch
                         fp2.Checked = True
                     End If
 
-                    Tp2.Text = dt.Rows(0).Item("Ap2")
+                    Tp2.Text = dt.Rows(0).Item("Ap2") & ""
 
-                    If (dt.Rows(0).Item("Lperson") = 0) Then
+                    Label47.Text = ""
+                    If IsDBNull(dt.Rows(0).Item("Lperson")) OrElse (dt.Rows(0).Item("Lperson") = 0) Then
                     Else
 
 
@@ -123,7 +127,7 @@ Partial Public Class FrmApporch
                         sql13 = "select * from Pnt_person where personid = " & dt.Rows(0).Item("Lperson") & "  "
                         dt1 = da.GetDataTable(sql13, "table1")
                         Label47.Text = ""
-                        Label47.Text = "" & Label47.Text & "  " & dt.Rows(0).Item("dApq2") & " ชื่อ ผู้ประเมิน: " & dt1.Rows(0).Item("Fnamet") & "  " & dt1.Rows(0).Item("Lnamet") & ""
+                        If dt1.Rows.Count > 0 Then Label47.Text = "" & Label47.Text & "  " & dt.Rows(0).Item("dApq2") & " ชื่อ ผู้ประเมิน: " & dt1.Rows(0).Item("Fnamet") & "  " & dt1.Rows(0).Item("Lnamet") & ""
                     End If
 
 
