@@ -95,6 +95,7 @@ Public Class FrmGsetEvaluation
     End Sub
     Private Sub getgroupsub()
         Dim groupId As Integer = GridEX1.GetValue(0)
+        Dim sql As String
         ' Forms already in this group (ticked) and forms with no group (unticked) both load into
         ' the same Gsub table; forms owned by other groups are never listed.
         sql = "select * , cast(1 as bit) as pt  from EVM_SetEvolution where GroupsetsusID = " & groupId & ""
@@ -133,8 +134,8 @@ Public Class FrmGsetEvaluation
 
 
                 ' Ticked rows are moved to the selected group and unticked rows have their group
-                ' cleared, one update per row; a failed row is skipped and the success message
-                ' still shows.
+                ' cleared, one update per row; a failed row stops the save and is reported
+                ' instead of the success message.
                 If dr("pt") = True Then
                     Try
                         Dim vbol1 As Integer = dr("Set_id")
@@ -145,7 +146,8 @@ Public Class FrmGsetEvaluation
                         cExecute.cmdConnection()
                         cExecute.ExecuteNonQuery()
                     Catch ex As Exception
-
+                        App.msgBoxNew.msgSaveUnComplete()
+                        Exit Sub
                     End Try
 
                 Else
@@ -158,7 +160,8 @@ Public Class FrmGsetEvaluation
                         cExecute.cmdConnection()
                         cExecute.ExecuteNonQuery()
                     Catch ex As Exception
-
+                        App.msgBoxNew.msgSaveUnComplete()
+                        Exit Sub
                     End Try
 
                 End If
