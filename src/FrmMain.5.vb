@@ -23,9 +23,10 @@ Partial Public Class FrmMain
                 Try
                     Dim registrykey As Microsoft.Win32.RegistryKey
                     registrykey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Tiger\HR\NewTiger")
-                    ' When the value is absent, the downloaded text is the default, so with
-                    ' nothing stored lastup equals last and the marker branch below shows nothing.
-                    lastup = registrykey.GetValue("Lastupdate", last)
+                    ' When the value is absent, lastup keeps its "0" default, so with
+                    ' nothing stored the marker branch below compares against "0".
+                    lastup = registrykey.GetValue("Lastupdate", lastup)
+                    registrykey.Close()
                 
                 Catch ex As Exception
 
@@ -41,6 +42,7 @@ Partial Public Class FrmMain
                             Dim registrykey As Microsoft.Win32.RegistryKey
                             registrykey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Tiger\HR\NewTiger")
                             lastup = registrykey.GetValue("LastupdatebyDay", last)
+                            registrykey.Close()
 
                         Catch ex As Exception
                         End Try
@@ -51,6 +53,7 @@ Partial Public Class FrmMain
                                 Dim registrykey As Microsoft.Win32.RegistryKey
                                 registrykey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Tiger\HR\NewTiger")
                                 registrykey.SetValue("LastupdatebyDay", Format(Now.Date, "ddMMyyyy"))
+                                registrykey.Close()
                             Catch ex As Exception
                             End Try
                             ShowUpdateForm()
@@ -64,6 +67,7 @@ Partial Public Class FrmMain
                                 Dim registrykey As Microsoft.Win32.RegistryKey
                                 registrykey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\Tiger\HR\NewTiger")
                                 registrykey.SetValue("Lastupdate", last)
+                                registrykey.Close()
                             Catch ex As Exception
                             End Try
 
@@ -179,9 +183,9 @@ Partial Public Class FrmMain
                     Try
                         da.GetDataset(ds, sql, "g333")
                     Catch ex As Exception
-                        ' Exit For leaves only the loop it sits in, so the outer loops carry on
-                        ' and the save message still shows.
-                        Exit For
+                        ' Continue For moves on to the next person, so the remaining staff are
+                        ' still handled and the save message still shows.
+                        Continue For
                     End Try
                     For Each rr As DataRow In ds.Tables("g333").Rows
                         sql = "select * from TN_Patern__Course where course_id =  " & rr("course_id") & "  And CompanyID = " & CompanyID & " And  Trainstatus = 0 "
