@@ -115,7 +115,8 @@ Partial Public Class FrmMain
                 cExecute.sqlParameter_Value("@p10", "NV", dr_main("cmb6NameT") & "")
                 cExecute.sqlParameter_Value("@p11", "NV", dr_main("PositionNameT") & "")
                 cExecute.sqlParameter_Value("@p12", "NV", dr_main("EmpTypeNameT") & "")
-                cExecute.sqlParameter_Value("@p13", "NV", dr_main("SexT") & " ")
+                cExecute.sqlParameter_Value("@p13", "NV", dr_main("SexT") & "")
+                cExecute.ExecuteNonQuery()
             Else
                 ' The VALUES list has 8 + 8 = 16 "?" markers followed by 3 inlined values, giving
                 ' the 19 columns named. Adding a column means adding a marker and a parameter call
@@ -357,6 +358,7 @@ Partial Public Class FrmMain
             cry1.Formulas(0) = "TXT_ReportName = '" & rptTR1 & "'   "
 
         Else
+            cry1.Formulas(6) = "langtr = 'T'   "
             cry1.Formulas(0) = "TXT_ReportName = '" & rptTR & "'   "
         End If
         cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
@@ -492,7 +494,7 @@ Partial Public Class FrmMain
         Me.MA.Visible = False
         d1 = True
         If LangRe = "E" Then
-            rptTR1 = "Report budget of training records"
+            rptTR1 = "Report employee lists for annual training courses in table format"
         Else
 
         End If
