@@ -151,7 +151,7 @@ Partial Public Class FrmReport
 
     ''' <summary>
     ''' chkpat is set only by a click on MccCourse, so patterns are reloaded only after the user has
-    ''' touched the course list. Load errors are dropped and the pattern list is left as it was.
+    ''' touched the course list. On a load error the user is told and the pattern list is disabled.
     ''' </summary>
     Private Sub MccCourse_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MccCourse.ValueChanged
 
@@ -161,6 +161,8 @@ Partial Public Class FrmReport
             Try
                 getpatern()
             Catch ex As Exception
+                MultiColumnCombo3.Enabled = False
+                MessageBox.Show(ex.Message)
             End Try
         End If
 
@@ -362,11 +364,11 @@ Partial Public Class FrmReport
     End Sub
 
     ''' <summary>
-    ''' KeyPress is raised before the typed character reaches Text, so the search uses the text as
-    ''' it was before this key.
+    ''' KeyPress is raised before the typed character reaches Text, so the search is posted to run
+    ''' after this key has been applied.
     ''' </summary>
     Private Sub TextBox1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
-        getpaa()
+        Me.BeginInvoke(New System.Windows.Forms.MethodInvoker(AddressOf getpaa))
     End Sub
 
     Private Sub MultiColumnCombo7_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultiColumnCombo7.ValueChanged
