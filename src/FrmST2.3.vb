@@ -56,9 +56,9 @@ Partial Public Class FrmST2
         End If
         cry2.Formulas(15) = "Numper = '" & CalEmp() & "'   "
         If tt11 = "0" Then
-            cry1.Formulas(506) = "xck32 = 0  "
+            cry2.Formulas(506) = "xck32 = 0  "
         Else
-            cry1.Formulas(506) = "xck32 = 1   "
+            cry2.Formulas(506) = "xck32 = 1   "
         End If
 
         cry2.Formulas(16) = "Numtran = '" & TextBox29.Text & "'   "
@@ -85,13 +85,13 @@ Partial Public Class FrmST2
         cry32.Formulas(14) = "J3 =  '" & MultiColumnCombo1.Text & "'   "
         cry32.Formulas(91) = "date3 = '" & CalendarCombo2.Value.ToString("MMMM") & "'"
         cry32.Formulas(93) = "date2 = '" & CalendarCombo2.Value.Day & "'"
-        ' Under th-TH both yera4 and d4. come from CalendarCombo2's year. Otherwise d4. comes from
-        ' ccmYear1.
+        ' yera4 comes from CalendarCombo2's year and d4. comes from ccmYear1, in the Buddhist era
+        ' under th-TH.
         If fdae = "th-TH" Then
             sdf = CalendarCombo2.Value.Year
             sdf = sdf + 543
             cry32.Formulas(10) = "yera4 =  '" & sdf & "'   "
-            cry32.Formulas(62) = "d4. =  '" & sdf & "'   "
+            cry32.Formulas(62) = "d4. =  '" & (ccmYear1.Value.Year + 543) & "'   "
         Else
             cry32.Formulas(10) = "yera4 =  '" & CalendarCombo2.Value.Year & "'   "
             cry32.Formulas(62) = "d4. =  '" & ccmYear1.Value.Year & "'   "
