@@ -87,7 +87,7 @@ Partial Public Class FrmST2
                 Case "1"
                     dj = "January"
                 Case "2"
-                    dj = "Feruary"
+                    dj = "February"
                 Case "3"
                     dj = "March"
                 Case "4"
@@ -223,7 +223,7 @@ Partial Public Class FrmST2
             Dim brand As String
             brand = "รายงานสถานที่ฝึกอบรม"
             MNA = " "
-            cry1.Formulas(1) = "Content = '" & TextBox9.Text & "'   "
+            cry1.Formulas(1) = "Content = '" & TextBox9.Text.Replace("'", "''") & "'   "
             cry1.Formulas(2) = "Numcome =  '" & MNA & "'   "
             ' Setting Action to 1 runs the report, so the file name and formulas must be set
             ' before this line.
