@@ -51,8 +51,9 @@ Public Class FrmTN_vitopic
             daf.Update(ds, "vt")
         Catch ex As Exception
             App.msgBoxNew.msgSaveUnComplete()
+            Exit Sub
         End Try
-        ' Reloads even after a failed save, which drops unsaved edits.
+        ' Reloads only after a successful save, so unsaved edits are kept when saving fails.
         getgrid()
     End Sub
     Private Sub GridEX1_RecordAdded(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridEX1.RecordAdded
@@ -97,10 +98,10 @@ Public Class FrmTN_vitopic
 
 
     ''' <summary>
-    ''' KeyDown fires before the pressed key changes Text, so the grid gets the text without this
+    ''' KeyUp fires after the pressed key changes Text, so the grid gets the text including this
     ''' key.
     ''' </summary>
-    Private Sub Txttopic_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Txttopic.KeyDown
+    Private Sub Txttopic_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Txttopic.KeyUp
         Try
             GridEX1.SetValue(1, Txttopic.Text)
         Catch ex As Exception
@@ -109,7 +110,7 @@ Public Class FrmTN_vitopic
 
     End Sub
 
-    Private Sub TXTDescri_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TXTDescri.KeyDown
+    Private Sub TXTDescri_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TXTDescri.KeyUp
         Try
             GridEX1.SetValue(6, TXTDescri.Text)
         Catch ex As Exception
