@@ -44,6 +44,7 @@ Public Class FrmTranferpaterntoperson
 
             MsgBox("โอนข้อมูลเรียบร้อย")
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -69,8 +70,9 @@ Public Class FrmTranferpaterntoperson
 
 
                 GroupBox14.Text = "เลือกพนักงานต้นปลายทาง"
-                id1 = GridEX9.GetValue(4)
+                id1 = GridEX9.GetValue(4) & ""
             Catch ex As Exception
+                MsgBox(ex.Message)
 
             End Try
 
@@ -93,7 +95,7 @@ Public Class FrmTranferpaterntoperson
             TextBox4.Text = " " & GridEX1.GetValue(0) & "  " & GridEX1.GetValue(1) & " " & GridEX1.GetValue(2) & "  Autonum = " & GridEX1.GetValue(3) & " "
 
             dperson2 = GridEX1.GetValue(3)
-            id2 = GridEX1.GetValue(4)
+            id2 = GridEX1.GetValue(4) & ""
         Catch ex As Exception
 
         End Try
@@ -114,6 +116,9 @@ Public Class FrmTranferpaterntoperson
         End Try
         da.GetDataset(ds, str, "per1")
         If ds.Tables("per1").Rows.Count = 0 Then
+            dperson1 = Nothing
+            id1 = Nothing
+            TextBox3.Text = ""
             Exit Sub
         End If
         TextBox3.Text = " " & ds.Tables("per1").Rows(0)("personcode") & "  " & ds.Tables("per1").Rows(0)("fnamet") & "  " & ds.Tables("per1").Rows(0)("lnamet") & "   Autonum = " & ds.Tables("per1").Rows(0)("personid") & "  "
@@ -145,6 +150,9 @@ Public Class FrmTranferpaterntoperson
         End Try
 
         If ds.Tables("per2").Rows.Count = 0 Then
+            dperson2 = Nothing
+            id2 = Nothing
+            TextBox4.Text = ""
             Exit Sub
 
         End If
