@@ -85,14 +85,14 @@ Public Class Frmconfigtool
 
         Try
             da.GetDataset(ds, sql, "newneed")
-            ' The test is Count = 1 rather than >= 1, so if several TN_Icom rows carry chknewneed
-            ' = 1 the box stays unchecked. The CheckBox5 handler sets every row, so this only
-            ' matches while TN_Icom holds a single row.
-            If ds.Tables("newneed").Rows.Count = 1 Then
-                ' Setting Checked to True raises CheckBox5_CheckedChanged, which writes chknewneed
-                ' back to the database while the form loads. Setting False on the still-unchecked
-                ' box raises nothing.
+            ' Any TN_Icom row with chknewneed = 1 checks the box; the CheckBox5 handler sets
+            ' every row.
+            If ds.Tables("newneed").Rows.Count >= 1 Then
+                ' CheckBox5_CheckedChanged is detached while the box is checked here, so loading
+                ' the form does not set chknewneed on every TN_Icom row.
+                RemoveHandler Me.CheckBox5.CheckedChanged, AddressOf CheckBox5_CheckedChanged
                 Me.CheckBox5.Checked = True
+                AddHandler Me.CheckBox5.CheckedChanged, AddressOf CheckBox5_CheckedChanged
             Else
                 Me.CheckBox5.Checked = False
             End If
@@ -110,12 +110,14 @@ Public Class Frmconfigtool
 
         Try
             da.GetDataset(ds, sql, "Host")
-            ' Any single row with the flag set checks the box, unlike the Count = 1 test above.
+            ' Any single row with the flag set checks the box, as in the test above.
             If ds.Tables("Host").Rows.Count >= 1 Then
-                ' As with CheckBox5, checking the box here raises CheckBox6_CheckedChanged. That
-                ' handler sets smtpSendmailForTrainingCancel = 1 on every TAM_SETUPCompany row,
-                ' not only the ones already set.
+                ' CheckBox6_CheckedChanged is detached while the box is checked here, so loading
+                ' the form does not set smtpSendmailForTrainingCancel on every TAM_SETUPCompany
+                ' row.
+                RemoveHandler Me.CheckBox6.CheckedChanged, AddressOf CheckBox6_CheckedChanged
                 Me.CheckBox6.Checked = True
+                AddHandler Me.CheckBox6.CheckedChanged, AddressOf CheckBox6_CheckedChanged
             Else
                 Me.CheckBox6.Checked = False
             End If
@@ -1683,7 +1685,7 @@ Public Class Frmconfigtool
                 cExecute.ExecuteNonQuery()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -1720,7 +1722,7 @@ Public Class Frmconfigtool
         If Me.CheckBox5.Checked = True Then
             cExecute.BeginTransaction()
             ' There is no WHERE, so every TN_Icom row gets chknewneed = 1. chkne then checks the
-            ' box only while exactly one row has it.
+            ' box while any row has it.
             sql = "Update  TN_Icom  set chknewneed = 1 "
             cExecute.sqlStr = sql
             cExecute.cmdConnection()
