@@ -58,7 +58,7 @@ Public Class Frmedit21
             cExecute.BeginTransaction()
             ' This touches every row with Ftfy1 = 1, not only the programme shown in the grid.
             ' Empty boxes store empty strings.
-            sql = "update TN_Patern__Course set writeby = '" & Replace(TextBox1.Text, "'", "''") & "' , Checkbyposi = '" & Replace(TextBox2.Text, "'", "''") & "'  Where Ftfy1= 1 "
+            Dim sql As String = "update TN_Patern__Course set writeby = '" & Replace(TextBox1.Text, "'", "''") & "' , Checkbyposi = '" & Replace(TextBox2.Text, "'", "''") & "'  Where Ftfy1= 1 "
             cExecute.sqlStr = sql
             cExecute.cmdConnection()
             cExecute.Transaction()
@@ -68,7 +68,7 @@ Public Class Frmedit21
             MsgBox("บันทึกเรียบร้อย")
 
         Catch ex As Exception
-
+            App.msgBoxNew.msgSaveUnComplete()
         End Try
     End Sub
 
