@@ -82,25 +82,32 @@ Public Class Frmfind
         Select Case mccSelect.Value
             Case 2
                 sflid = "TN_Patern__Course.Patern_Name  "
+                gexfind.RootTable.Columns(4).DataMember = "Patern_Name"
                 txtFind.Visible = True : CalendarCombo1.Visible = False : Caltime.Visible = False
             Case 3
                 txtFind.Visible = True : CalendarCombo1.Visible = False : Caltime.Visible = False
                 sflid = "TN_Patern__Course.Patern_N "
+                gexfind.RootTable.Columns(4).DataMember = "Patern_N"
             Case 1
                 txtFind.Visible = True : CalendarCombo1.Visible = False : Caltime.Visible = False
                 sflid = "TN_Patern__Course.Patern_Code"
+                gexfind.RootTable.Columns(4).DataMember = "Patern_Code"
             Case 6
                 txtFind.Visible = True : CalendarCombo1.Visible = False : Caltime.Visible = False
                 sflid = "TN_Patern__Course.showweb "
+                gexfind.RootTable.Columns(4).DataMember = "showweb"
             Case 4
                 txtFind.Visible = True : CalendarCombo1.Visible = False : Caltime.Visible = False
                 sflid = "TN_Patern__Course.Trainstatus"
+                gexfind.RootTable.Columns(4).DataMember = "Trainstatus"
             Case 5
                 txtFind.Visible = True : CalendarCombo1.Visible = False : Caltime.Visible = False
                 sflid = "TN_Patern__Course.Stastusposi"
+                gexfind.RootTable.Columns(4).DataMember = "Stastusposi"
             Case 7
                 txtFind.Visible = True : CalendarCombo1.Visible = False : Caltime.Visible = False
                 sflid = "TN_Patern__Course.mixsee"
+                gexfind.RootTable.Columns(4).DataMember = "mixsee"
             Case 8
                 txtFind.Visible = True : CalendarCombo1.Visible = False : Caltime.Visible = False
                 sflid = "TN_InstitueTrain.InstitueTrainNameT"
@@ -120,6 +127,7 @@ Public Class Frmfind
             Case 12
                 txtFind.Visible = False : CalendarCombo1.Visible = True : Caltime.Visible = False
                 sflid = "TN_Patern__Course.Patern_Date"
+                gexfind.RootTable.Columns(4).DataMember = "Patern_Date"
                 tCOndit = sflid
                 If rdoCase.Checked = False Then
                     sflid = sflid + " =  '" + CalendarCombo1.Value.Date.ToString("s") + "'"
@@ -237,6 +245,8 @@ Public Class Frmfind
                     txtFind.Visible = False : CalendarCombo1.Visible = True : Caltime.Visible = False
                 Case 13
                     txtFind.Visible = False : CalendarCombo1.Visible = False : Caltime.Visible = True
+                Case Else
+                    txtFind.Visible = True : CalendarCombo1.Visible = False : Caltime.Visible = False
             End Select
         End If
     End Sub
