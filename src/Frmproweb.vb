@@ -52,6 +52,13 @@ Public Class Frmproweb
                     MsgBox("ไม่มีรหัสพนักงานนี้!!!")
                 End If
 
+            ElseIf Convert.ToString(MultiColumnCombo3.Value) = "" Then
+                If LangRe = "E" Then
+                    MsgBox("No have this course!!!")
+                Else
+                    MsgBox("ไม่มีหลักสูตรนี้!!!")
+                End If
+
             Else
                 ' Only the first matching person is used if one code matches several rows.
                 personid = CInt(ds.Tables("ff").Rows(0).Item(0))
@@ -98,6 +105,13 @@ Public Class Frmproweb
                 cry1.SQLQuery = sql
                 cry1.Action = 1
 
+            End If
+
+        ElseIf Convert.ToString(MultiColumnCombo3.Value) = "" AndAlso MultiColumnCombo3.Text <> "" Then
+            If LangRe = "E" Then
+                MsgBox("No have this course!!!")
+            Else
+                MsgBox("ไม่มีหลักสูตรนี้!!!")
             End If
 
         ElseIf MultiColumnCombo3.Text <> "" Then
