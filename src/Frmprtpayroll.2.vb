@@ -30,6 +30,7 @@ Partial Public Class Frmprtpayroll
         ' read the file while it is being written.
         f = New System.IO.FileStream(Application.StartupPath + "\Error.txt", IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.Read)
         Dim stinfo As New IO.StreamWriter(f)
+        Try
         error_list = New List(Of ListError)
         a = 0
         j = 0
@@ -199,12 +200,15 @@ Partial Public Class Frmprtpayroll
             stinfo.WriteLine(item.Person)
         Next
 
+        Finally
+            ' The writer is closed before FileInfo reads the length, so the size includes
+            ' everything written.
+            stinfo.Close()
+            f.Close()
+        End Try
+
         xgp1.Visible = False
         xgp2.Visible = False
-        ' The writer is closed before FileInfo reads the length, so the size includes everything
-        ' written.
-        stinfo.Close()
-        f.Close()
         d = New System.IO.FileInfo(Application.StartupPath + "\Error.txt")
 
         If d.Length > 0 Then
