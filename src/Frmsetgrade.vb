@@ -98,7 +98,6 @@ Public Class Frmsetgrade
 
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Close()
         For Each dr13 As DataRow In ds.Tables("pcog").Rows
             If dr13.RowState = DataRowState.Modified Then
                 If dr13("Trainstatus") = True Then
