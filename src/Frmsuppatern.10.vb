@@ -11,8 +11,8 @@ Partial Public Class Frmsuppatern
 
     ''' <summary>
     ''' Raised on every change to TextBox15's text, including changes made in code, so each
-    ''' keystroke repeats the full save and, on success, shows the confirmation. TextBox16, 17 and
-    ''' 18 run the same steps, so a change to one handler must be copied to the other three.
+    ''' keystroke repeats the full save; the confirmation shows only for a save that no text box
+    ''' started. TextBox16, 17 and 18 run the same steps, so a change to one handler must be copied to the other three.
     ''' </summary>
     Private Sub TextBox15_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox15.TextChanged
         Dim ssql As String
@@ -104,7 +104,7 @@ Partial Public Class Frmsuppatern
             cExecute.CommitTransaction()
             ' The confirmation depends only on this last update succeeding. Failures in the t, tt1
             ' and adddbtl steps above are swallowed and do not prevent it.
-            MsgBox("บันทึกเรียบร้อย")
+            If Not TypeOf sender Is TextBox Then MsgBox("บันทึกเรียบร้อย")
         Catch ex As Exception
         End Try
         ' This runs after every attempt, successful or not, because the Try above swallows all
@@ -190,7 +190,7 @@ Partial Public Class Frmsuppatern
             cExecute.Transaction()
             cExecute.ExecuteNonQuery()
             cExecute.CommitTransaction()
-            MsgBox("บันทึกเรียบร้อย")
+            If Not TypeOf sender Is TextBox Then MsgBox("บันทึกเรียบร้อย")
         Catch ex As Exception
         End Try
         unlocktool()
@@ -272,7 +272,7 @@ Partial Public Class Frmsuppatern
             cExecute.Transaction()
             cExecute.ExecuteNonQuery()
             cExecute.CommitTransaction()
-            MsgBox("บันทึกเรียบร้อย")
+            If Not TypeOf sender Is TextBox Then MsgBox("บันทึกเรียบร้อย")
         Catch ex As Exception
         End Try
         unlocktool()
@@ -356,7 +356,7 @@ Partial Public Class Frmsuppatern
             cExecute.Transaction()
             cExecute.ExecuteNonQuery()
             cExecute.CommitTransaction()
-            MsgBox("บันทึกเรียบร้อย")
+            If Not TypeOf sender Is TextBox Then MsgBox("บันทึกเรียบร้อย")
         Catch ex As Exception
         End Try
         unlocktool()
