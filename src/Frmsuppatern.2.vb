@@ -40,10 +40,10 @@ Partial Public Class Frmsuppatern
                     End Try
                     da.GetDataset(ds, sql, "nnd")
                     Try
-                        ' When the lookup returns no row, nnd keeps its value from the previous
-                        ' call.
+                        ' When the lookup returns no row, nnd shows "-".
                         nnd = ds.Tables("nnd").Rows(0).Item(0)
                     Catch ex As Exception
+                        nnd = "-"
                     End Try
                 End If
                 If Trim(myRow("Company_Amphur") & "") = "" Then
@@ -122,6 +122,7 @@ Partial Public Class Frmsuppatern
                     Try
                         nnd = ds.Tables("nnd").Rows(0).Item(0)
                     Catch ex As Exception
+                        nnd = "-"
                     End Try
                 End If
                 If Trim(myRow("Company_Amphur") & "") = "" Then
@@ -136,6 +137,7 @@ Partial Public Class Frmsuppatern
                     Try
                         nna = ds.Tables("nna").Rows(0).Item(0)
                     Catch ex As Exception
+                        nna = "-"
                     End Try
                 End If
                 If Trim(myRow("Company_Province") & "") = "" Then
@@ -150,13 +152,14 @@ Partial Public Class Frmsuppatern
                     Try
                         nnc = ds.Tables("nnc").Rows(0).Item(0)
                     Catch ex As Exception
+                        nnc = "-"
                     End Try
                 End If
                 ' nnc, nnd and nna are filled above. An empty field gives "-".
                 cry1.Formulas(1) = "Country =  '" & nnc & "'   "
-                cry1.Formulas(2) = "Nameofthis =  '" & myRow("Company_NameT") & "'   "
-                cry1.Formulas(2333) = "hon1 =  '" & myRow("Company_NameT") & "'   "
-                cry1.Formulas(2334) = "ngg =  '" & TextBox8.Text & "'   "
+                cry1.Formulas(2) = "Nameofthis =  '" & Replace(myRow("Company_NameT") & "", "'", "''") & "'   "
+                cry1.Formulas(2333) = "hon1 =  '" & Replace(myRow("Company_NameT") & "", "'", "''") & "'   "
+                cry1.Formulas(2334) = "ngg =  '" & Replace(TextBox8.Text & "", "'", "''") & "'   "
                 year = ccmYear1.Value.Year.ToString
                 ' Same conversion as the address text: 2024 becomes 2567 before it goes into the
                 ' report formula, while a year already at or above 2500 passes unchanged.
