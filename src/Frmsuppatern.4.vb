@@ -5,7 +5,7 @@ Partial Public Class Frmsuppatern
         Dim count, i As Integer
         If b1 = "s" Then
             Dim dr As DataRow
-            For Each dr In ds.Tables("Grid4").Rows
+            For Each dr In ds.Tables("Grid4").Select()
                 GridEX2.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
                 GridEX2.Delete()
                 GridEX2.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.False
