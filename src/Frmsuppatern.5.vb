@@ -136,11 +136,10 @@ Partial Public Class Frmsuppatern
             Next
             If mccSelect.Text <> "" And MultiColumnCombo1.Text <> "" Then
                 ' Budgets are summed per training row, so a person on three courses adds three
-                ' budgets. This query limits by month and company but not by year or training
-                ' type.
-                sql = "select sexid,Patern_Budget  from Pnt_person, TN_TrainPerson,TN_Patern__Course where datepart(month , patern_date) >= '" & h1 & "'and datepart(month , patern_date) <='" & h2 & "' and Pnt_person.personid = '" & row1.Item("personid") & "'  and TN_Patern__Course.patern_id = TN_TrainPerson.patern_id and TN_TrainPerson.personid = Pnt_person.personid  and TN_Patern__Course.ftfy1 = 1 and TN_Patern__Course.ftfy2 = 1 and TN_Patern__Course.companyid = " & CompanyID & "   "
+                ' budgets. This query limits by month, year, training type and company.
+                sql = "select sexid,Patern_Budget  from Pnt_person, TN_TrainPerson,TN_Patern__Course where datepart(month , patern_date) >= '" & h1 & "'and datepart(month , patern_date) <='" & h2 & "' and datepart(year , patern_date) = '" & ccmYear1.Value.Year & "' and Pnt_person.personid = '" & row1.Item("personid") & "'  and TN_Patern__Course.patern_id = TN_TrainPerson.patern_id and TN_TrainPerson.personid = Pnt_person.personid  and TN_Patern__Course.ftfy1 = 1 and TN_Patern__Course.ftfy2 = 1 and TN_Patern__Course.TN_Type_PaternID = 3 and TN_Patern__Course.companyid = " & CompanyID & "   "
             Else
-                sql = "select sexid,Patern_Budget  from Pnt_person, TN_TrainPerson,TN_Patern__Course where  Pnt_person.personid = '" & row1.Item("personid") & "'  and TN_Patern__Course.patern_id = TN_TrainPerson.patern_id and TN_TrainPerson.personid = Pnt_person.personid  and TN_Patern__Course.ftfy1 = 1 and TN_Patern__Course.ftfy2 = 1 and TN_Patern__Course.companyid = " & CompanyID & "   "
+                sql = "select sexid,Patern_Budget  from Pnt_person, TN_TrainPerson,TN_Patern__Course where datepart(year , patern_date) = '" & ccmYear1.Value.Year & "' and  Pnt_person.personid = '" & row1.Item("personid") & "'  and TN_Patern__Course.patern_id = TN_TrainPerson.patern_id and TN_TrainPerson.personid = Pnt_person.personid  and TN_Patern__Course.ftfy1 = 1 and TN_Patern__Course.ftfy2 = 1 and TN_Patern__Course.TN_Type_PaternID = 3 and TN_Patern__Course.companyid = " & CompanyID & "   "
             End If
             Try
                 ds.Tables("sim3f").Clear()
@@ -227,8 +226,8 @@ Partial Public Class Frmsuppatern
                     h2 = 12
             End Select
             ' Each result row is one person and one qualifying course name, so a person who
-            ' qualifies in two courses appears twice. The budget loop below then runs once for
-            ' each of those rows.
+            ' qualifies in two courses appears twice. The budget loop below adds each person's
+            ' budgets only once.
             sql = "select  distinct  personid , sum(patern_hour) as ss ,patern_name,TN_Type_PaternID" & _
                    " FROM TN_TrainPerson INNER JOIN" & _
                     " TN_Patern__Course ON TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID" & _
@@ -258,7 +257,12 @@ Partial Public Class Frmsuppatern
 
         da.GetDataset(ds, sql, "Co3")
         Dim c, d As Integer
+        Dim seen As New System.Collections.Generic.List(Of String)
         For Each row1 As DataRow In ds.Tables("Co3").Rows
+            If seen.Contains(row1.Item("personid").ToString()) Then
+                Continue For
+            End If
+            seen.Add(row1.Item("personid").ToString())
             ' This budget total covers the whole selected year for type 3, whatever month range
             ' was chosen.
             sql = "select sexid,Patern_Budget  from Pnt_person, TN_TrainPerson,TN_Patern__Course where datepart(year , patern_date) = '" & ccmYear1.Value.Year & "' and      Pnt_person.personid = '" & row1.Item("personid") & "'  and TN_Patern__Course.patern_id = TN_TrainPerson.patern_id and TN_TrainPerson.personid = Pnt_person.personid  and TN_Patern__Course.ftfy1 = 1 and TN_Patern__Course.ftfy2 = 1 and TN_Patern__Course.TN_Type_PaternID = 3 and TN_Patern__Course.companyid = " & CompanyID & "   "
