@@ -58,7 +58,7 @@ Partial Public Class Frmsuppatern
 
     ''' <summary>Saves the header fields (account digits, business type, contacts) as the text boxes do.</summary>
     Private Sub Data_Save()
-        TextBox11_TextChanged(TextBox11, EventArgs.Empty)
+        TextBox11_TextChanged(Me, EventArgs.Empty)
     End Sub
 
     Private Sub TextBox10_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox10.TextChanged, TextBox19.TextChanged

@@ -11,7 +11,8 @@ Partial Public Class Frmsuppatern
 
     ''' <summary>
     ''' TextChanged fires on every keystroke and on any change to Text made in code. Each character
-    ''' typed here rewrites all the saved fields, runs adddbtl and shows the confirmation. The
+    ''' typed here rewrites all the saved fields and runs adddbtl; the confirmation, and the error of
+    ''' the last update, show only for a save that no text box started (Data_Save). The
     ''' handlers for TextBox12, 13 and 14 repeat this body exactly, so a change here must be made in
     ''' all four.
     ''' </summary>
@@ -35,6 +36,7 @@ Partial Public Class Frmsuppatern
 
 
             Catch ex As Exception
+                MsgBox(ex.Message)
 
             End Try
         Else
@@ -95,6 +97,7 @@ Partial Public Class Frmsuppatern
 
             Call adddbtl()
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
@@ -119,10 +122,11 @@ Partial Public Class Frmsuppatern
 
             ' The confirmation is shown only when this last update succeeds. An earlier step may
             ' have failed even though the message appears.
-            MsgBox("บันทึกเรียบร้อย")
+            If Not TypeOf sender Is TextBox Then MsgBox("บันทึกเรียบร้อย")
 
 
         Catch ex As Exception
+            If Not TypeOf sender Is TextBox Then MsgBox(ex.Message)
 
         End Try
         ' This call sits outside every Try, so the toolbar is re-enabled whether or not any save
@@ -152,6 +156,7 @@ Partial Public Class Frmsuppatern
 
 
             Catch ex As Exception
+                MsgBox(ex.Message)
 
             End Try
         Else
@@ -229,7 +234,7 @@ Partial Public Class Frmsuppatern
             cExecute.ExecuteNonQuery()
             cExecute.CommitTransaction()
 
-            MsgBox("บันทึกเรียบร้อย")
+            If Not TypeOf sender Is TextBox Then MsgBox("บันทึกเรียบร้อย")
 
 
         Catch ex As Exception
@@ -259,6 +264,7 @@ Partial Public Class Frmsuppatern
 
 
             Catch ex As Exception
+                MsgBox(ex.Message)
 
             End Try
         Else
@@ -334,7 +340,7 @@ Partial Public Class Frmsuppatern
             cExecute.ExecuteNonQuery()
             cExecute.CommitTransaction()
 
-            MsgBox("บันทึกเรียบร้อย")
+            If Not TypeOf sender Is TextBox Then MsgBox("บันทึกเรียบร้อย")
 
         Catch ex As Exception
 
@@ -361,6 +367,7 @@ Partial Public Class Frmsuppatern
 
 
             Catch ex As Exception
+                MsgBox(ex.Message)
 
             End Try
         Else
@@ -437,7 +444,7 @@ Partial Public Class Frmsuppatern
             cExecute.ExecuteNonQuery()
             cExecute.CommitTransaction()
 
-            MsgBox("บันทึกเรียบร้อย")
+            If Not TypeOf sender Is TextBox Then MsgBox("บันทึกเรียบร้อย")
 
         Catch ex As Exception
 
