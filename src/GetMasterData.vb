@@ -94,14 +94,7 @@ Public Class GetMasterData
 
         sql = "select * from TN_Typeperson Order By idtype"
 
-        ' Here and in Getpersontr, GetCourse and GetTN_Tmppass a failing query is swallowed, and
-        ' the caller gets the dataset with the table empty or absent. The other methods let the
-        ' exception reach the caller.
-        Try
-            daName.getDataset(dsName, sql, "typetest")
-        Catch ex As Exception
-
-        End Try
+        daName.getDataset(dsName, sql, "typetest")
         Return dsName
     End Function
     Function Getpersontr(ByVal dsName As DataSet, ByVal daName As Object) As DataSet
@@ -116,11 +109,7 @@ Public Class GetMasterData
         ' that share a PersonCode next to each other.
         sql = "select  personid,PersonCode,FnameT,LnameT,StartDate from pnt_person where ResignStatus = 1 " & _
         " Order By personcode,companyid"
-        Try
-            daName.getDataset(dsName, sql, "personpp")
-        Catch ex As Exception
-
-        End Try
+        daName.getDataset(dsName, sql, "personpp")
         Return dsName
     End Function
 
@@ -132,11 +121,7 @@ Public Class GetMasterData
 
         End Try
         sqlStr = "select *  from TN_Course"
-        Try
-            da_Table.GetDataset(ds_Table, sqlStr, "TN_Course")
-        Catch ex As Exception
-
-        End Try
+        da_Table.GetDataset(ds_Table, sqlStr, "TN_Course")
         Return ds_Table
     End Function
 
@@ -369,10 +354,7 @@ Public Class GetMasterData
         Catch ex As Exception
         End Try
         sqlStr = "select *  from TN_Tmppass "
-        Try
-            da_Table.GetDataset(ds_Table, sqlStr, "TN_Tmppass")
-        Catch ex As Exception
-        End Try
+        da_Table.GetDataset(ds_Table, sqlStr, "TN_Tmppass")
         Return ds_Table
     End Function
 
