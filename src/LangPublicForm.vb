@@ -188,7 +188,7 @@ Public Class LangPublicForm
         arr.Add("การตั้งค่า", "Setting")
         arr.Add("การประเมินเกรดอัตโนมัติ", "Autonomatic grading evaluation")
         arr.Add("กำหนดสิทธิ์ในเว็ป(เรื่องการขออนุมัติหลักสูตร)", "Set permissions for web(Approve training course)")
-        arr.Add("ประเภทสิทธิ์ที่กำหนด", "Autonomatic grading evaluation")
+        arr.Add("ประเภทสิทธิ์ที่กำหนด", "Permission type")
         arr.Add("อัตโนมัติ", "Autonomatic")
         arr.Add("กำหนดประเมินหลังจบการอบรม(Web)", "Feed Back Training Evaluation(Web)")
         arr.Add("ระดับของรหัสกลุ่ม", "Level of Group")
@@ -208,7 +208,7 @@ Public Class LangPublicForm
         arr.Add("ขอบเขต", "Scope")
         ' GetText always trims its input before the lookup, so only keys without leading or
         ' trailing spaces can ever be matched.
-        arr.Add("ขอบเขตการทำงาน ", "Scope of work")
+        arr.Add("ขอบเขตการทำงาน", "Scope of work")
         arr.Add("ข้อมูลการฝึกอบรม", "Training data")
         arr.Add("ข้อมูลวิทยากร", "Instructor information")
         arr.Add("คนที่", "No.")
