@@ -173,7 +173,7 @@ Public Class frmEmpAddCourse
 
         End If
 
-        sql = "select Patern_Name,Patern_ID,Patern_N,Patern_Date,Patern_End from TN_Patern__Course where CompanyID = " & CompanyID & " and Course_ID ='" & Val(MccCourse.Value) & "' and Trainstatus = 0 and Patern_ID not in (" & GraidstrToTal & ")     "
+        sql = "select Patern_Name,Patern_ID,Patern_N,Patern_Date,Patern_End from TN_Patern__Course where CompanyID = " & CompanyID & " and Course_ID ='" & Val(MccCourse.Value) & "' and Trainstatus = 0" & IIf(GraidstrToTal <> "", " and Patern_ID not in (" & GraidstrToTal & ")", "") & "     "
 
         Try
             ds.Tables("paterncombo").Clear()
@@ -192,7 +192,7 @@ Public Class frmEmpAddCourse
 
     Private Sub getgridpatbo()
         Dim N As Integer
-        sql = "select Patern_Name,Patern_ID,Patern_N,Patern_Date,Patern_End from TN_Patern__Course where CompanyID = " & CompanyID & " and Patern_ID ='" & Val(MultiColumnCombo1.Value) & "' and Trainstatus = 0  and Patern_ID not in (" & GraidstrToTal & ")  "
+        sql = "select Patern_Name,Patern_ID,Patern_N,Patern_Date,Patern_End from TN_Patern__Course where CompanyID = " & CompanyID & " and Patern_ID ='" & Val(MultiColumnCombo1.Value) & "' and Trainstatus = 0" & IIf(GraidstrToTal <> "", "  and Patern_ID not in (" & GraidstrToTal & ")", "") & "  "
 
         Try
             ds.Tables("patbo").Clear()
@@ -349,7 +349,11 @@ Public Class frmEmpAddCourse
                     row("Patern_ID") = dt_temp4
                 End If
 
-                row("Patern_End") = dt_temp3
+                If dt_temp3 = "" Then
+                    row("Patern_End") = System.DBNull.Value
+                Else
+                    row("Patern_End") = dt_temp3
+                End If
                 If dt_temp1 = "" Then
                     row("Patern_N") = System.DBNull.Value
                 Else
@@ -442,12 +446,12 @@ Public Class frmEmpAddCourse
 
                         Exit Sub
                     End If
+                    row.Delete()
                 End If
-                GridEX2.Delete()
                 GridEX2.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.False
             Next
-            ' The value "1" is cleared again at the end of getpatern.
-            GraidstrToTal = "1"
+            ' An empty list makes getpatern show every open session.
+            GraidstrToTal = ""
 
             Call getpatern()
 
@@ -459,8 +463,15 @@ Public Class frmEmpAddCourse
 
                 ' Column 5 is Trainstatus. Each Delete removes the current row and moves to the
                 ' next, so this walks the grid top to bottom and stops at the first held session.
-                Trainstatuss = GridEX2.GetValue(5)
+                Trainstatuss = Trim(GridEX2.GetValue(5) & "") <> "" AndAlso CBool(GridEX2.GetValue(5))
                 If Trainstatuss = False Then
+                    row = ds.Tables("patern").NewRow()
+                    row("Patern_ID") = GridEX2.GetValue("Column5")
+                    row("Patern_End") = GridEX2.GetValue("Column4")
+                    row("Patern_N") = GridEX2.GetValue("Column2")
+                    row("Patern_Date") = GridEX2.GetValue("Column3")
+                    row("Patern_Name") = GridEX2.GetValue("Column1")
+                    ds.Tables("patern").Rows.Add(row)
                     GridEX2.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
                     GridEX2.Delete()
                     GridEX2.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.False
@@ -566,6 +577,7 @@ Public Class frmEmpAddCourse
                 cExecute.ExecuteNonQuery()
             End If
         Next
+        ds.Tables("Grid4").AcceptChanges()
         App.msgBoxNew.msgSaveComplete()
     End Sub
 
