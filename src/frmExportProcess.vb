@@ -26,7 +26,7 @@ Public Class frmExportProcess
             ExcelBook = ExcelApp.Workbooks.Add()
             ExcelSheet = ExcelBook.Worksheets("sheet1")
             TOT_RECORD = gdxExport.RecordCount
-            myrange = ExcelSheet.Range("A1", "Z" & TOT_RECORD)
+            myrange = ExcelSheet.Range("A1", "Z" & (TOT_RECORD + 1))
 
             Re = 0
             Cur = 1
@@ -79,6 +79,8 @@ Public Class frmExportProcess
             ExcelApp.Visible = True
             XtraProgressBar1.Visible = False
         Catch ex As Exception
+            ExcelApp.DisplayAlerts = False
+            ExcelApp.Quit()
             MsgBox(Err.Description)
         End Try
         ' The form closes after the export whether it succeeded or failed.
@@ -88,7 +90,11 @@ Public Class frmExportProcess
         If LangRe = "E" Then Me.Text = "Export Excel Now"
     End Sub
 
+    Private exportStarted As Boolean = False
+
     Private Sub frmExportProcess_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        If exportStarted Then Exit Sub
+        exportStarted = True
         ExportExcel()
     End Sub
 End Class

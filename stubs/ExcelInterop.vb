@@ -8,6 +8,9 @@ Namespace Microsoft.Office.Interop.Excel
         Public Shared Property LastCreated As Application
         Public ReadOnly Property Workbooks As New Workbooks
         Private _visible As Boolean
+        Private _window As System.Windows.Forms.Form
+        ''' <summary>Kept only to be set; this stand-in never asks anything.</summary>
+        Public Property DisplayAlerts As Boolean = True
 
         Public Sub New()
             LastCreated = Me
@@ -31,10 +34,18 @@ Namespace Microsoft.Office.Interop.Excel
                     Next
                     w.Controls.Add(tabs)
                     w.Show()
+                    _window = w
                 End If
                 _visible = value
             End Set
         End Property
+
+        ''' <summary>Ends the application: closes its window if one is shown.</summary>
+        Public Sub Quit()
+            If _window IsNot Nothing Then _window.Close()
+            _window = Nothing
+            _visible = False
+        End Sub
     End Class
 
     Public Class ApplicationClass
