@@ -34,6 +34,7 @@ Partial Public Class frmImportCheckup
             dt.Columns(2).AutoIncrement = True
             dt.Columns(2).AutoIncrementStep = 1
             dt.Columns(2).AutoIncrementSeed = 1
+            If ds_.Tables.Contains("showname") Then ds_.Tables.Remove("showname")
             ds_.Tables.Add(dt)
 
             dr = ds_.Tables("showname").NewRow()
@@ -67,6 +68,7 @@ Partial Public Class frmImportCheckup
 
             GridEX1.DropDowns(0).SetDataBinding(ds_, "showname")
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
 
         End Try
 
