@@ -194,6 +194,10 @@ Partial Public Class frmImportCheckup
                                             MsgBox("ไม่สามารถบันทึก Tmp_PassName = " & dr(6) & " ได้!!!กรุณาตรวจสอบ")
                                             ' Ends the whole import here; rows already inserted
                                             ' stay committed.
+                                            xgp1.Visible = False
+                                            xgp2.Visible = False
+                                            swOut.Close()
+                                            fsOut.Close()
                                             Exit Sub
                                         End Try
                                     End If
@@ -237,13 +241,13 @@ Partial Public Class frmImportCheckup
                                         cExecute.Transaction()
                                         cExecute.ExecuteNonQuery()
                                         cExecute.CommitTransaction()
+                                        ' Raised only after the insert commits.
+                                        XX += 1
 
                                     Catch ex As Exception
                                         cExecute.RollbackTransaction()
+                                        Error_Count += 1
                                     End Try
-                                    ' Raised even when the insert failed and rolled back, so the
-                                    ' imported count can include failed inserts.
-                                    XX += 1
                                 End If
                             Else
                                 Error_Count += 1
