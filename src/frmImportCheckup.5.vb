@@ -135,6 +135,9 @@ Partial Public Class frmImportCheckup
 
                                     Catch ex As Exception
                                         cExecute.RollbackTransaction()
+                                        ik += 1
+                                        no -= 1
+                                        Continue For
                                     End Try
                                 Else
                                     ' no grows for every professor handled per pattern, whether
@@ -288,8 +291,8 @@ Partial Public Class frmImportCheckup
                         If Val(GridEX1.RecordCount) > 0 Then
                             ' These are declared without an initializer inside the loop, so VB
                             ' keeps their values from the previous row. A failed group or company
-                            ' lookup leaves the last found ID in place; both are 0 only until the
-                            ' first lookup succeeds.
+                            ' lookup marks the row as failed, so no course is inserted with a
+                            ' stale ID.
                             Dim Group_ID As Integer
                             Dim get_id_org As Integer
                             ' A course counts as existing only when both code (column 0) and name
@@ -303,8 +306,7 @@ Partial Public Class frmImportCheckup
                             End Try
 
                             da.GetDataset(ds, sqlStr, "ckH")
-                            If ds.Tables("ckH").Rows.Count = 0 Then
-                                no += 1
+                            Dim lookupFailed As Boolean = False
                                 sql = "select Group_ID  from TN_GroupCourse where Group_code = '" & Replace(dr2(2) & "", "'", "''") & "'  "
                                 Try
                                     ds.Tables("gid").Clear()
@@ -316,6 +318,7 @@ Partial Public Class frmImportCheckup
                                     da_Find.GetDataset(ds, sql, "gid")
                                     Group_ID = ds.Tables("gid").Rows(0).Item(0)
                                 Catch ex As Exception
+                                    lookupFailed = True
 
                                 End Try
                                 sql = "select ID_Company from COM_Company where  Company_code = '" & Replace(dr2(4) & "", "'", "''") & "'"
@@ -331,9 +334,13 @@ Partial Public Class frmImportCheckup
 
 
                                 Catch ex As Exception
-
+                                    lookupFailed = True
                                 End Try
 
+                            If lookupFailed Then
+                                ik += 1
+                            ElseIf ds.Tables("ckH").Rows.Count = 0 Then
+                                no += 1
                                 Try
 
                                     cExecute = New connExecute
@@ -373,9 +380,8 @@ Partial Public Class frmImportCheckup
                                         cExecute.sqlParameter_Value("@p1", "NV", dr2(0) & "")
                                         cExecute.sqlParameter_Value("@p2", "NV", dr2(1) & "")
                                         cExecute.sqlParameter_Value("@p3", "NV", dr2(3) & "")
-                                        ' This branch does not look up Group_ID and get_id_org, so
-                                        ' they still hold the values from the last row that went
-                                        ' through the lookups above.
+                                        ' Group_ID and get_id_org hold this row's own lookups made
+                                        ' above.
                                         cExecute.sqlParameter_Value("@p4", "NM", Group_ID)
                                         cExecute.sqlParameter_Value("@p5", "NM", get_id_org)
 
