@@ -22,6 +22,7 @@ Partial Public Class frmImportCheckup
         ' this run.
         Dim fsstic As New FileStream(Application.StartupPath & "\Error.txt", FileMode.Create, FileAccess.Write, FileShare.Read)
         Dim sw As New StreamWriter(fsstic)
+        Try
         Dim LE As New List(Of ListError)
         ' Only these two values of name start an import. Any other value writes nothing, so the
         ' log stays empty and Notepad is not opened.
@@ -72,6 +73,9 @@ Partial Public Class frmImportCheckup
 
                                 Catch ex As Exception
                                     cExecute.RollbackTransaction()
+                                    No_ok -= 1
+                                    No_No += 1
+                                    sw.WriteLine(dt(0) & " : " & ex.Message)
                                 End Try
                             Else
                                 ' This is counted as transferred before the user answers. It is
@@ -129,9 +133,11 @@ Partial Public Class frmImportCheckup
         End Select
         xgp1.Visible = False
         xgp2.Visible = False
+        Finally
         ' The writers are closed first so that FileInfo sees the flushed length.
         sw.Close()
         fsstic.Close()
+        End Try
         Dim finfo As New System.IO.FileInfo(Application.StartupPath & "\Error.txt")
         If finfo.Length > 0 Then
             System.Diagnostics.Process.Start("notepad.exe", Application.StartupPath & "\Error.txt")
