@@ -20,6 +20,7 @@ Partial Public Class frmImportCheckup
 
         ' Only these two exact values run the import. Any other value skips straight to closing an
         ' empty summary file, so Notepad is not opened.
+        Try
         Select Case name
             Case "xlsx", ".xls"
                 Dim col As Integer
@@ -68,8 +69,8 @@ Partial Public Class frmImportCheckup
                         If Val(GridEX1.RecordCount) > 0 Then
 
                             Dim check() As String
-                            Dim YearIN As Date
-                            Dim YearIN2 As Date
+                            Dim YearIN As Date = Nothing
+                            Dim YearIN2 As Date = Nothing
                             Dim lsYearIN As String
                             Dim lsYearIN2 As String
                             Try
@@ -96,7 +97,7 @@ Partial Public Class frmImportCheckup
 
                                         lsYearIN2 = check(0) & "/" & check(1) & "/" & check(2)
                                     Catch ex As Exception
-                                        dtt.Rows(jkl - 1).SetColumnError(0, "วันที่ผิด")
+                                        If dtt.Rows.Count >= jkl Then dtt.Rows(jkl - 1).SetColumnError(0, "วันที่ผิด")
                                         lsError = lsError + CStr(jkl) & " : " & ex.Message
                                         countdatewrong += 1
                                     End Try
@@ -125,7 +126,7 @@ Partial Public Class frmImportCheckup
 
                                         lsYearIN2 = check(0) & "/" & check(1) & "/" & check(2)
                                     Catch ex As Exception
-                                        dtt.Rows(jkl - 1).SetColumnError(0, "วันที่ผิด")
+                                        If dtt.Rows.Count >= jkl Then dtt.Rows(jkl - 1).SetColumnError(0, "วันที่ผิด")
                                         lsError = lsError + CStr(jkl) & " : " & ex.Message
                                         countdatewrong += 1
                                     End Try
@@ -168,11 +169,14 @@ Partial Public Class frmImportCheckup
                                     ds.Tables("ckHee").Clear()
                                 Catch : End Try
                                 da.GetDataset(ds, sqlStr, "ckHee")
-                                ' If no course matches, the swallowed exception leaves p1_p at its
-                                ' value from the previous row, or 0 on the first.
+                                ' If no course matches, the row is counted as not transferred
+                                ' and skipped.
                                 Try
                                     p1_p = ds.Tables("ckHee").Rows(0)("patern_id")
-                                Catch : End Try
+                                Catch
+                                    c = c + 1
+                                    Continue For
+                                End Try
 
                                 ' The code format depends on TextBox3. "spsc" left-pads to 5
                                 ' digits, so "123" becomes "00123". "sus" pads 7-character codes
@@ -202,6 +206,7 @@ Partial Public Class frmImportCheckup
                                 Catch ex As Exception
                                     c = c + 1
                                     p1_id = 0
+                                    Continue For
                                 End Try
 
                                 Try
@@ -228,6 +233,7 @@ Partial Public Class frmImportCheckup
                                     cExecute.ExecuteNonQuery()
                                     cExecute.CommitTransaction()
                                     countRow = 1
+                                    b += 1
                                 Catch ex As Exception
                                     MsgBox("มีข้อมูลที่ผิดพลาด " & ex.Message & "!!!")
                                     ' msgChkout decides what happens after a failed insert. True
@@ -371,6 +377,11 @@ Partial Public Class frmImportCheckup
                 Next
 
         End Select
+        Catch
+            writer.Close()
+            sw.Close()
+            Throw
+        End Try
         xgp1.Visible = False
         xgp2.Visible = False
         writer.Close()
