@@ -109,9 +109,11 @@ Partial Public Class frmImportCheckup
                                     patsperattime = ""
                                 End If
                             Catch ex As Exception
-                                ' Fallback when the text path throws: the cell is converted with
-                                ' CDate and passed through ConvertDate instead.
-                                datetimp = ConvertDate(CDate(dr(4)))
+                                ' Fallback when the text path throws: a cell that reads as a date is
+                                ' converted with CDate and passed through ConvertDate instead.
+                                If IsDate(dr(4)) Then
+                                    datetimp = ConvertDate(CDate(dr(4)))
+                                End If
                             End Try
                             Try
                                 ' Column 6 is the end date, parsed by the same rules as the start
@@ -141,7 +143,9 @@ Partial Public Class frmImportCheckup
                                     patsperattime = ""
                                 End If
                             Catch ex As Exception
-                                datetimp2 = ConvertDate(CDate(dr(6)))
+                                If IsDate(dr(6)) Then
+                                    datetimp2 = ConvertDate(CDate(dr(6)))
+                                End If
                             End Try
                             ' A row counts as new only when no session exists with the same name
                             ' (column 3), start date and end date; matching rows are skipped and
@@ -197,6 +201,7 @@ Partial Public Class frmImportCheckup
                                     cidn = CInt(ds.Tables("gid").Rows(0)(0))
                                 Catch ex As Exception
                                     MsgBox("รหัสหมวดไม่มี!!!")
+                                    sw.Close()
                                     Exit Sub
                                 End Try
 
@@ -213,6 +218,7 @@ Partial Public Class frmImportCheckup
                                     courseid = CInt(ds.Tables("ID_Company1").Rows(0)(0))
                                 Catch ex As Exception
                                     MsgBox("รหัสหัวข้อไม่มี!!!")
+                                    sw.Close()
                                     Exit Sub
                                 End Try
                                 '' ประเภท
@@ -280,6 +286,7 @@ Partial Public Class frmImportCheckup
 
                                             MsgBox("ไม่สามารถบันทึก InstitueTrainNameT = " & dr(10) & " ได้!!!กรุณาตรวจสอบ")
                                             delePat()
+                                            sw.Close()
                                             Exit Sub
                                         End Try
 
@@ -329,6 +336,7 @@ Partial Public Class frmImportCheckup
 
                                             MsgBox("ไม่สามารถบันทึก Organize_NameT = " & dr(12) & " ได้!!!กรุณาตรวจสอบ")
                                             delePat()
+                                            sw.Close()
                                             Exit Sub
                                         End Try
 
@@ -349,6 +357,7 @@ Partial Public Class frmImportCheckup
                                 Catch ex As Exception
                                     MsgBox("ไม่มี TN_Type_PaternName = " & dr(13) & " ได้!!!กรุณาตรวจสอบ")
                                     delePat()
+                                    sw.Close()
                                     Exit Sub
                                 End Try
 
@@ -421,7 +430,7 @@ Partial Public Class frmImportCheckup
                                     Dim sar2 As Double = 0
                                     cExecute.sqlParameter_Value("@p18", "B", CDbl(sar1))
                                     cExecute.sqlParameter_Value("@p19", "B", CDbl(sar2))
-                                    cExecute.sqlParameter_Value("@p20", "NV", CStr(dr(3)).Replace("'", "''") & "")
+                                    cExecute.sqlParameter_Value("@p20", "NV", CStr(dr(3)) & "")
                                     Dim sar11 As Double = 0
                                     Dim sar12 As Double = 0
                                     Dim sar13 As Double = 0
@@ -455,6 +464,9 @@ Partial Public Class frmImportCheckup
                                         Exit Sub
                                     End If
                                     cExecute.RollbackTransaction()
+                                    NewSumrow = NewSumrow - 1
+                                    NewnonSumrow = NewnonSumrow + 1
+                                    patid = 1
                                 End Try
                             Else
                             End If
