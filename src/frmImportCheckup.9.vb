@@ -95,11 +95,11 @@ Partial Public Class frmImportCheckup
                         cn.sqlParameter_Value("@p2", "NV", Replace(row(0) & "", "'", ""))
 
 
-                        ' A failed update is ignored, and the loop goes on to the next pair.
+                        ' A failed update is recorded, and the loop goes on to the next pair.
                         Try
                             cn.ExecuteNonQuery()
                         Catch ex As Exception
-
+                            Listerror.Add(ex.Message)
                         End Try
                     End If
 
@@ -127,7 +127,7 @@ Partial Public Class frmImportCheckup
                         Try
                             cn.ExecuteNonQuery()
                         Catch ex As Exception
-
+                            Listerror.Add(ex.Message)
                         End Try
                     End If
 
@@ -155,7 +155,7 @@ Partial Public Class frmImportCheckup
                         Try
                             cn.ExecuteNonQuery()
                         Catch ex As Exception
-
+                            Listerror.Add(ex.Message)
                         End Try
                     End If
 
@@ -184,7 +184,7 @@ Partial Public Class frmImportCheckup
                         Try
                             cn.ExecuteNonQuery()
                         Catch ex As Exception
-
+                            Listerror.Add(ex.Message)
                         End Try
                     End If
 
@@ -210,8 +210,12 @@ Partial Public Class frmImportCheckup
         Next '--------------- Loop Result
         xgp1.Visible = False
         xgp2.Visible = False
-        ' This message is shown even if some updates failed.
-        MessageBox.Show("บันทึกสำเร็จ", "ข้อความ")
+        ' The success message is shown only if every update succeeded.
+        If Listerror.Count > 0 Then
+            MessageBox.Show("บันทึกไม่สำเร็จ " & Listerror.Count & " รายการ" & vbCrLf & Listerror(0).ToString(), "ข้อความ")
+        Else
+            MessageBox.Show("บันทึกสำเร็จ", "ข้อความ")
+        End If
     End Sub
     Public Class Person_Data
         Public PersonID As String
