@@ -28,6 +28,7 @@ Partial Public Class frmImportCheckup
         End If
         Dim FS As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
         Dim sr As New StreamReader(FS, Encoding.Default)
+        Try
         Dim table As New DataTable
         If MessageBox.Show("คุณต้องการนำข้อมูลเข้าระบบใช่หรือไม่ !!!", "ยืนยัน", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
             Exit Sub
@@ -43,7 +44,7 @@ Partial Public Class frmImportCheckup
             Case "xlsx"
                 strConn = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source={0};Extended Properties='Excel 12.0;HDR=YES'"
                 strConn = String.Format(strConn, OpenFileDialog1.FileName)
-                Dim adp As New OleDbDataAdapter("select ชื่อผู้ใช้,รหัสบริษัท,รหัสพนักงาน from [Sheet1$]", strConn)
+                Dim adp As New OleDbDataAdapter("select * from [Sheet1$]", strConn)
                 Dim dt As New DataTable
                 Try
                     adp.Fill(dt)
@@ -296,8 +297,8 @@ Partial Public Class frmImportCheckup
                                     End If
                                     r1(4) = fromDate.ToString("yyyy-MM-dd")
                                 Else
-                                    Dim fromDate As Date = Date.ParseExact(Trim(r1(4) & ""), "d MMMyy", Tdate)
                                     Try
+                                        Dim fromDate As Date = Date.ParseExact(Trim(r1(4) & ""), "d MMMyy", Tdate)
                                         If fromDate.Year > 2500 Then
                                             fromDate = fromDate.AddYears(-543)
                                         End If
@@ -702,6 +703,7 @@ Partial Public Class frmImportCheckup
 
                 End Select
             Case Else
+                If ds.Tables.Contains("Export") Then ds.Tables.Remove("Export")
                 While sr.Peek() > -1
 
                     Dim s As String = sr.ReadLine()
@@ -740,6 +742,9 @@ Partial Public Class frmImportCheckup
 
 
         End Select
+        Finally
+            sr.Close()
+        End Try
 
     End Sub
 
