@@ -1642,6 +1642,7 @@ Partial Public Class frmLogin
             cExecute.sqlStr = cmdsqlStr
             cExecute.cmdConnection()
             cExecute.ExecuteNonQuery()
+            da.GetDataset(ds, sql, "b2ud")
         End Try
         ' Same rule as TN_Budget1: the table is dropped and recreated in the layout below only
         ' when it has no rows, and only on SQL Server.
