@@ -154,18 +154,30 @@ Partial Public Class frmLogin
             cExecute.comandtext()
             cExecute.ExecuteNonQuery()
 
+        Catch ex As Exception
+
+        End Try
+        Try
             cmdsqlStr = "alter table TN_Patern__Course add reday numeric(18) null;"
 
             cExecute.sqlStr = cmdsqlStr
             cExecute.comandtext()
             cExecute.ExecuteNonQuery()
 
+        Catch ex As Exception
+
+        End Try
+        Try
             cmdsqlStr = "alter table TN_Patern__Course  add redate datetime null;"
 
             cExecute.sqlStr = cmdsqlStr
             cExecute.comandtext()
             cExecute.ExecuteNonQuery()
 
+        Catch ex As Exception
+
+        End Try
+        Try
             cmdsqlStr = "alter table TN_Patern__Course  add Chkretrain bit null default 0;"
 
             cExecute.sqlStr = cmdsqlStr
@@ -351,6 +363,7 @@ Partial Public Class frmLogin
 
         If mcc_Company.Text = "" Then
             MessageBox.Show("กรุณาระบุบริษัท")
+            Exit Sub
         End If
         Company = mcc_Company.Text
         Tpass = Trim(txtPass.Text)
@@ -405,6 +418,7 @@ Partial Public Class frmLogin
                         Call regkey.SetValue("Langtr", "2")
                         LangRe = "E"
                     End If
+                    regkey.Close()
                 Catch ex As Exception
                     If RadioButton1.Checked = True Then
                         LangRe = "T"
