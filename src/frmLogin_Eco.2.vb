@@ -1743,11 +1743,12 @@ Partial Public Class frmLogin_Eco
         End Try
 
         ' Unlike the TN_Budget1 read, this read is guarded: if the SELECT fails, TN_Budget2 is
-        ' created in the Catch. That CREATE has no Try of its own, so if it fails too, the
-        ' exception leaves this method.
+        ' created in the Catch. That CREATE has a Try of its own, so if it fails too, it is
+        ' skipped like the other steps.
         Try
             da.GetDataset(ds, sql, "b2ud")
         Catch ex As Exception
+            Try
             cmdsqlStr = " CREATE TABLE [TN_Budget2] (" + _
                         "	[Cmb3ID] [numeric](18, 0)  NULL ," + _
                         "	[Budget_ID] [numeric](30, 0) IDENTITY (1, 1) NOT NULL ," + _
@@ -1761,10 +1762,12 @@ Partial Public Class frmLogin_Eco
             cExecute.sqlStr = cmdsqlStr
             cExecute.cmdConnection()
             cExecute.ExecuteNonQuery()
+            Catch ex1 As Exception
+            End Try
         End Try
         ' Same rule as TN_Budget1: an empty TN_Budget2 is dropped and rebuilt, on SQL Server only.
         ' A table that holds rows is left alone.
-        If ds.Tables("b2ud").Rows.Count = 0 Then
+        If ds.Tables("b2ud") Is Nothing OrElse ds.Tables("b2ud").Rows.Count = 0 Then
             If adoConn = 1 Then
                 Try
                     cmdsqlStr = " drop table TN_Budget2 "
