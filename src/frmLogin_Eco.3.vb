@@ -22,8 +22,9 @@ Partial Public Class frmLogin_Eco
     ''' <summary>
     ''' Adds missing columns to TN_Icom and TN_RQweb. Each ALTER has its own Try so one failure does
     ''' not stop the rest, usually when the column already exists. That makes repeated runs
-    ''' harmless. Other errors, such as a lost connection or missing ALTER rights, are swallowed the
-    ''' same way, so a table can end up without some columns and no message is shown.
+    ''' harmless. For TN_Icom, other errors, such as a lost connection or missing ALTER rights, are
+    ''' shown in a message. For TN_RQweb they are swallowed the same way as an existing column, so
+    ''' that table can end up without some columns and no message is shown.
     ''' </summary>
     Private Sub code3870web()
         Try
@@ -36,7 +37,9 @@ Partial Public Class frmLogin_Eco
             cExecute.sqlStr = cmdsqlStr
             cExecute.cmdConnection()
             cExecute.ExecuteNonQuery()
+        Catch ex As SqlException When ex.Number = 2705
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
         Try
             cmdsqlStr = " ALTER TABLE  TN_RQweb  Add Type_CourseID   numeric  NULL"
