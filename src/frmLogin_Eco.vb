@@ -208,11 +208,11 @@ Partial Public Class frmLogin_Eco
             LoginTime.Name_Special2 = rw!Name_Special2 & ""
             LoginTime.Name_Special3 = rw!Name_Special3 & ""
             Dim mat() As String
-            mat = Split(rw!HP_D, ":")
+            mat = Split(rw!HP_D & ":", ":")
             ' Turns an "hh:mm" value into minutes from midnight, e.g. "08:30" gives 8 * 60 + 30 =
             ' 510.
             LoginTime.HP_D = CInt(Val(mat(0)) * 60 + Val(mat(1)))
-            mat = Split(rw!HP_M, ":")
+            mat = Split(rw!HP_M & ":", ":")
             LoginTime.HP_M = CInt(Val(mat(0)) * 60 + Val(mat(1)))
             ' Val reads only the leading number, so "08:30" gives 8 here: D_PM holds the whole
             ' hours of HP_D, not its minutes.
