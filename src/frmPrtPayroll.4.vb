@@ -374,7 +374,7 @@ Partial Public Class Frmprtpayroll
                 cExecute.sqlParameter_Value("@p141", "NV", Trim(ds.Tables("Pnt_person").Rows(x).Item("TSYear") & ""))
                 cExecute.sqlParameter_Value("@p142", "NV", Trim(ds.Tables("Pnt_person").Rows(x).Item("TSMonth") & ""))
                 cExecute.sqlParameter_Value("@p143", "NV", Trim(ds.Tables("Pnt_person").Rows(x).Item("TSPeriod") & ""))
-                cExecute.sqlParameter_Value("@p144", "NV", ds.Tables("Pnt_person").Rows(x).Item("StatusType") & "")
+                cExecute.sqlParameter_Value("@p144", "NV", Trim(ds.Tables("Pnt_person").Rows(x).Item("StatusType") & ""))
                 cExecute.Transaction()
                 ' The affected-row count from ExecuteNonQuery is discarded, so an update that
                 ' matches no row still counts as success below.
@@ -386,12 +386,13 @@ Partial Public Class Frmprtpayroll
             ' The Catch covers failures during parameter building as well as the statement itself.
             ' ChkUpdate is not declared in this method, so its value stays set after SaveData
             ' returns.
+            System.Diagnostics.Trace.TraceError(ex.ToString())
             cExecute.Rollback()
             ChkUpdate = False
         End Try
         If ChkUpdate = False Then
-            ' The box shows fixed text only. The exception's message and type are neither
-            ' displayed nor kept.
+            ' The box shows fixed text only. The exception's message and type are not
+            ' displayed; they are written to the trace output in the Catch.
             MessageBox.Show("ไม่สามารถทำการดึงข้อมูลได้_กรุณาตรวจสอบข้อมูล", "แจ้ง", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
         End If
