@@ -64,7 +64,8 @@ Public Class frmScanApplication
         bmi = New BITMAPINFOHEADER()
         Runtime.InteropServices.Marshal.PtrToStructure(bmpptr, bmi)
 
-        bmprect.X = CInt(bmprect.Y = 0)
+        bmprect.X = 0
+        bmprect.Y = 0
 
         bmprect.Width = bmi.biWidth
         bmprect.Height = bmi.biHeight
@@ -109,6 +110,7 @@ Public Class frmScanApplication
             Return False
         End If
 
+        PreFilterMessage = True
         Select Case tr
             Case TwainCommand.Null, TwainCommand.CloseRequest
                 EndingScan()
@@ -182,13 +184,15 @@ Public Class frmScanApplication
 
 
             Dim fl As New IO.FileStream(strTempImagePath + AppKey & ".Jpg", IO.FileMode.Open, IO.FileAccess.ReadWrite)
-            pbMA.Image = Image.FromStream(fl, True)
+            Dim fsImg As Image = Image.FromStream(fl, True)
+            pbMA.Image = New Bitmap(fsImg)
+            fsImg.Dispose()
 
             fl.Close()
             fl = Nothing
             pbMA.Invalidate()
         Catch ex As Exception
-
+            MsgBox("The scanned image could not be loaded: " & ex.Message, MsgBoxStyle.Critical, "dordadex")
         End Try
     End Sub
 
@@ -272,6 +276,7 @@ Public Class frmScanApplication
             End If
         Catch ex As Exception
             MsgBox("Image not saved properly, Please try again.", MsgBoxStyle.Critical, "dordadex")
+            Exit Sub
         End Try
         ' Reached after a save, a declined replace or a failed copy.
         DeleteTempFiles(strTempImagePath)
@@ -283,7 +288,9 @@ Public Class frmScanApplication
         ' Blocks a second acquire while the filter from the first is still installed.
         If Not msgfilter Then
             If Not pbMA.Image Is Nothing Then
+                Dim oldImg As Image = pbMA.Image
                 pbMA.Image = Nothing
+                oldImg.Dispose()
                 pbMA.Refresh()
             End If
 
