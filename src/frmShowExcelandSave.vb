@@ -31,6 +31,7 @@ Public Class frmShowExcelandSave
             gdxExport.RetrieveStructure()
             gdxExport.RootTable.Columns(0).Width = 40
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
             Me.Close()
         End Try
 
@@ -85,7 +86,7 @@ Public Class frmShowExcelandSave
             frm_.Chart1.ChartAreas(0).Area3DStyle.Enable3D = Show_3D
             frm_.ShowDialog()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -117,7 +118,7 @@ Public Class frmShowExcelandSave
                     cExecute.ExecuteNonQuery()
 
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message)
                 End Try
             End If
             chk = dr("personid")
