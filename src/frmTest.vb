@@ -46,7 +46,7 @@ Public Class frmTest
         Dim tmpSearch(6) As Integer
 
         ' Pushes any pending grid edit into the bound rows before they are read.
-        Me.GridEX3.Update()
+        Me.GridEX3.UpdateData()
 
         Try
             cExecute = New connExecute
@@ -64,6 +64,7 @@ Public Class frmTest
             cExecute.CommitTransaction()
         Catch ex As Exception
             cExecute.RollbackTransaction()
+            Exit Sub
         End Try
 
         Dim dv As System.Data.DataView
