@@ -285,9 +285,10 @@ Public Class FrmTrmovePatern
         xstr = False
         If xstr <> True Then
 
-            ' Patern_ID is not copied here. The save never reads "paterncombo", so this row is
-            ' only for display.
+            ' Patern_ID is copied so the row can be moved back to the target. The save never
+            ' reads "paterncombo".
             rnewpatern = ds.Tables("paterncombo").NewRow
+            rnewpatern("Patern_ID") = GridEX1.GetValue("Patern_ID")
             rnewpatern("Patern_End") = GridEX1.GetValue("Column4")
             rnewpatern("Patern_N") = GridEX1.GetValue("Column2")
             rnewpatern("Patern_Date") = GridEX1.GetValue("Column3")
@@ -382,6 +383,10 @@ Public Class FrmTrmovePatern
     End Sub
     Private Sub updatepatern()
         Dim strT As String
+        If MccCourse.Value = MultiColumnCombo3.Value Then
+            MsgBox("หัวข้ออบรมเดียวกัน !!!กรุณาเลือกหัวข้ออบรมใหม่")
+            Exit Sub
+        End If
         ' Nothing is written unless the confirmation returns True.
         If App.msgBoxNew.msgChkTranpaterncourse = True Then
             cExecute = New connExecute
@@ -402,6 +407,8 @@ Public Class FrmTrmovePatern
                         cExecute.Transaction()
                         cExecute.ExecuteNonQuery()
                     Catch ex As Exception
+                        MsgBox(ex.Message)
+                        Exit Sub
                     End Try
                 ElseIf dr.RowState = DataRowState.Added Then
                     Try
@@ -415,10 +422,12 @@ Public Class FrmTrmovePatern
                         cExecute.Transaction()
                         cExecute.ExecuteNonQuery()
                     Catch ex As Exception
-
+                        MsgBox(ex.Message)
+                        Exit Sub
                     End Try
                 End If
             Next
+            ds.Tables("paterncombo1").AcceptChanges()
             MsgBox("โอนข้อมูลเรียบร้อย")
         Else
         End If
