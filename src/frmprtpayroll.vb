@@ -174,16 +174,16 @@ Partial Class Frmprtpayroll
 
                 Dim str As String = OpenFileDialog1.FileName
                 Dim arrStr() As String
-                arrStr = Split(str.Trim, ".")
-                ' Clear removes the rows from any earlier load but keeps the tables, so a second
-                ' file does not add to the first.
-                ds.Clear()
+                arrStr = Split(Path.GetFileName(str.Trim), ".")
+                ' Reset removes the tables from any earlier load, so the schema can be read again
+                ' and a second file does not add to the first.
+                ds.Reset()
                 Dim strFilename As String = System.IO.Path.ChangeExtension(str, ".sch")
                 ' Load the schema before the data so ReadXml fills the tables it defines instead
-                ' of inferring its own. The schema path is the chosen path up to its first dot
-                ' plus "Schema.xml". For example, C:\time\export.xml gives
+                ' of inferring its own. The schema path is the chosen file name up to its first dot
+                ' plus "Schema.xml", in the same folder. For example, C:\time\export.xml gives
                 ' C:\time\exportSchema.xml.
-                ds.ReadXmlSchema(arrStr(0) & "Schema.xml")
+                ds.ReadXmlSchema(Path.Combine(Path.GetDirectoryName(str.Trim), arrStr(0)) & "Schema.xml")
                 ds.ReadXml(str)
                 ' The grid is bound only to the "Pnt_person" table.
                 DataGridView1.DataSource = ds.Tables("Pnt_person")
