@@ -17,9 +17,12 @@ Partial Public Class Frmsuppatern
 
         intcount22 = ds.Tables("Co2").Rows.Count
 
-        ' This returns before GraidstrToTal2, bud2 and formula 599 are set, so they keep their
-        ' values from the previous run.
+        ' An empty table clears GraidstrToTal2, bud2 and formula 599 before returning.
         If intcount22 = 0 Then
+            GraidstrToTal2 = Nothing
+            bud2 = 0
+            cry1.Formulas(599) = "ins =  " & bud2 & "   "
+            GraidstrToTallast = ""
             Exit Sub
         End If
         Dim i As Integer = 1
@@ -143,7 +146,7 @@ Partial Public Class Frmsuppatern
         Dim dr As DataRow
         Dim dr3 As DataRow
         Dim dr4 As DataRow
-        Dim intb16_2 As Integer
+        Dim intb16_2 As Double
 
         menf1 = 0
         wof1 = 0
@@ -197,10 +200,12 @@ Partial Public Class Frmsuppatern
 
             For Each dr4 In ds.Tables("sim1f").Rows
 
-                ' This line has no Try, unlike the b17 conversion.
-                intb16_2 = CInt(dr4.Item("Patern_Budget"))
+                ' An empty budget adds nothing.
+                If (dr4.Item("Patern_Budget") & "") <> "" Then
+                    intb16_2 = CDbl(dr4.Item("Patern_Budget"))
 
-                bud = bud + intb16_2
+                    bud = bud + intb16_2
+                End If
 
             Next
 
@@ -302,52 +307,52 @@ Partial Public Class Frmsuppatern
         End If
 
 
-        cry1.Formulas(11) = "wa1 =  '" & TextBox8.Text & "'   "
+        cry1.Formulas(11) = "wa1 =  '" & TextBox8.Text.Replace("'", "''") & "'   "
 
         cry1.Formulas(12) = "df =  '" & CalendarCombo3.Value.ToLongDateString & "'   "
 
         cry1.Formulas(13) = "de =  '" & CalendarCombo1.Value.ToLongDateString & "'   "
 
-        cry1.Formulas(14) = "hon1 =  '" & TextBox21.Text & "'   "
+        cry1.Formulas(14) = "hon1 =  '" & TextBox21.Text.Replace("'", "''") & "'   "
 
         cry1.Formulas(15) = "hon2 =  '" & CalendarCombo2.Value.ToLongDateString & "'   "
 
-        cry1.Formulas(16) = "hon3 =  '" & TextBox20.Text & "'   "
+        cry1.Formulas(16) = "hon3 =  '" & TextBox20.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(17) = "ten1 =  '" & TextBox19.Text & "'   "
+        cry1.Formulas(17) = "ten1 =  '" & TextBox19.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(18) = "ten2 =  '" & TextBox18.Text & "'   "
+        cry1.Formulas(18) = "ten2 =  '" & TextBox18.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(19) = "ten3 =  '" & TextBox17.Text & "'   "
+        cry1.Formulas(19) = "ten3 =  '" & TextBox17.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(20) = "ten4 =  '" & TextBox16.Text & "'   "
+        cry1.Formulas(20) = "ten4 =  '" & TextBox16.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(21) = "ten5 =  '" & TextBox15.Text & "'   "
+        cry1.Formulas(21) = "ten5 =  '" & TextBox15.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(22) = "ten6 =  '" & TextBox10.Text & "'   "
+        cry1.Formulas(22) = "ten6 =  '" & TextBox10.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(23) = "ten7 =  '" & TextBox11.Text & "'   "
+        cry1.Formulas(23) = "ten7 =  '" & TextBox11.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(24) = "ten8 =  '" & TextBox12.Text & "'   "
+        cry1.Formulas(24) = "ten8 =  '" & TextBox12.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(25) = "ten9 =  '" & TextBox13.Text & "'   "
+        cry1.Formulas(25) = "ten9 =  '" & TextBox13.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(26) = "ten10 =  '" & TextBox14.Text & "'   "
+        cry1.Formulas(26) = "ten10 =  '" & TextBox14.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(27) = "adin =  '" & TextBox9.Text & "'   "
+        cry1.Formulas(27) = "adin =  '" & TextBox9.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(28) = "con1 =  '" & TextBox22.Text & "'   "
+        cry1.Formulas(28) = "con1 =  '" & TextBox22.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(29) = "con2 =  '" & TextBox23.Text & "'   "
+        cry1.Formulas(29) = "con2 =  '" & TextBox23.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(30) = "con3 =  '" & TextBox24.Text & "'   "
+        cry1.Formulas(30) = "con3 =  '" & TextBox24.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(31) = "con4 =  '" & TextBox7.Text & "'   "
+        cry1.Formulas(31) = "con4 =  '" & TextBox7.Text.Replace("'", "''") & "'   "
 
 
-        cry1.Formulas(398) = "kl1 =  '" & TextBox27.Text & "'   "
-        cry1.Formulas(98) = "kl2 =  '" & TextBox25.Text & "'   "
-        cry1.Formulas(996) = "kl3 =  '" & TextBox26.Text & "'   "
+        cry1.Formulas(398) = "kl1 =  '" & TextBox27.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(98) = "kl2 =  '" & TextBox25.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(996) = "kl3 =  '" & TextBox26.Text.Replace("'", "''") & "'   "
 
         counttotal1()
 
@@ -437,9 +442,9 @@ Partial Public Class Frmsuppatern
 
         Dim dr1 As DataRow
         ' patmw now holds the rows of the TN_Type_PaternID = 3 query, because the second fill
-        ' replaced the first. Each name rewrites formula 556, so the report keeps only the last
-        ' name's count. This count covers the whole year and ignores the month range and the ftfy
-        ' flags.
+        ' replaced the first. Each name rewrites formula 556 with the running sum, so the report
+        ' keeps the total for all names. This count covers the whole year and ignores the month
+        ' range and the ftfy flags.
         For Each dr1 In ds.Tables("patmw").Rows
 
             sql = "select * from TN_Patern__Course   where datepart(year , patern_date) = '" & ccmYear1.Value.Year & "' and  Patern_Name = '" & (dr1.Item("Patern_Name") & "").Replace("'", "''") & "' and companyid = " & CompanyID & " and TN_Type_PaternID  = 3"
@@ -455,7 +460,7 @@ Partial Public Class Frmsuppatern
                 da.GetDataset(ds, sql, "oiuff")
                 oir = ds.Tables("oiuff").Rows.Count
                 oir2 = oir + oir2
-                cry1.Formulas(556) = "patout =  " & oir & "   "
+                cry1.Formulas(556) = "patout =  " & oir2 & "   "
 
             Catch ex As Exception
 
