@@ -13,9 +13,9 @@ Partial Public Class frmLogin
     ''' Adds the nullable request and approval columns to TN_RQweb, plus one column to TN_Icom. Each
     ''' ALTER has its own Try, so a failing statement skips only that column and the rest still run.
     ''' Running it again on an upgraded database is therefore harmless: each add of an existing
-    ''' column raises an error that its empty Catch passes over. Blocks do not depend on one
-    ''' another, so they can be reordered. The Catch ignores every exception, not only an existing
-    ''' column. A connection or permission failure is passed over the same way, and the method
+    ''' column raises an error that its Catch passes over. Blocks do not depend on one another, so
+    ''' they can be reordered. For TN_Icom, any other error, such as a connection or permission
+    ''' failure, is shown in a message; for TN_RQweb it is passed over the same way, and the method
     ''' reports nothing to its caller.
     ''' </summary>
     Private Sub code3870web()
@@ -27,7 +27,9 @@ Partial Public Class frmLogin
             cExecute.sqlStr = cmdsqlStr
             cExecute.cmdConnection()
             cExecute.ExecuteNonQuery()
+        Catch ex As System.Data.SqlClient.SqlException When ex.Number = 2705
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
         Try
