@@ -92,16 +92,16 @@ Public Class Formst2_1r
             cry1.Formulas(72) = "g1 =  '" & CalendarCombo4.Value.Year & "'   "
         End If
 
-        cry1.Formulas(50) = "ten1 =  '" & T1.Text & "'   "
-        cry1.Formulas(51) = "ten2 =  '" & T2.Text & "'   "
-        cry1.Formulas(52) = "ten3 =  '" & T3.Text & "'   "
-        cry1.Formulas(53) = "ten4 =  '" & T4.Text & "'   "
-        cry1.Formulas(54) = "ten5 =  '" & T5.Text & "'   "
-        cry1.Formulas(55) = "ten6 =  '" & T6.Text & "'   "
-        cry1.Formulas(56) = "ten7 =  '" & T7.Text & "'   "
-        cry1.Formulas(57) = "ten8 =  '" & T8.Text & "'   "
-        cry1.Formulas(58) = "ten9 =  '" & T9.Text & "'   "
-        cry1.Formulas(59) = "ten10 =  '" & T10.Text & "'   "
+        cry1.Formulas(50) = "ten1 =  '" & T1.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(51) = "ten2 =  '" & T2.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(52) = "ten3 =  '" & T3.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(53) = "ten4 =  '" & T4.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(54) = "ten5 =  '" & T5.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(55) = "ten6 =  '" & T6.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(56) = "ten7 =  '" & T7.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(57) = "ten8 =  '" & T8.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(58) = "ten9 =  '" & T9.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(59) = "ten10 =  '" & T10.Text.Replace("'", "''") & "'   "
         ' The trainee filter uses the Gregorian year even when the printed headings show the
         ' Buddhist Era year, because patern_date holds ordinary dates. Rows with an empty noapp
         ' are left out.

@@ -40,7 +40,7 @@ Public Class Formsumpaterm
             cry1.Formulas(6) = "Langtr = 'T'   "
             cry1.Formulas(0) = "TXT_ReportName = '" & rptTR & "'   "
         End If
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
         cry1.Formulas(8) = "y1 = '" & LE & "'   "
         sql = " FROM TN_TrainPerson TN_TrainPerson INNER JOIN TN_Patern__Course TN_Patern__Course ON TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID " & _
             " INNER JOIN PNT_Person PNT_Person ON TN_TrainPerson.PersonID = PNT_Person.PersonID " & _

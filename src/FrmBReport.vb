@@ -59,7 +59,7 @@ Public Class FrmBReport
                     Me.cry1.Formulas(0) = "TXT_ReportName = '" & rptTR & "'   "
 
                 End If
-                Me.cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+                Me.cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
                 ' "All records" is checked before the budget-year check on purpose. This path
                 ' filters only by company, so an empty budget year is allowed here, and the sub
                 ' exits before the year and month queries are built.
@@ -154,7 +154,7 @@ Public Class FrmBReport
                 ' Cases 2 and 3 pass the label through y1 where case 1 uses LE. Both end up in
                 ' formula slot 8.
                 Me.cry1.Formulas(8) = "y1 = '" & y1 & "'   "
-                Me.cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+                Me.cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
 
                 If CheckBox1.Checked = True Then
                     ' This query and the month query below join TN_Budget1 with RIGHT OUTER JOIN,
@@ -240,7 +240,7 @@ Public Class FrmBReport
 
                 End If
                 Me.cry1.Formulas(8) = "y1 = '" & y1 & "'   "
-                Me.cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+                Me.cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
 
                 If CheckBox1.Checked = True Then
                     sql = "FROM   { oj (((TN_TrainPerson TN_TrainPerson LEFT OUTER JOIN TN_Patern__Course TN_Patern__Course ON " & _

@@ -175,7 +175,7 @@ Partial Public Class FrmMain
         cry1.ReportFileName = My.Application.Info.DirectoryPath & "\Report\reporttraining\Rptgrade.rpt"
         ' Formula slots by index, as this file uses them: 0 is the report title, 1 the company
         ' name, 6 the language flag ('E' or 'T').
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
 
         If LangRe = "E" Then
             cry1.Formulas(6) = "Langtr = 'E'   "
@@ -361,7 +361,7 @@ Partial Public Class FrmMain
             cry1.Formulas(6) = "langtr = 'T'   "
             cry1.Formulas(0) = "TXT_ReportName = '" & rptTR & "'   "
         End If
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
 
 
         ' Plan positions join courses on both Patern_ID and CompanyID, so a position only matches

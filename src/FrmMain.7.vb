@@ -279,7 +279,7 @@ Partial Public Class FrmMain
             cry1.Formulas(6) = "Langtr = 'T'   "
             cry1.Formulas(0) = "TXT_ReportName = '" & rptTR & "'   "
         End If
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
 
         ' The string starts at FROM. "{ oj ... }" is the ODBC escape for outer-join syntax, which
         ' wraps the join chain.
@@ -304,7 +304,7 @@ Partial Public Class FrmMain
         a._ReportFile = New ReportClass
         cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW & ""
         cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\Rptgrade.rpt"
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
         If LangRe = "E" Then
             cry1.Formulas(6) = "Langtr = 'E'   "
             cry1.Formulas(0) = "TXT_ReportName = '" & การประเมนเกรดอตโนมตToolStripMenuItem1.Text & "'   "
@@ -327,7 +327,7 @@ Partial Public Class FrmMain
         ' previous cry1 run left in those slots.
         cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW & ""
         cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\Rptproperjot.rpt"
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
         sql = " FROM    { oj ((((TN_ProfQ TN_ProfQ INNER JOIN TN_Proftest TN_Proftest ON        TN_ProfQ.PNumprof = TN_Proftest.PNumprof)     LEFT OUTER JOIN TN_ProfResult TN_ProfResult ON        TN_ProfQ.Qp_id = TN_ProfResult.QP_id)     INNER JOIN PNT_Person PNT_Person ON        TN_ProfResult.personid = PNT_Person.PersonID)     INNER JOIN TN_Professor TN_Professor ON        TN_ProfResult.professor_id = TN_Professor.Professor_ID)     INNER JOIN TN_Patern__Course TN_Patern__Course ON" & vbTab & "  TN_ProfResult.patern_id = TN_Patern__Course.Patern_ID} "
         ' Only tests with TN_Proftest.userp = 1 are listed.
         sql = " FROM  TN_ProfQ TN_ProfQ INNER JOIN  TN_Proftest TN_Proftest ON TN_ProfQ.PNumprof = TN_Proftest.PNumprof LEFT OUTER JOIN     TN_ProfResult TN_ProfResult ON TN_ProfQ.Qp_id = TN_ProfResult.QP_id INNER JOIN                  TN_Patern__Course TN_Patern__Course ON TN_ProfResult.patern_id = TN_Patern__Course.Patern_ID INNER JOIN                       PNT_Person PNT_Person ON TN_ProfResult.personid = PNT_Person.PersonID INNER JOIN      TN_Professor TN_Professor ON TN_ProfResult.professor_id = TN_Professor.Professor_ID where TN_Proftest.userp = 1  "
@@ -341,7 +341,7 @@ Partial Public Class FrmMain
 
         cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW & ""
         cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\Rptproperjot.rpt"
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
         ' This menu item and the grade item above run the same Rptproperjot.rpt. This one hides
         ' the group tree. The setting stays on cry1 for later runs.
         cry1.WindowShowGroupTree = False

@@ -23,7 +23,7 @@ Public Class FrmReQ
             ' The first four reports take the company name through the formula named "1".
             ' Rptreq.rpt names it TXT_Company instead, so the name must match the formula in each
             ' .rpt file.
-            cry1.Formulas(1) = "1 =  '" & Company & "'   "
+            cry1.Formulas(1) = "1 =  '" & Replace(Company, "'", "''") & "'   "
 
             ' CheckBox1 limits by document-number range and CheckBox2 by employee code. Each of
             ' the four combinations builds its own filter text.
@@ -137,7 +137,7 @@ Public Class FrmReQ
         ElseIf rptTR = "การขอยกเลิกการฝึกอบรม" Then
             cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW
             cry1.ReportFileName = Application.StartupPath + "\Report\reporttraining\Rptweldazocancel.rpt"
-            cry1.Formulas(1) = "1 =  '" & Company & "'   "
+            cry1.Formulas(1) = "1 =  '" & Replace(Company, "'", "''") & "'   "
             If CheckBox1.Checked = True Then
 
                 If CheckBox2.Checked = True Then
@@ -229,7 +229,7 @@ Public Class FrmReQ
 
             cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW
             cry1.ReportFileName = Application.StartupPath + "\Report\reporttraining\RptweldazoRefeed.rpt"
-            cry1.Formulas(1) = "1 =  '" & Company & "'   "
+            cry1.Formulas(1) = "1 =  '" & Replace(Company, "'", "''") & "'   "
 
             If CheckBox1.Checked = True Then
                 If CheckBox2.Checked = True Then
@@ -331,7 +331,7 @@ Public Class FrmReQ
 
             cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW
             cry1.ReportFileName = Application.StartupPath + "\Report\reporttraining\Rptweldazo.rpt"
-            cry1.Formulas(1) = "1 =  '" & Company & "'   "
+            cry1.Formulas(1) = "1 =  '" & Replace(Company, "'", "''") & "'   "
             ' dt and personid are declared once for this branch and shared by both person lookups
             ' below.
             sql = ""
@@ -422,7 +422,7 @@ Public Class FrmReQ
             cry1.ReportFileName = Application.StartupPath + "\Report\reporttraining\Rptreq.rpt"
             ' Only this report takes the language flag and a report title. The formula slots used
             ' are 0, 1 and 6.
-            cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+            cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
             ' In English mode the title comes from rptTR1. Otherwise the Thai title in rptTR is
             ' printed.
             If LangRe = "E" Then

@@ -461,7 +461,7 @@ Partial Public Class FrmReport
 
         cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW
         cry1.ReportFileName = System.Windows.Forms.Application.StartupPath & "\Report\reporttraining\" & rpt
-        cry1.Formulas(1) = "TXT_ReportName = '" & Me.Text & "'"
+        cry1.Formulas(1) = "TXT_ReportName = '" & Me.Text.Replace("'", "''") & "'"
         Call _GGroup()
         Call chkres()
 

@@ -425,7 +425,7 @@ Public Class FrmReportNew
         Call LoadTableMaster.TAM_GroupReport(ds_Table, da_Table)
     End Sub
     Public Sub _GGroup()
-        cry1.Formulas(2) = "TXT_Company = '" & LoginTime.Company_Name & "'"
+        cry1.Formulas(2) = "TXT_Company = '" & Replace(LoginTime.Company_Name, "'", "''") & "'"
         cry1.Formulas(3) = "_Group1 ='' & " & _Group(1)
 
         If _Group(2) = "" Then
@@ -553,7 +553,7 @@ Public Class FrmReportNew
         Select Case rptTR
             Case "รายงานประวัติการฝึกอบรม แยกตามพนักงาน"
                 cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\rptdraberoEco.rpt"
-                cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+                cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
                 If LangRe = "E" Then
                     cry1.Formulas(10) = "TXT_Reportname =  '" & rptTR1 & "'   "
                     cry1.Formulas(2) = "Langtr =  '" & Lang & "'   "
@@ -599,7 +599,7 @@ Public Class FrmReportNew
                 cry1.Action = 1
             Case "รายงานประวัติการฝึกอบรมประจำปี"
                 cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\RPTtorvatorEco.rpt"
-                cry1.Formulas(1) = "TXT_Company =  '" & Company & "'"
+                cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'"
                 If LangRe = "E" Then
                     cry1.Formulas(10) = "TXT_Reportname =  '" & rptTR1 & "'   "
                     cry1.Formulas(2) = "Langtr =  '" & Lang & "'   "

@@ -365,7 +365,7 @@ Partial Public Class FrmST2
             ' The report formula receives the figure inside single quotes, so it arrives as text.
             cry2.Formulas(189) = "content =  '" & nv & "'   "
         Else
-            cry2.Formulas(189) = "content =  '" & TextBox30.Text & "'   "
+            cry2.Formulas(189) = "content =  '" & TextBox30.Text.Replace("'", "''") & "'   "
         End If
         '==============================================
         cc1 = CalendarCombo4.Value.ToString("MMMM")

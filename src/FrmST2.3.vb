@@ -33,8 +33,8 @@ Partial Public Class FrmST2
         cc1 = CalendarCombo2.Value.ToString("MMMM")
         cry2.Formulas(91) = "date3 = '" & cc1 & "'"
         cry2.Formulas(93) = "date2 = '" & CalendarCombo2.Value.Day & "'"
-        cry2.Formulas(131) = "NumA =  '" & TextBox4.Text & "'   "
-        cry2.Formulas(141) = "NumB =  '" & MultiColumnCombo1.Text & "'   "
+        cry2.Formulas(131) = "NumA =  '" & TextBox4.Text.Replace("'", "''") & "'   "
+        cry2.Formulas(141) = "NumB =  '" & MultiColumnCombo1.Text.Replace("'", "''") & "'   "
         ' With th-TH active, years are shown in the Buddhist era, which is the Gregorian year plus
         ' 543: 2000 becomes 2543.
         If fdae = "th-TH" Then
@@ -61,7 +61,7 @@ Partial Public Class FrmST2
             cry2.Formulas(506) = "xck32 = 1   "
         End If
 
-        cry2.Formulas(16) = "Numtran = '" & TextBox29.Text & "'   "
+        cry2.Formulas(16) = "Numtran = '" & TextBox29.Text.Replace("'", "''") & "'   "
         ' Numtotal is half of TextBox29 rounded down: 7 gives 3. CDec throws on empty or
         ' non-numeric text, so the click stops here and the report is not printed.
         cry2.Formulas(17) = "Numtotal = '" & Math.Floor(CDec(TextBox29.Text) / 2) & "'   "
@@ -80,9 +80,9 @@ Partial Public Class FrmST2
         tf1 = ccmYear1.Value.Year
         tf1 = tf1 + 1
         cry32.ReportFileName = Application.StartupPath & "\Report\reporttraining\st2-2.rpt"
-        cry32.Formulas(12) = "outh =  '" & TextBox1.Text & "'   "
-        cry32.Formulas(13) = "J2 =  '" & TextBox4.Text & "'   "
-        cry32.Formulas(14) = "J3 =  '" & MultiColumnCombo1.Text & "'   "
+        cry32.Formulas(12) = "outh =  '" & TextBox1.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(13) = "J2 =  '" & TextBox4.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(14) = "J3 =  '" & MultiColumnCombo1.Text.Replace("'", "''") & "'   "
         cry32.Formulas(91) = "date3 = '" & CalendarCombo2.Value.ToString("MMMM") & "'"
         cry32.Formulas(93) = "date2 = '" & CalendarCombo2.Value.Day & "'"
         ' yera4 comes from CalendarCombo2's year and d4. comes from ccmYear1, in the Buddhist era
@@ -103,16 +103,16 @@ Partial Public Class FrmST2
         Dim t22 As Integer = pst22 / 2
         ' The text is divided as a Double before CDec and Floor: "9" gives 4.5, printed as 4.
         cry32.Formulas(75) = "h5 =  " & Math.Floor(CDec(TextBox29.Text / 2)) & "   "
-        cry32.Formulas(50) = "ten1 = '" & TextBox5.Text & "'   "
-        cry32.Formulas(51) = "ten2 = '" & TextBox2.Text & "'   "
-        cry32.Formulas(52) = "ten3 = '" & TextBox3.Text & "'   "
-        cry32.Formulas(53) = "ten4 = '" & TextBox7.Text & "'   "
-        cry32.Formulas(54) = "ten5 = '" & TextBox8.Text & "'   "
-        cry32.Formulas(55) = "ten6 = '" & TextBox10.Text & "'   "
-        cry32.Formulas(56) = "ten7 = '" & TextBox11.Text & "'   "
-        cry32.Formulas(57) = "ten8 = '" & TextBox12.Text & "'   "
-        cry32.Formulas(58) = "ten9 = '" & TextBox13.Text & "'   "
-        cry32.Formulas(59) = "ten10 = '" & TextBox14.Text & "'   "
+        cry32.Formulas(50) = "ten1 = '" & TextBox5.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(51) = "ten2 = '" & TextBox2.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(52) = "ten3 = '" & TextBox3.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(53) = "ten4 = '" & TextBox7.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(54) = "ten5 = '" & TextBox8.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(55) = "ten6 = '" & TextBox10.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(56) = "ten7 = '" & TextBox11.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(57) = "ten8 = '" & TextBox12.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(58) = "ten9 = '" & TextBox13.Text.Replace("'", "''") & "'   "
+        cry32.Formulas(59) = "ten10 = '" & TextBox14.Text.Replace("'", "''") & "'   "
         ' The WHERE filters on TN_TrainPerson and TN_Patern__Course. Because of that, persons with
         ' no training row in range are dropped despite the outer joins. Year bounds use Gregorian
         ' years whatever the culture.

@@ -49,7 +49,7 @@ Partial Public Class FrmST2
         If TextBox30.Text = 0 Then
             cry2.Formulas(189) = "content =  '" & nv & "'   "
         Else
-            cry2.Formulas(189) = "content =  '" & TextBox30.Text & "'   "
+            cry2.Formulas(189) = "content =  '" & TextBox30.Text.Replace("'", "''") & "'   "
         End If
     End Sub
 
@@ -104,9 +104,9 @@ Partial Public Class FrmST2
         counttotal1()
         cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW
         cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\st2.rpt"
-        cry1.Formulas(12) = "outh =  '" & TextBox1.Text & "'   "
-        cry1.Formulas(13) = "J2 =  '" & TextBox4.Text & "'   "
-        cry1.Formulas(14) = "J3 =  '" & MultiColumnCombo1.Text & "'   "
+        cry1.Formulas(12) = "outh =  '" & TextBox1.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(13) = "J2 =  '" & TextBox4.Text.Replace("'", "''") & "'   "
+        cry1.Formulas(14) = "J3 =  '" & MultiColumnCombo1.Text.Replace("'", "''") & "'   "
         cry1.Formulas(91) = "date3 = '" & CalendarCombo2.Value.ToString("MMMM") & "'"
         cry1.Formulas(93) = "date2 = '" & CalendarCombo2.Value.Day & "'"
         If fdae = "th-TH" Then
@@ -114,7 +114,7 @@ Partial Public Class FrmST2
         Else
             cry1.Formulas(10) = "yera4 =  '" & ccmYear1.Value.Year & "'   "
         End If
-        cry1.Formulas(16) = "Numtran = '" & TextBox29.Text & "'   "
+        cry1.Formulas(16) = "Numtran = '" & TextBox29.Text.Replace("'", "''") & "'   "
         cry1.Formulas(17) = "Numtotal = '" & Math.Floor(CDec(TextBox29.Text) / 2) & "'   "
         cry1.Formulas(21) = "chk2 =  '" & If(CheckBox2.Checked, "X", "") & "'   "
         cry1.Formulas(22) = "chk3 =  '" & If(CheckBox1.Checked, "X", "") & "'   "

@@ -7,7 +7,7 @@ Public Class Frmchkprofes
         frmshow._ReportFile = New ReportClass
         cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW
         cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\Rptprofessor2.rpt"
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
         ' An empty choice means all lecturers, so the filter is left out.
         If MultiColumnCombo1.Text = "" Then
             sql = "FROM    { oj (TN_Professor TN_Professor RIGHT OUTER JOIN TN_Patern_Professor TN_Patern_Professor ON" & vbCrLf & _

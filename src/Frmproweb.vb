@@ -27,7 +27,7 @@ Public Class Frmproweb
         Rvf._ReportFile = New ReportClass
         cry1.Connect = "dsn=" & TCN & ";uid=" & TUID & ";pwd=" & TPW
         cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\Rptproper.rpt"
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
 
         ' Four cases: employee and course, employee only, course only, or neither. Each case
         ' filters by company. The course is judged by the combo's Text, but its Value is what goes

@@ -229,8 +229,8 @@ Public Class Frmreportf3
                 da.GetDataset(ds, cc, "oo")
                 For Each dr As DataRow In ds.Tables("oo").Rows
                     Try
-                        cry1.Formulas(16) = "TXT_ReportName =  '" & Company & "'   "
-                        cry1.Formulas(17) = "codeiso =  '" & TextBox3.Text & "'   "
+                        cry1.Formulas(16) = "TXT_ReportName =  '" & Replace(Company, "'", "''") & "'   "
+                        cry1.Formulas(17) = "codeiso =  '" & TextBox3.Text.Replace("'", "''") & "'   "
                     Catch ex As Exception
                     End Try
                 Next
@@ -259,7 +259,7 @@ Public Class Frmreportf3
                 da.GetDataset(ds, cc, "oo")
                 For Each dr As DataRow In ds.Tables("oo").Rows
                     Try
-                        cry1.Formulas(16) = "TXT_ReportName =  '" & Company & "'   "
+                        cry1.Formulas(16) = "TXT_ReportName =  '" & Replace(Company, "'", "''") & "'   "
                         cry1.Formulas(15) = "y1 =  '" & dr("Patern_Date").ToLongDateString & "'   "
                     Catch ex As Exception
                     End Try
@@ -332,9 +332,9 @@ Public Class Frmreportf3
                 Catch ex As Exception
                 End Try
             Next
-            cry1.Formulas(99) = "date1 =  '" & TextBox7.Text & "'   "
-            cry1.Formulas(65) = "Rev =  '" & TextBox6.Text & "'   "
-            cry1.Formulas(16) = "frper =  '" & TextBox5.Text & "'   "
+            cry1.Formulas(99) = "date1 =  '" & TextBox7.Text.Replace("'", "''") & "'   "
+            cry1.Formulas(65) = "Rev =  '" & TextBox6.Text.Replace("'", "''") & "'   "
+            cry1.Formulas(16) = "frper =  '" & TextBox5.Text.Replace("'", "''") & "'   "
             'ประกาศนียบัตร, ไม่ได้ดูภาษา
             sql = " FROM    { oj (((TN_TrainPerson TN_TrainPerson INNER JOIN TN_Patern__Course TN_Patern__Course ON " & _
                    "       TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID)     INNER JOIN PNT_Person PNT_Person ON " & _
@@ -369,8 +369,8 @@ Public Class Frmreportf3
                 Catch ex As Exception
                 End Try
             Next
-            cry3.Formulas(15) = "Rev =  '" & TextBox6.Text & "'   "
-            cry3.Formulas(16) = "ti =  '" & TextBox5.Text & "'   "
+            cry3.Formulas(15) = "Rev =  '" & TextBox6.Text.Replace("'", "''") & "'   "
+            cry3.Formulas(16) = "ti =  '" & TextBox5.Text.Replace("'", "''") & "'   "
             'ประกาศนียบัตร, ไม่ได้ดูภาษา
             sql = "  FROM   { oj ((((((((TN_TrainPerson TN_TrainPerson INNER JOIN PNT_Person PNT_Person ON " & _
                    "       TN_TrainPerson.PersonID = PNT_Person.PersonID)     LEFT OUTER JOIN TN_Patern_Professor TN_Patern_Professor ON " & _
@@ -409,8 +409,8 @@ Public Class Frmreportf3
                 Catch ex As Exception
                 End Try
             Next
-            cry3.Formulas(15) = "Rev =  '" & TextBox6.Text & "'   "
-            cry3.Formulas(16) = "ti =  '" & TextBox5.Text & "'   "
+            cry3.Formulas(15) = "Rev =  '" & TextBox6.Text.Replace("'", "''") & "'   "
+            cry3.Formulas(16) = "ti =  '" & TextBox5.Text.Replace("'", "''") & "'   "
             'ประกาศนียบัตร, ไม่ได้ดูภาษา
             sql = "FROM    { oj (((TN_TrainPerson TN_TrainPerson INNER JOIN TN_Patern__Course TN_Patern__Course ON " & _
                    "       TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID)     INNER JOIN PNT_Person PNT_Person ON " & _
@@ -489,8 +489,8 @@ Public Class Frmreportf3
             cry2.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW & ""
             cry2.ReportFileName = Application.StartupPath & "\Report\reporttraining\" & "f2-21.rpt"
             dChkpaty1 = " and  TN_Patern__Course.Patern_Date >= '" & ConvertDate(Fdate.Value) & "'  and  TN_Patern__Course.Patern_end <= '" & ConvertDate(enddate.Value) & "' "
-            cry2.Formulas(55) = "fn1 ='" & TextBox1.Text & "'"
-            cry2.Formulas(56) = "fn2 ='" & MultiColumnCombo1.Text & "'"
+            cry2.Formulas(55) = "fn1 ='" & TextBox1.Text.Replace("'", "''") & "'"
+            cry2.Formulas(56) = "fn2 ='" & MultiColumnCombo1.Text.Replace("'", "''") & "'"
 
             If CheckBox1.Checked = True Then
                 cry2.Formulas(63) = "xcll1 =1"
@@ -523,8 +523,8 @@ Public Class Frmreportf3
             cry1.Connect = "dsn=Trcyberhrm ;uid=" & TUID & ";pwd=" & TPW & ""
             cry1.ReportFileName = Application.StartupPath & "\Report\reporttraining\" & "Ftfp3.rpt"
 
-            cry1.Formulas(26) = "po =  '" & MultiColumnCombo1.Text & "' "
-            cry1.Formulas(36) = "Fname =  '" & TextBox1.Text & "' "
+            cry1.Formulas(26) = "po =  '" & MultiColumnCombo1.Text.Replace("'", "''") & "' "
+            cry1.Formulas(36) = "Fname =  '" & TextBox1.Text.Replace("'", "''") & "' "
             sql = ""
             sql = "  TN_Patern__Course.Type_CourseID = 1 and  TN_Patern__Course.ftfy1 = 1 and TN_Patern__Course.ftfy2 =1 and   " & _
                 "TN_Patern__Course.companyid = " & CompanyID & " and TN_Patern__Course.Patern_Date >= '" & ConvertDate(cmb1.Value) & "'  and  TN_Patern__Course.Patern_end <= '" & ConvertDate(cmb2.Value) & "' "

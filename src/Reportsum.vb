@@ -33,7 +33,7 @@ Public Class Reportsum
             cry1.Formulas(6) = "Langtr = 'T'   "
             cry1.Formulas(0) = "TXT_ReportName = '" & rptTR & "'   "
         End If
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
         cry1.Formulas(8) = "y1 = '" & ccmYear.Value.Year & "'   "
         sql = " FROM PNT_Person PNT_Person LEFT OUTER JOIN PNM_Cmb1 PNM_Cmb1 ON PNT_Person.Cmb1ID = PNM_Cmb1.Cmb1ID " & _
             " LEFT OUTER JOIN PNM_Position PNM_Position ON PNT_Person.PositionID = PNM_Position.PositionID " & _

@@ -423,7 +423,7 @@ Public Class frmMainEco
         End If
         ' Formula text is a Crystal formula expression, so the company name is wrapped in single
         ' quotes to make a string literal. For example, Company = ABC becomes 'ABC'.
-        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Company & "'"
+        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Replace(Company, "'", "''") & "'"
         frm._ReportFile.Refresh()
         frm._ReportFile._Table("TN_GroupCourse", "SELECT TN_GroupCourse.* FROM TN_GroupCourse")
         frm.ShowDialog()
@@ -437,7 +437,7 @@ Public Class frmMainEco
         Else
             frm._ReportFile.Load(Application.StartupPath & "\Report\reporttraining\Rptcourse.rpt")
         End If
-        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Company & "'"
+        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Replace(Company, "'", "''") & "'"
         frm._ReportFile.Refresh()
         frm._ReportFile._Table("TN_Course", "SELECT TN_Course.* FROM TN_Course")
         frm.ShowDialog()
@@ -451,7 +451,7 @@ Public Class frmMainEco
         Else
             frm._ReportFile.Load(Application.StartupPath & "\Report\reporttraining\Patern.rpt")
         End If
-        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Company & "'"
+        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Replace(Company, "'", "''") & "'"
         frm._ReportFile.Refresh()
         frm._ReportFile._Table("TN_Patern__Course", " SELECT TN_Patern__Course.* FROM TN_Patern__Course")
         frm.ShowDialog()
@@ -465,7 +465,7 @@ Public Class frmMainEco
         Else
             frm._ReportFile.Load(Application.StartupPath & "\Report\reporttraining\RptTp.rpt")
         End If
-        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Company & "'"
+        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Replace(Company, "'", "''") & "'"
         frm._ReportFile.Refresh()
         frm._ReportFile._Table("TN_Type_Patern", "SELECT TN_Type_Patern.* FROM TN_Type_Patern")
         frm.ShowDialog()
@@ -479,7 +479,7 @@ Public Class frmMainEco
         Else
             frm._ReportFile.Load(Application.StartupPath & "\Report\reporttraining\RptToT.rpt")
         End If
-        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Company & "'"
+        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Replace(Company, "'", "''") & "'"
         frm._ReportFile.Refresh()
         frm._ReportFile._Table("TN_Type_Course", "SELECT TN_Type_Course.* FROM TN_Type_Course")
         frm.ShowDialog()
@@ -495,7 +495,7 @@ Public Class frmMainEco
             frm._ReportFile.Load(Application.StartupPath & "\Report\reporttraining\Rptinstitue.rpt")
         End If
         frm._ReportFile.Refresh()
-        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Company & "'"
+        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Replace(Company, "'", "''") & "'"
         frm._ReportFile._Table("Tn_InstitueTrain", "SELECT Tn_InstitueTrain.* FROM Tn_InstitueTrain")
         frm.ShowDialog()
     End Sub
@@ -507,7 +507,7 @@ Public Class frmMainEco
         Else
             frm._ReportFile.Load(Application.StartupPath & "\Report\reporttraining\Rptorga.rpt")
         End If
-        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Company & "'"
+        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Replace(Company, "'", "''") & "'"
         frm._ReportFile.Refresh()
         frm._ReportFile._Table("TN_Organize", "SELECT TN_Organize.* FROM TN_Organize")
         frm.ShowDialog()
@@ -521,7 +521,7 @@ Public Class frmMainEco
         Else
             frm._ReportFile.Load(Application.StartupPath & "\Report\reporttraining\Rptprofessor.rpt")
         End If
-        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Company & "'"
+        frm._ReportFile.DataDefinition.FormulaFields("TXT_Company").Text = "'" & Replace(Company, "'", "''") & "'"
         frm._ReportFile.Refresh()
         frm._ReportFile._Table("Tn_Professor", "SELECT Tn_Professor.* FROM Tn_Professor")
         frm.ShowDialog()

@@ -28,7 +28,7 @@ Public Class frmReporCourse
             cry1.Formulas(6) = "Langtr = 'T'   "
             cry1.Formulas(0) = "TXT_ReportName = '" & rptTR & "'   "
         End If
-        cry1.Formulas(1) = "TXT_Company =  '" & Company & "'   "
+        cry1.Formulas(1) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
         Dim wh As String = " where 1 = 1 "
         If MixSud = False Then
             wh = wh & " and TN_Course.Companyid = " & CompanyID & " "

@@ -852,7 +852,7 @@ Public Class frmTimeURU
                 cry1.Formulas(3) = "langtr = 'T'   "
                 cry1.Formulas(0) = "TXT_ReportName = '" & rptTR & "'   "
             End If
-            cry1.Formulas(5) = "TXT_Company =  '" & Company & "'   "
+            cry1.Formulas(5) = "TXT_Company =  '" & Replace(Company, "'", "''") & "'   "
             If CheckBox1.Checked = True Then
                 ' The report receives only the FROM and WHERE part. {oj ...} is the ODBC
                 ' outer-join escape, and the parentheses nest one join per level.

@@ -369,7 +369,7 @@ Partial Public Class Frmsuppatern
         budtt1()
         cry1.Formulas(40) = "con13 =  " & budtt & "   "
 
-        cry1.Formulas(850) = "Moo =  '" & TextBox29.Text & "'   "
+        cry1.Formulas(850) = "Moo =  '" & TextBox29.Text.Replace("'", "''") & "'   "
         pat4()
 
         ' nin counts the distinct course names whose type is not 1, so type 3 is included.
@@ -533,11 +533,11 @@ Partial Public Class Frmsuppatern
             cry1.Formulas(53) = "ter9 =  ''   "
         End If
 
-        cry1.Formulas(54) = "nam1 =  '" & TextBox9.Text & "'   "
+        cry1.Formulas(54) = "nam1 =  '" & TextBox9.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(55) = "nam2 =  '" & TextBox28.Text & "'   "
+        cry1.Formulas(55) = "nam2 =  '" & TextBox28.Text.Replace("'", "''") & "'   "
 
-        cry1.Formulas(56) = "nam3 =  '" & MultiColumnCombo3.Text & "'   "
+        cry1.Formulas(56) = "nam3 =  '" & MultiColumnCombo3.Text.Replace("'", "''") & "'   "
 
 
     End Sub
