@@ -154,7 +154,7 @@ Public Class ExportTests
     End Sub
 
     <Fact>
-    Public Sub Runs_MoveToTheChosenCategoryAndTopic()
+    Public Sub Runs_MoveToTheChosenCategoryAndTopic_AlsoAfterBeingMovedBack()
         NewCompany(9180)
         Dim g(1), c(1) As Integer
         For i As Integer = 0 To 1
@@ -173,7 +173,18 @@ Public Class ExportTests
             fr.MultiColumnCombo1.Value = g(1)
             fr.MultiColumnCombo3.Value = c(1)
             Assert.Equal(2, fr.GridEX2.RowCount)
-            fr.GridEX2.Row = CType(fr.GridEX2.DataSource, DataTable).Rows.IndexOf(CType(fr.GridEX2.DataSource, DataTable).Select("Patern_ID = " & r1)(0))
+            ' The run is moved across, back, and across again before the save.
+            Dim pick = Sub(grid As Janus.Windows.GridEX.GridEX, key As String)
+                           For i As Integer = 0 To grid.RowCount - 1
+                               grid.Row = i
+                               If grid.GetValue(key) & "" = "ย้าย 1" Then Exit For
+                           Next
+                       End Sub
+            pick(fr.GridEX2, "Patern_Name")
+            fr.Button27.PerformClick()
+            pick(fr.GridEX1, "Column1")
+            fr.Button5.PerformClick()
+            pick(fr.GridEX2, "Patern_Name")
             fr.Button27.PerformClick()
             fr.Button1.PerformClick()
             fr.Button2.PerformClick()

@@ -151,11 +151,11 @@ Public Class SettingsTests
     End Function
 
     <Fact>
-    Public Sub ConfigOptions_AreSaved_AndShownWhenReopened()
-        Exec("delete from TN_Icom where icom = 'h15'")
+    Public Sub ConfigOptions_AreSaved_AndShownWhenReopened_WithoutSettingRowsAddedSince()
+        Exec("delete from TN_Icom where icom in ('h15', 'h15b')")
         Exec("update TN_Icom set chknewneed = 0")
         Exec("insert into TN_Icom (icom, dateevo) values ('h15', 3)")
-        Exec("delete from TAM_SETUPCompany where ID_Company = 9150")
+        Exec("delete from TAM_SETUPCompany where ID_Company in (9150, 9151)")
         Exec("insert into TAM_SETUPCompany (ID_Company) values (9150)")
         Module1.MixSud = False : Module1.Mixcompany = False
         Try
@@ -173,8 +173,12 @@ Public Class SettingsTests
             Assert.True(Module1.MixSud AndAlso Module1.Mixcompany)
             Assert.Equal(" (PNT_Person.Companyid  in (1)) ", Module1.str_Login)
             Assert.Equal("True", Scalar("select Tn_Con from COM_Company where ID_Company = 1"))
+            ' Rows added since, with the options off, keep them off when the form only shows the options.
+            Exec("insert into TAM_SETUPCompany (ID_Company, smtpSendmailForTrainingCancel) values (9151, false)")
+            Exec("insert into TN_Icom (icom, chknewneed) values ('h15b', 0)")
             Using f As Frmconfigtool = OpenConfig()
                 Assert.Equal({True, True, True, True, True, False}, {f.CheckBox2.Checked, f.CheckBox3.Checked, f.CheckBox4.Checked, f.CheckBox5.Checked, f.CheckBox6.Checked, f.CheckBox1.Checked})
+                Assert.Equal("0|false", Scalar("select i.chknewneed || '|' || s.smtpSendmailForTrainingCancel from TN_Icom i, TAM_SETUPCompany s where i.icom = 'h15b' and s.ID_Company = 9151"))
                 Assert.Equal("7", f.TextBox1.Text)
                 f.CheckBox1.Checked = True
                 f.CheckBox3.Checked = False
@@ -187,8 +191,8 @@ Public Class SettingsTests
                                                  "where c.ID_Company = 1 and i.icom = 'h15' and s.ID_Company = 9150"))
             Assert.False(Module1.MixSud OrElse Module1.Mixcompany)
         Finally
-            Exec("delete from TN_Icom where icom = 'h15'")
-            Exec("delete from TAM_SETUPCompany where ID_Company = 9150")
+            Exec("delete from TN_Icom where icom in ('h15', 'h15b')")
+            Exec("delete from TAM_SETUPCompany where ID_Company in (9150, 9151)")
             Module1.MixSud = False : Module1.Mixcompany = False : Module1.str_Login = ""
         End Try
     End Sub

@@ -13,15 +13,20 @@ Public Class TransferTests
         Exec("insert into TN_TrainPerson (PersonID, Patern_ID) values (9301, 2)")
     End Sub
 
-    ''' <summary>One code with a record in each of two companies: each side's record is double-clicked in its picker. A target with no ID card, typed after one with the same card, is refused.</summary>
+    ''' <summary>One code with a record in each of two companies: each side's record is double-clicked in its picker. A source code that finds no one, typed after a picked record, and a target with no ID card, typed after one with the same card, are refused.</summary>
     <Fact>
-    Public Sub Records_MoveToTheRecordPickedWithTheSameIdCard_AndABlankCardIsRefused()
+    Public Sub Records_MoveToTheRecordPickedWithTheSameIdCard_AndAnUnknownCodeOrABlankCardIsRefused()
         Using f As New FrmTranferpaterntoperson, d As New Dialogs()
             f.Show()
             f.TextBox1.Text = "T9301"
             Pick(f.GridEX9, 9301)
             f.TextBox2.Text = "T9301"
             Pick(f.GridEX1, 9302)
+            f.TextBox1.Text = "T9399"
+            f.Button1.PerformClick()
+            Assert.False(f.Button2.Enabled)
+            f.TextBox1.Text = "T9301"
+            Pick(f.GridEX9, 9301)
             f.TextBox2.Text = "T9303"
             f.Button1.PerformClick()
             Assert.False(f.Button2.Enabled)
@@ -31,7 +36,7 @@ Public Class TransferTests
             f.Button1.PerformClick()
             Assert.True(f.Button2.Enabled)
             f.Button2.PerformClick()
-            Assert.Equal(New String() {"เลขที่บัตรประชาชนไม่ตรงกัน!!!", "โอนข้อมูลเรียบร้อย"}, d.Messages.ToArray())
+            Assert.Equal(New String() {"เลขที่บัตรประชาชนไม่ตรงกัน!!!", "เลขที่บัตรประชาชนไม่ตรงกัน!!!", "โอนข้อมูลเรียบร้อย"}, d.Messages.ToArray())
         End Using
         Assert.Equal("2", Scalar("select count(*) from TN_TrainPerson where PersonID = 9302"))
         Assert.Equal("0", Scalar("select count(*) from TN_TrainPerson where PersonID = 9301"))
