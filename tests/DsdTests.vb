@@ -195,6 +195,20 @@ Public Class DsdForm1Tests
         End Using
     End Sub
 
+    ''' <summary>The type-3 cost adds each qualifying trainee's budgets once, however many qualifying runs list the trainee.</summary>
+    <Fact>
+    Public Sub Type3Cost_CountsATraineeOfTwoQualifyingRunsOnce()
+        Reset(2)
+        Person(921202, Co, 2)
+        Run(Co, "H12 เปลี่ยนสาขา", 3, 18, 4, True, 921202)
+        Run(Co, "H12 ย้ายสาขา", 3, 18, 6, True, 921202)
+        Using f As New Frmsuppatern
+            f.Show()
+            ' Two budgets of 1000 and two b17 of 100
+            Assert.Equal("2200", Formula(Reports(Sub() f.Button4.PerformClick())(0), "mixs"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Header_IsSavedAsTyped_AndPrintedWithTheTickedOptions()
         Reset(2)
