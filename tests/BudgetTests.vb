@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Linq
 Imports WindowsApplication1
 
-''' <summary>J17: the annual budget per group level (FrmBudget, with Frminsertyeart for a new budget year).</summary>
+''' <summary>The annual budget per group level (FrmBudget, with Frminsertyeart for a new budget year).</summary>
 Public Class BudgetTests
     <Fact>
     Public Sub BudgetYearAdded_BudgetEditedAndReadBack_AndAGroupLevelAbove3Refused()
@@ -59,7 +59,7 @@ Public Class BudgetTests
     End Sub
 End Class
 
-''' <summary>J16: training history by employee (FrmEmployee as an MDI child).</summary>
+''' <summary>Training history by employee (FrmEmployee as an MDI child).</summary>
 Public Class EmployeeHistoryTests
     <Fact>
     Public Sub HistoryIsShown_ForAnEmployeeKeyedInByCode()
@@ -98,7 +98,7 @@ Public Class EmployeeHistoryTests
     End Sub
 End Class
 
-''' <summary>J18: certificate and book numbers for ST 2-1 (Formst2_1).</summary>
+''' <summary>Certificate and book numbers for ST 2-1 (Formst2_1).</summary>
 Public Class St21NumberTests
     <Fact>
     Public Sub NumbersAreSaved_ForTheTraineesOfAYearsCourse()
@@ -133,7 +133,7 @@ Public Class St21NumberTests
         Assert.Equal("", Scalar("select noapp from TN_TrainPerson where PersonID = 911803"))
     End Sub
 
-    ''' <summary>Issue 22: saving with a trainee's date left empty throws in the click's handler; the dialog Sub main joins shows it, and Continue keeps the program's windows.</summary>
+    ''' <summary>Saving with a trainee's date left empty throws in the click's handler; the dialog Sub main joins shows it, and Continue keeps the program's windows.</summary>
     <Fact>
     Public Sub AnErrorInAClick_IsShown_AndTheProgramGoesOn()
         Dim co As Integer = NewCompany(9119)

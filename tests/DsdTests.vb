@@ -107,7 +107,7 @@ Public MustInherit Class DsdRows
     End Function
 End Class
 
-''' <summary>J23: DSD form 1 (ฝย/ฝป1): FrmreportF1 (E1) and Frmsuppatern (E1 from FrmreportF1, E2 TRR1_3).</summary>
+''' <summary>DSD form 1 (ฝย/ฝป1): FrmreportF1 (E1) and Frmsuppatern (E1 from FrmreportF1, E2 TRR1_3).</summary>
 Public Class DsdForm1Tests
     Inherits DsdRows
     Private Sub Company()
@@ -232,7 +232,7 @@ Public Class DsdForm1Tests
     End Sub
 End Class
 
-''' <summary>J24: DSD form 2-1 (frmf2_1, E1 and E2 TRR1_4) with its course topics (FrmTN_vitopic) and recorder (Frmedit21).</summary>
+''' <summary>DSD form 2-1 (frmf2_1, E1 and E2 TRR1_4) with its course topics (FrmTN_vitopic) and recorder (Frmedit21).</summary>
 Public Class DsdForm21Tests
     Inherits DsdRows
     <Fact>
@@ -316,7 +316,7 @@ Public Class DsdForm21Tests
     End Sub
 End Class
 
-''' <summary>J25: DSD forms 2-2 and 3, confirmation, ISO and exam reports: Frmreportf3 in each ft222 mode its menu items set.</summary>
+''' <summary>DSD forms 2-2 and 3, confirmation, ISO and exam reports: Frmreportf3 in each ft222 mode its menu items set.</summary>
 Public Class DsdForm3Tests
     Inherits DsdRows
     Private Shared Function Open(ByVal mode As String) As Frmreportf3
@@ -409,7 +409,7 @@ Public Class DsdForm3Tests
     End Sub
 End Class
 
-''' <summary>J26: ST 2 and ST 2-2 (FrmST2: E1, E2 TRR1_7 and TRR1_9) and confirming the ST 2 filing (Frmsuppatern Button11 → Frmcomst2).</summary>
+''' <summary>ST 2 and ST 2-2 (FrmST2: E1, E2 TRR1_7 and TRR1_9) and confirming the ST 2 filing (Frmsuppatern Button11 → Frmcomst2).</summary>
 Public Class St2Tests
     Inherits DsdRows
     ''' <summary>Three people working all year and one who left on 1 March: month ends 4, 4, then 3.</summary>
@@ -506,7 +506,7 @@ Public Class St2Tests
     End Sub
 End Class
 
-''' <summary>J27: the ST 2-1 print (E2 TRR1_8 → Formst2_1r).</summary>
+''' <summary>The ST 2-1 print (E2 TRR1_8 → Formst2_1r).</summary>
 Public Class St21Tests
     Inherits DsdRows
     <Fact>

@@ -1,7 +1,7 @@
 Imports System.Linq
 Imports WindowsApplication1
 
-''' <summary>J40-J43 tools (CyberTraining, FrmMain.7/8.vb): the Excel export query, moving runs, the budget and period graphs.</summary>
+''' <summary>Tools (CyberTraining, FrmMain.7/8.vb): the Excel export query, moving runs, the budget and period graphs.</summary>
 Public Class ExportTests
     Private Shared ReadOnly Files As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ExportTests")).FullName
 

@@ -2,7 +2,7 @@ Imports System.Linq
 Imports WindowsApplication1
 Imports Janus.Windows.GridEX
 
-''' <summary>J10: FrmAddCourse as the menus open it, and each master list opened from its buttons: add, edit, delete.</summary>
+''' <summary>FrmAddCourse as the menus open it, and each master list opened from its buttons: add, edit, delete.</summary>
 Public Class MasterTests
     Implements IDisposable
     Private ReadOnly main As New Form With {.IsMdiContainer = True}

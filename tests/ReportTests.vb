@@ -64,7 +64,7 @@ Friend NotInheritable Class ReportRows
     End Function
 End Class
 
-''' <summary>J28: the training-topics report (Eco TRR1_12 → frmReporCourse).</summary>
+''' <summary>The training-topics report (Eco TRR1_12 → frmReporCourse).</summary>
 Public Class TopicReportTests
     <Fact>
     Public Sub TopicsOfTheChosenCategory_OfTheCompany_AreReported()
@@ -91,7 +91,7 @@ Public Class TopicReportTests
     End Sub
 End Class
 
-''' <summary>J30: the yearly trained / not-trained summaries (Reportsum, chkref T/F) and the summary by level-1 group (Formsumpaterm).</summary>
+''' <summary>The yearly trained / not-trained summaries (Reportsum, chkref T/F) and the summary by level-1 group (Formsumpaterm).</summary>
 Public Class YearSummaryTests
     <Fact>
     Public Sub TrainedAndNotTrainedInTheYear_AreTheTwoSidesOfTheStaff()
@@ -147,7 +147,7 @@ Public Class YearSummaryTests
     End Sub
 End Class
 
-''' <summary>J31: the roadmap for one employee (Frmpersoncode).</summary>
+''' <summary>The roadmap for one employee (Frmpersoncode).</summary>
 Public Class PersonRoadmapTests
     <Fact>
     Public Sub RoadmapOfAnEmployee_TakesTheGroupsOfThatEmployee_AndAnUnknownCodeIsRefused()
@@ -180,7 +180,7 @@ Public Class PersonRoadmapTests
     End Sub
 End Class
 
-''' <summary>J32: the web evaluation report (Frmproweb).</summary>
+''' <summary>The web evaluation report (Frmproweb).</summary>
 Public Class WebEvaluationReportTests
     <Fact>
     Public Sub EvaluationsOfOneEmployeeInOneRun_AreAskedFor_ThroughTheReportDsn()
@@ -202,7 +202,7 @@ Public Class WebEvaluationReportTests
     End Sub
 End Class
 
-''' <summary>J33: lecturers and their courses (Frmchkprofes).</summary>
+''' <summary>Lecturers and their courses (Frmchkprofes).</summary>
 Public Class LecturerReportTests
     <Fact>
     Public Sub CoursesOfTheChosenLecturer_AreReported_AndExitCloses()
@@ -228,8 +228,8 @@ Public Class LecturerReportTests
 End Class
 
 ''' <summary>
-''' The report menus' own handlers (FrmMain.6/7, frmMainEco): J29 settings reports, J31 roadmap by data group, J32
-''' evaluation reports, J34 web request reports, J35 position plan.
+''' The report menus' own handlers (FrmMain.6/7, frmMainEco): settings reports, roadmap by data group,
+''' evaluation reports, web request reports, position plan.
 ''' </summary>
 Public Class MenuReportTests
     Private Shared Function NewMain() As FrmMain

@@ -96,7 +96,7 @@ Friend Module TrainingLoginDdl
     End Sub
 End Module
 
-''' <summary>J15: record employees after training (Frmyyypass, then FrmTrainingPass as an MDI child).</summary>
+''' <summary>Record employees after training (Frmyyypass, then FrmTrainingPass as an MDI child).</summary>
 Public Class TrainingPassTests
     <Fact>
     Public Sub ResultsRecordedForParticipants_AreReadBack()
@@ -239,7 +239,7 @@ Public Class TrainingPassTests
     End Sub
 End Class
 
-''' <summary>J19: attendance by fingerprint (frmTimeURU) through the reader stand-in's capture event.</summary>
+''' <summary>Attendance by fingerprint (frmTimeURU) through the reader stand-in's capture event.</summary>
 Public Class FingerScanTests
     <Fact>
     Public Sub ArrivalAndAfterTrainingScans_AreRecorded_AndAPersonNotInTheCourseIsRefused()

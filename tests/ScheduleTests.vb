@@ -1,7 +1,7 @@
 Imports System.Linq
 Imports WindowsApplication1
 
-''' <summary>J14: the year's training schedule (Frmyyydet, FrmPlanndet) and the sub-forms it opens.</summary>
+''' <summary>The year's training schedule (Frmyyydet, FrmPlanndet) and the sub-forms it opens.</summary>
 Public Class ScheduleTests
     Private Const Co As Integer = 8808
     Private Shared grp, course, typ, prof, pass, role As Integer

@@ -24,7 +24,7 @@ Friend Module FileDialogs
     End Sub
 End Module
 
-''' <summary>J44-J47 settings and import (CyberTraining tools menu, FrmMain.7.vb).</summary>
+''' <summary>Settings and import (CyberTraining tools menu, FrmMain.7.vb).</summary>
 Public Class SettingsTests
     Private ReadOnly tag As String = "h" & (Now.Ticks \ 10000000 Mod 100000)
 
@@ -197,7 +197,7 @@ Public Class SettingsTests
         End Try
     End Sub
 
-    ''' <summary>The first role in Thai, the second in English (where App.SetCtrl reads the item lists' columns, issue 22).</summary>
+    ''' <summary>The first role in Thai, the second in English (where App.SetCtrl reads the item lists' columns).</summary>
     <Fact>
     Public Sub WebRoles_TakeTheChosenGroupAndItem_AndAreSaved()
         Exec("delete from TN_rsit")

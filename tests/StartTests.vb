@@ -2,7 +2,7 @@ Imports WindowsApplication1
 Imports Microsoft.Win32
 Imports System.Linq
 
-''' <summary>J01-J04: the saved settings, both log-ins with the login's schema upgrade, and the menu rights of both main windows.</summary>
+''' <summary>The saved settings, both log-ins with the login's schema upgrade, and the menu rights of both main windows.</summary>
 Public Class StartTests
     Implements IDisposable
     ' HKLM keys a start writes (settings, language, the ODBC source of SetODBC): kept and put back.
