@@ -5,7 +5,7 @@ Public Class ConfigFormTests
     Public Sub New()
         TestDb.Connect()
         CompanyID = 1
-        ' What the login's DDL creates on the SQL Anywhere path (frmLogin.3.vb addf, frmLogin.vb UpdateSybase).
+        ' What the login's DDL creates on the SQL Anywhere path (frmLogin.SchemaUpgrade.vb addf, frmLogin.vb UpdateSybase).
         For Each ddl As String In New String() {"alter table TN_Course add Companyid numeric(18) null;",
                 "CREATE TABLE TN_CancelQ (	CancelNum numeric(30,6) NOT NULL DEFAULT autoincrement,	CancelQ numeric(30,6) NULL,	CancelQName varchar(5000) NULL,	CancelB bit NULL,	PRIMARY KEY ( CancelNum ))",
                 "CREATE TABLE TN_CancelTr (	PaternID1 numeric(30,6) NOT NULL DEFAULT autoincrement,	Patern_ID numeric(30,6) NULL,	personId numeric(30,6) NULL,	CancelNum numeric(30,6) NULL,	PRIMARY KEY ( PaternID1 ))"}

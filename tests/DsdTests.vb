@@ -7,7 +7,7 @@ Public MustInherit Class DsdRows
     Protected Const Co As Integer = 9212
     Protected Shared ReadOnly Y As Integer = Now.Year
 
-    ''' <summary>The login's DDL these forms read (frmLogin.3.vb addf, both engines), the globals a login sets, and the two companies emptied.</summary>
+    ''' <summary>The login's DDL these forms read (frmLogin.SchemaUpgrade.vb addf, both engines), the globals a login sets, and the two companies emptied.</summary>
     Protected Shared Sub Reset(Optional ByVal eco As Integer = 2)
         TestDb.Connect()
         For Each s As String In {"TN_Patern__Course Add Ftfy1 bit default 0", "TN_Patern__Course Add Ftfy2 bit default 0",

@@ -1,7 +1,7 @@
 Imports System.Linq
 Imports WindowsApplication1
 
-''' <summary>Tools (CyberTraining, FrmMain.7/8.vb): the Excel export query, moving runs, the budget and period graphs.</summary>
+''' <summary>Tools (CyberTraining, FrmMain.ReportToolAndSettingMenus.vb and FrmMain.BudgetReportsAndDailyAlert.vb): the Excel export query, moving runs, the budget and period graphs.</summary>
 Public Class ExportTests
     Private Shared ReadOnly Files As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "ExportTests")).FullName
 
@@ -13,7 +13,7 @@ Public Class ExportTests
                                    "CREATE TABLE DBA.ADM_ExcelTN (ID_Excel numeric(18,0) NOT NULL DEFAULT autoincrement,Code_L integer NULL,Type_Columns varchar(5) NULL,Columns_Excel varchar(50) NULL," &
                                    "Columns_T varchar(50) NULL,Columns_E varchar(50) NULL,Join_Table varchar(2500) NULL,TN bit NULL,PN bit NULL,PR bit NULL,PRIMARY KEY (ID_Excel));"}
             Try
-                Exec(ddl) ' as the login (frmLogin.3.vb addf) and Frmconfigtool's catalogue (Button4) make them
+                Exec(ddl) ' as the login (frmLogin.SchemaUpgrade.vb addf) and Frmconfigtool's catalogue (Button4) make them
             Catch ex As Exception
             End Try
         Next

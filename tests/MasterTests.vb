@@ -17,7 +17,7 @@ Public Class MasterTests
             App.LangPublicForm.SetArr() ' as Sub main does at start (a second call throws)
         Catch ex As ArgumentException
         End Try
-        ' What the login's DDL adds on the SQL Anywhere path (frmLogin.vb UpdateSybase, frmLogin.3.vb addf).
+        ' What the login's DDL adds on the SQL Anywhere path (frmLogin.vb UpdateSybase, frmLogin.SchemaUpgrade.vb addf).
         For Each ddl As String In New String() {"alter table TN_Course add Companyid numeric(18) null;",
                 " ALTER TABLE  TN_Tmppass Add Tmp_PassNamee   varchar (200)  NULL ",
                 " CREATE TABLE TN_TrainImporttant (	importtantID numeric(30,6)NOT NULL DEFAULT autoincrement,	importtantName varchar(250) NULL,importtantNameE varchar(250) NULL,	PRIMARY KEY ( importtantID ))"}
@@ -35,7 +35,7 @@ Public Class MasterTests
         main.Dispose()
     End Sub
 
-    ''' <summary>As the data menu (FrmMain.6.vb:205) opens it.</summary>
+    ''' <summary>As the data menu (FrmMain.PersonSyncAndTrainingMenus.vb) opens it.</summary>
     Private Function OpenAddCourse() As FrmAddCourse
         Dim frm As New FrmAddCourse
         frm.MdiParent = main

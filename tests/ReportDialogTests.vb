@@ -155,7 +155,7 @@ Public Class ReportDialogTests
         Assert.EndsWith(" Where PNT_Person.CompanyID = 11 and TN_TrainPersonAllow.Year = 2030 and TN_TrainPersonAllow.Mounth = 'มีนาคม' and TN_TrainPersonAllow.Course_ID = " & courseId, w.SqlText)
     End Sub
 
-    ''' <summary>FrmMain.8 "ไม่เข้าอบรม": printing stays off until the plan month is picked; then the planned staff not among the run's trainees.</summary>
+    ''' <summary>FrmMain.BudgetReportsAndDailyAlert.vb "ไม่เข้าอบรม": printing stays off until the plan month is picked; then the planned staff not among the run's trainees.</summary>
     <Fact>
     Public Sub FrmReport_PlannedNotTrained_PrintsOnlyOnceTheMonthIsPicked()
         Exec("insert into TN_Course (Course_Name) values (?)", "ขาด h11")
@@ -205,7 +205,7 @@ Public Class ReportDialogTests
         Assert.EndsWith(" Where PNT_Person.CompanyID = 11 and (   PNT_Person.PersonCode  Between 'E001' And  'E009' ) and PNT_Person.chkDeletePerson=1    and ( TN_Patern__Course.Patern_Date BETWEEN '2024-Feb-01' AND '2024-Feb-29') ", w.SqlText)
     End Sub
 
-    ''' <summary>FrmMain.8 / frmMainEco TRR1_1_2: the section budget of one budget year and month.</summary>
+    ''' <summary>FrmMain.BudgetReportsAndDailyAlert.vb / frmMainEco TRR1_1_2: the section budget of one budget year and month.</summary>
     <Fact>
     Public Sub FrmBReport_SectionBudget_YearAndMonth()
         Exec("insert into TN_Budget1 (Cmb2ID, Budget_Value, oy) values (1, 1000, 2032)")

@@ -228,7 +228,7 @@ Public Class LecturerReportTests
 End Class
 
 ''' <summary>
-''' The report menus' own handlers (FrmMain.6/7, frmMainEco): settings reports, roadmap by data group,
+''' The report menus' own handlers (FrmMain.PersonSyncAndTrainingMenus.vb, FrmMain.ReportToolAndSettingMenus.vb, frmMainEco): settings reports, roadmap by data group,
 ''' evaluation reports, web request reports, position plan.
 ''' </summary>
 Public Class MenuReportTests

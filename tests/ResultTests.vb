@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports AxZKFPEngXControl
 Imports WindowsApplication1
 
-''' <summary>Columns the login's DDL (frmLogin.3.vb addf, both engines) adds and the training forms read.</summary>
+''' <summary>Columns the login's DDL (frmLogin.SchemaUpgrade.vb addf, both engines) adds and the training forms read.</summary>
 Friend Module TrainingLoginDdl
     Friend Sub Run()
         TestDb.Connect()

@@ -14,7 +14,7 @@ Public Class ScheduleTests
 
     Public Sub New()
         TestDb.Connect()
-        ' What the login's DDL (frmLogin.vb UpdateSybase, frmLogin.3.vb addf) makes on the SQL Anywhere path.
+        ' What the login's DDL (frmLogin.vb UpdateSybase, frmLogin.SchemaUpgrade.vb addf) makes on the SQL Anywhere path.
         For Each ddl As String In {" ALTER TABLE  TN_Patern__Course  Add showweb  bit  default 0   ", " ALTER TABLE  TN_Patern__Course  Add Ftfy1  bit  default 0   ",
                 " ALTER TABLE  TN_Patern__Course  Add Ftfy2  bit  default 0  ", " ALTER TABLE  TN_Patern__Course  Add mixsee  bit  default 0   ",
                 " ALTER TABLE  TN_Patern__Course  Add Chkretrain  bit  default 0   ", " ALTER TABLE  TN_Patern__Course  Add reday  Numeric  NULL ",

@@ -24,7 +24,7 @@ Friend Module FileDialogs
     End Sub
 End Module
 
-''' <summary>Settings and import (CyberTraining tools menu, FrmMain.7.vb).</summary>
+''' <summary>Settings and import (CyberTraining tools menu, FrmMain.ReportToolAndSettingMenus.vb).</summary>
 Public Class SettingsTests
     Private ReadOnly tag As String = "h" & (Now.Ticks \ 10000000 Mod 100000)
 
@@ -32,7 +32,7 @@ Public Class SettingsTests
         TestDb.Connect()
         Module1.CompanyID = 1
         Module1.UserID = 1
-        ' What the login's DDL (frmLogin.3.vb addf, frmLogin.vb UpdateSybase, FrmMain.4.vb) adds on the SQL Anywhere path.
+        ' What the login's DDL (frmLogin.SchemaUpgrade.vb addf, frmLogin.vb UpdateSybase, FrmMain.StartupLoad.vb) adds on the SQL Anywhere path.
         For Each ddl As String In {"TN_Patern__Course Add daywrite datetime NULL", "TN_Patern__Course Add Stastusposi bit NULL",
                                    "TN_Patern__Course Add showweb bit default 0", "TN_Patern__Course Add mixsee bit default 0",
                                    "TN_Patern__Course Add b17 numeric NULL", "TN_Patern__Course Add Ftfy1 bit default 0",
@@ -142,7 +142,7 @@ Public Class SettingsTests
         Assert.Equal("GR" & t & "|CR" & t, Scalar("select g.Group_Code || '|' || c.Course_Code from TN_GroupCourse g join TN_Course c on c.Group_ID = g.Group_ID where g.Group_ID = ?", g))
     End Sub
 
-    ''' <summary>As the tools menu opens it (FrmMain.7.vb:503); shown here so the test can act on it.</summary>
+    ''' <summary>As the tools menu opens it (FrmMain.ReportToolAndSettingMenus.vb); shown here so the test can act on it.</summary>
     Private Shared Function OpenConfig() As Frmconfigtool
         Dim a As New Frmconfigtool
         a.StartPosition = FormStartPosition.CenterParent
