@@ -257,12 +257,9 @@ Partial Public Class Frmsuppatern
 
         da.GetDataset(ds, sql, "Co3")
         Dim c, d As Integer
-        Dim seen As New System.Collections.Generic.List(Of String)
+        Dim seen As New System.Collections.Generic.HashSet(Of String)
         For Each row1 As DataRow In ds.Tables("Co3").Rows
-            If seen.Contains(row1.Item("personid").ToString()) Then
-                Continue For
-            End If
-            seen.Add(row1.Item("personid").ToString())
+            If Not seen.Add(row1.Item("personid").ToString()) Then Continue For
             ' This budget total covers the whole selected year for type 3, whatever month range
             ' was chosen.
             sql = "select sexid,Patern_Budget  from Pnt_person, TN_TrainPerson,TN_Patern__Course where datepart(year , patern_date) = '" & ccmYear1.Value.Year & "' and      Pnt_person.personid = '" & row1.Item("personid") & "'  and TN_Patern__Course.patern_id = TN_TrainPerson.patern_id and TN_TrainPerson.personid = Pnt_person.personid  and TN_Patern__Course.ftfy1 = 1 and TN_Patern__Course.ftfy2 = 1 and TN_Patern__Course.TN_Type_PaternID = 3 and TN_Patern__Course.companyid = " & CompanyID & "   "
