@@ -479,12 +479,12 @@ Public Class Form1
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
 
         Dim a As Integer = GridEX2.RowCount
-        For Each a1 As DataRow In ds.Tables("grid2").Rows
+        For Each a1 As DataRow In ds.Tables("grid2").Select()
             GridEX2.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.True
             If Not a1.RowState = DataRowState.Deleted Then
                 ' Stops at the first course whose Trainstatus is True. Rows deleted before that
                 ' point stay deleted, and GridEX1 is not reloaded.
-                If a1("Trainstatus") = True Then
+                If Not IsDBNull(a1("Trainstatus")) AndAlso a1("Trainstatus") = True Then
                     If LangRe = "E" Then
                         MsgBox("Can not delete this course!!!", MsgBoxStyle.OkOnly)
                     Else
@@ -494,7 +494,7 @@ Public Class Form1
 
                 End If
             End If
-            GridEX2.Delete()
+            a1.Delete()
             GridEX2.AllowDelete = Janus.Windows.GridEX.InheritableBoolean.False
 
         Next

@@ -130,7 +130,7 @@ Partial Public Class FrmApporch
             Exit Sub
         End Try
         For Each rrrssa As DataRow In dst2.Tables("df3").Rows
-            p = rrrssa("hoo")
+            p = rrrssa("hoo") & ""
             rrrssa("hoo") = "" & rrrssa("FnameT") & "   " & p & "    "
             df2 = rrrssa("Expr1")
             rrrssa("Expr1") = "" & df2 & "   " & rrrssa("Expr2") & "    "

@@ -46,7 +46,7 @@ Partial Public Class FrmST2
         t12 = gth1 / 2
         nv = Math.Floor(CDec(TextBox29.Text) / 2)
         tt22 = " " & gth1 & " x 50 % = " & nv & " "
-        If TextBox30.Text = 0 Then
+        If Val(TextBox30.Text) = 0 Then
             cry2.Formulas(189) = "content =  '" & nv & "'   "
         Else
             cry2.Formulas(189) = "content =  '" & TextBox30.Text.Replace("'", "''") & "'   "

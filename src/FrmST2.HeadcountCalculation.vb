@@ -360,7 +360,7 @@ Partial Public Class FrmST2
         tt22 = " " & gth1 & " x 50 % = " & nv & " "
 
         '=================================================
-        If TextBox30.Text = 0 Then
+        If Val(TextBox30.Text) = 0 Then
 
             ' The report formula receives the figure inside single quotes, so it arrives as text.
             cry2.Formulas(189) = "content =  '" & nv & "'   "

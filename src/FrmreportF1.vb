@@ -598,14 +598,15 @@ Public Class FrmreportF1
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        chks55 = ""
         Call getgrid4()
         Call gridcount()
         Call getpatern()
         Call gridperson()
         Call getgridjanus()
         Call counttotal1()
-        ' chks55 is already "S" on a reload, so if getgridjanus raises a course-combo change,
-        ' GridEX1 gets the course-filtered list.
+        ' As at Load, chks55 is "" while loading, so a course-combo change raised by getgridjanus
+        ' does not replace GridEX1.
         chks55 = "S"
     End Sub
 

@@ -628,7 +628,7 @@ Public Class Frmreportf3
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()
-                cExecute.ExecuteNonQuery()
+                If cExecute.ExecuteNonQuery() > 0 Then chktext = 2
                 cExecute.CommitTransaction()
                 MsgBox("บันทึกเรียบร้อย")
             Catch ex As Exception

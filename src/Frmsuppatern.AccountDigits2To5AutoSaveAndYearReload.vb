@@ -23,12 +23,12 @@ Partial Public Class Frmsuppatern
             Try
                 cExecute.BeginTransaction()
                 ' With chktext = 0 only rows whose t1 is still null are written, so a row that
-                ' already holds texts keeps them.
+                ' already holds texts keeps them; once this fills a row, chktext is 2.
                 sql = "Update  Tn_ftfy1text set t1 =  '" & QuoteSql(TextBox19.Text) & "' ,t2 =  '" & QuoteSql(TextBox18.Text) & "',t3 =  '" & QuoteSql(TextBox17.Text) & "',t4 =  '" & QuoteSql(TextBox16.Text) & "',t5 =  '" & QuoteSql(TextBox15.Text) & "',t6 =  '" & QuoteSql(TextBox10.Text) & "',t7 =  '" & QuoteSql(TextBox11.Text) & "',t8 =  '" & QuoteSql(TextBox12.Text) & "',t9 =  '" & QuoteSql(TextBox13.Text) & "',t10 =  '" & QuoteSql(TextBox14.Text) & "'where t1 is null "
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()
-                cExecute.ExecuteNonQuery()
+                If cExecute.ExecuteNonQuery() > 0 Then chktext = 2
                 cExecute.CommitTransaction()
             Catch ex As Exception
 
@@ -127,7 +127,7 @@ Partial Public Class Frmsuppatern
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()
-                cExecute.ExecuteNonQuery()
+                If cExecute.ExecuteNonQuery() > 0 Then chktext = 2
                 cExecute.CommitTransaction()
             Catch ex As Exception
 
@@ -209,7 +209,7 @@ Partial Public Class Frmsuppatern
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()
-                cExecute.ExecuteNonQuery()
+                If cExecute.ExecuteNonQuery() > 0 Then chktext = 2
                 cExecute.CommitTransaction()
             Catch ex As Exception
 
@@ -292,7 +292,7 @@ Partial Public Class Frmsuppatern
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()
-                cExecute.ExecuteNonQuery()
+                If cExecute.ExecuteNonQuery() > 0 Then chktext = 2
                 cExecute.CommitTransaction()
             Catch ex As Exception
 

@@ -19,7 +19,7 @@ Partial Public Class Frmsuppatern
     Private Sub TextBox11_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox11.TextChanged
         cExecute = New connExecute
         ' With chktext = 0, the WHERE t1 is null clause leaves alone any row whose t1 is already
-        ' set. Once t1 holds a value, this branch no longer changes that row.
+        ' set. Once it has filled a row, chktext is 2 and later keystrokes write that row.
         If chktext = 0 Then
             Try
 
@@ -31,7 +31,7 @@ Partial Public Class Frmsuppatern
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()
-                cExecute.ExecuteNonQuery()
+                If cExecute.ExecuteNonQuery() > 0 Then chktext = 2
                 cExecute.CommitTransaction()
 
 
@@ -151,7 +151,7 @@ Partial Public Class Frmsuppatern
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()
-                cExecute.ExecuteNonQuery()
+                If cExecute.ExecuteNonQuery() > 0 Then chktext = 2
                 cExecute.CommitTransaction()
 
 
@@ -259,7 +259,7 @@ Partial Public Class Frmsuppatern
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()
-                cExecute.ExecuteNonQuery()
+                If cExecute.ExecuteNonQuery() > 0 Then chktext = 2
                 cExecute.CommitTransaction()
 
 
@@ -362,7 +362,7 @@ Partial Public Class Frmsuppatern
                 cExecute.sqlStr = sql
                 cExecute.cmdConnection()
                 cExecute.Transaction()
-                cExecute.ExecuteNonQuery()
+                If cExecute.ExecuteNonQuery() > 0 Then chktext = 2
                 cExecute.CommitTransaction()
 
 

@@ -274,7 +274,7 @@ Partial Public Class Frmsuppatern
                 MultiColumnCombo3.Value = ("") & myRow("c3") & ("")
                 CalendarCombo2.Text = ("") & myRow("c2") & ("")
                 ' chktext is 2 only after a row has been copied to the controls (or the seed row
-                ' made above). It is 0 when the copy fails.
+                ' made above). It is 0 when the copy fails, until a save fills a null row.
                 chktext = 2
             Next
         Catch ex As Exception

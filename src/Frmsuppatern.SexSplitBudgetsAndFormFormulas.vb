@@ -427,9 +427,9 @@ Partial Public Class Frmsuppatern
 
             cry1.Formulas(555) = "nout =  " & kki & "   "
             ' intpat1 keeps the earlier nin count before kki is overwritten. When any type-3 names
-            ' exist, con11 becomes their sum, e.g. nin 5 and nout 2 give 7.
+            ' exist, con11 stays nin, which already counts them (nin 5 and nout 2 give 5).
             If kki <> 0 Then
-                kki = kki + intpat1
+                kki = intpat1
                 cry1.Formulas(3899) = "con11 =  '" & kki & "'   "
                 cry1.Formulas(3897) = "chktt1 =  'X'   "
 

@@ -308,7 +308,7 @@ Public Class frmExcel
 
     Private Sub GridEX3_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridEX3.DoubleClick
         Dim n As Integer
-        If ds_table.Tables("ShowDistinct").Rows.Count > 0 Then
+        If ds_table.Tables.Contains("ShowDistinct") AndAlso ds_table.Tables("ShowDistinct").Rows.Count > 0 Then
             n = Me.BindingContext(ds_table, "ShowDistinct").Position
             Dim S(2) As String
             Select Case Type_Columns.ToUpper

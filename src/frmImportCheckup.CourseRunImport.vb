@@ -110,7 +110,7 @@ Partial Public Class frmImportCheckup
                                 End If
 
                             Catch ex As Exception
-                                dayStart = CDate(ConvertDate(delRow(4)))
+                                If IsDate(delRow(4)) Then dayStart = CDate(ConvertDate(delRow(4)))
 
                             End Try
                             Try
@@ -136,7 +136,7 @@ Partial Public Class frmImportCheckup
                                     strdate1 = ""
                                 End If
                             Catch ex As Exception
-                                dayEnd = CDate(ConvertDate(delRow(6)))
+                                If IsDate(delRow(6)) Then dayEnd = CDate(ConvertDate(delRow(6)))
                             End Try
                             ' A course with the same name, start date and end date is skipped.
                             ' Only rows with no such match are inserted and counted in Cnt_Have.
@@ -450,7 +450,7 @@ Partial Public Class frmImportCheckup
                                     MsgBox("มีข้อมูลที่ผิดพลาด " & ex.Message & "!!!")
                                     ' When msgChkout returns True, the whole import stops after
                                     ' rolling back this row. Otherwise only this row is rolled
-                                    ' back and the loop goes on with the next one.
+                                    ' back, counted as not moved, and the loop goes on with the next one.
                                     If App.msgBoxNew.msgChkout() Then
                                         cExecute.RollbackTransaction()
                                         Me.xgp1.Visible = False
@@ -460,6 +460,8 @@ Partial Public Class frmImportCheckup
                                         Exit Sub
                                     Else
                                         cExecute.RollbackTransaction()
+                                        Cnt_Have = Cnt_Have - 1
+                                        Cnt_Error = Cnt_Error + 1
                                     End If
                                 End Try
 

@@ -551,6 +551,7 @@ Public Class frmTimeURU
                 cExecute.sqlParameter_Value("@p11", "NV", dr("PositionNameT") & "")
                 cExecute.sqlParameter_Value("@p12", "NV", dr("EmpTypeNameT") & "")
                 cExecute.sqlParameter_Value("@p13", "NV", dr("SexT") & " ")
+                cExecute.ExecuteNonQuery()
             Else
                 cmdsqlStr = " INSERT INTO  CTM_Person (PersonID,PersonCode,PersonCardID,FnameT,LnameT,FnameE,LnameE,cmb1Name,cmb2Name,cmb3Name,cmb4Name,cmb5Name,cmb6Name,Positionname,EmpTypename,Sexname,resignstatus,ChkDeletePerson,CompanyID) " & _
             "VALUES(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?," & resignst & "," & ChkdelPer & "," & dr("CompanyID") & ")"

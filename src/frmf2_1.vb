@@ -23,14 +23,14 @@ Public Class frmf2_1
     Private Sub UpdateDatabase()
         Try
             ' Probe query: if TN_tmpReportF21 cannot be read, it is assumed missing and created.
-            ' Its primary key is Patern_Name alone.
+            ' Its primary key is Patern_Name and ComName: one row per course and computer.
             da.GetDataset(New DataSet, "select top 1 * from TN_tmpReportF21", "table1")
         Catch ex As Exception
             Dim dbfrm As New connExecute
 
             cmdsqlStr = "CREATE TABLE [dbo].[TN_tmpReportF21]([Patern_Name] [nvarchar](250) NOT NULL," & _
                     "[Q1] [bit] NULL,[Q2] [bit] NULL,[Q3] [bit] NULL,[Q4] [bit] NULL,[Q5] [bit] NULL,[Q6] [bit] NULL," & _
-                    vbTab & "[Num] [nvarchar](20) NULL,[ComName] [nvarchar](50) NULL, CONSTRAINT [PK_TN_tmpReportF21] PRIMARY KEY CLUSTERED ([Patern_Name] ASC) ) ON [PRIMARY]"
+                    vbTab & "[Num] [nvarchar](20) NULL,[ComName] [nvarchar](50) NOT NULL, CONSTRAINT [PK_TN_tmpReportF21] PRIMARY KEY CLUSTERED ([Patern_Name] ASC, [ComName] ASC) ) ON [PRIMARY]"
             dbfrm.sqlStr = cmdsqlStr
             dbfrm.cmdConnection()
             dbfrm.ExecuteNonQuery()

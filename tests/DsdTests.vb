@@ -137,6 +137,8 @@ Public Class DsdForm1Tests
             Assert.Equal(1, w.Count)
             Assert.EndsWith("Fyfp1.rpt", w(0).ReportFileName)
             Assert.Equal("4", Formula(w(0), "con8"))
+            ' The two courses of types 2 and 3, the type-3 one counted once
+            Assert.Equal("2", Formula(w(0), "con11"))
             Assert.Equal({"H12 ยกระดับ"}, Rows("TN_Patern__Course.Patern_Name", w(0)))
             w = Reports(Sub() f.Button14.PerformClick())
             Assert.EndsWith("Fyfp13.rpt", w.Single().ReportFileName)
@@ -401,10 +403,14 @@ Public Class DsdForm3Tests
             f.TextBox3.Text = "FR-H12"
             f.Button3.PerformClick()
             Assert.Equal("FR-H12", Scalar("select tiso from Tn_ftfy1text"))
+            ' A number corrected and saved again in the same sitting
+            f.TextBox3.Text = "FR-H13"
+            f.Button3.PerformClick()
+            Assert.Equal("FR-H13", Scalar("select tiso from Tn_ftfy1text"))
             f.MultiColumnCombo3.Text = "H12 ISO"
             Dim w = Reports(Sub() f.Button1.PerformClick()).Single()
             Assert.EndsWith("ftfp31isosc.rpt", w.ReportFileName)
-            Assert.Equal({"FR-H12", "บริษัท h12"}, {Formula(w, "codeiso"), Formula(w, "TXT_ReportName")})
+            Assert.Equal({"FR-H13", "บริษัท h12"}, {Formula(w, "codeiso"), Formula(w, "TXT_ReportName")})
         End Using
     End Sub
 End Class
@@ -430,6 +436,9 @@ Public Class St2Tests
             f.Button10.Visible = False
             f.Show()
             Assert.Equal({"4", "4", "3", "3"}, {f.TextBox16.Text, f.TextBox17.Text, f.TextBox18.Text, f.TextBox27.Text})
+            ' An emptied override box counts as no override.
+            f.TextBox30.Text = ""
+            f.Button4.PerformClick()
             Dim w = Reports(Sub() f.Button9.PerformClick()).Single()
             Assert.EndsWith("stl2.rpt", w.ReportFileName)
             Assert.Equal({"4", "3", "38", "1"}, {"j1", "j3", "Numper", "Numtotal"}.Select(Function(n) Formula(w, n)).ToArray())

@@ -327,6 +327,30 @@ Public Class PlanTests
         Assert.Equal("1", Scalar("select count(*) from TN_TrainPerson t join TN_Patern__Course p on p.Patern_ID = t.Patern_ID where t.PersonID = ? and p.Patern_Name = 'h7 held run' and p.Patern_N = 2 and p.Patern_Hour = 3 and p.Trainstatus = false", P))
     End Sub
 
+    ''' <summary>Form1's delete-all (Button6) takes out a saved course and one just moved in, whichever row is current; saving deletes the saved one.</summary>
+    <Fact>
+    Public Sub Form1_DeleteAll_TakesOutSavedAndMovedInCourses()
+        Dim c As Integer = NewCourse("h7 c1")
+        Dim saved As Integer = NewRun(c, "h7 saved run"), moved As Integer = NewRun(c, "h7 moved run")
+        Exec("insert into TN_TrainPerson (PersonID, Patern_ID, Tmp_status) values (?, ?, false)", P, saved)
+        Exec("update PNT_Person set PositionID = ? where PersonID = ?", P, P + 1)
+        Exec("insert into TN_TrainPerson (PersonID, Patern_ID, Tmp_status) values (?, ?, false)", P + 1, moved)
+        empaddpersonid = P : empaddpo = P : empname = "n" & P : empsubname = "h7"
+        Using d As New Dialogs("OK")
+            Using f As New Form1
+                f.Show()
+                f.RadioButton6.Checked = True
+                Pick(f.GridEX1, "Column7", moved)
+                f.Button27.PerformClick()
+                f.GridEX2.Row = 1
+                f.Button6.PerformClick()
+                Assert.Equal(0, f.GridEX2.RowCount)
+                f.Button1.PerformClick()
+            End Using
+        End Using
+        Assert.Equal("0", Scalar("select count(*) from TN_TrainPerson where PersonID = ?", P))
+    End Sub
+
     ''' <summary>A run planned for a position (refused until a position is chosen), read back and taken out again.</summary>
     <Fact>
     Public Sub AddTraining_PlansRunForPosition()
@@ -351,10 +375,12 @@ Public Class PlanTests
         Assert.Equal("0", Scalar("select count(*) from TN_Planposition where CompanyID = ?", Co))
     End Sub
 
-    ''' <summary>Tab 3 refuses to save a request while a required field is empty.</summary>
+    ''' <summary>Tab 3 lists a request no one has approved yet, and refuses to save it while a required field is empty.</summary>
     <Fact>
     Public Sub Apporch_Tab3_RefusesEmptyField()
         Dim rnum As Integer = WebRequest("h7 web")
+        ' A request no one has approved yet
+        Exec("update TN_RQweb set Lperson = null where Rnum = ?", rnum)
         appchk = ""
         Using d As New Dialogs("OK")
             Using f As New FrmApporch

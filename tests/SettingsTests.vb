@@ -96,6 +96,16 @@ Public Class SettingsTests
             Import(f, "หัวข้อ", "C" & t & ",หัวข้อ" & t & ",G" & t & ",รายละเอียด,CC" & t)
             Import(f, "หลักสูตร", run)
             Import(f, "หลักสูตร", run)
+            ' A start date that is no date does not stop the import; a row whose insert fails, the import going on, is counted as not moved.
+            Assert.Contains("บันทึกเสร็จเรียบร้อย", Import(f, "หลักสูตร", "PD" & run.Substring(1).Replace("15/03/2024,", "15/13/2024,").Replace("หลักสูตร" & t, "วันผิด" & t)))
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "SettingsTests", "time" & t & ".csv")
+            IO.File.WriteAllLines(file, {"PT" & run.Substring(1).Replace("2024-03-15 09:00", "").Replace("หลักสูตร" & t, "เวลาว่าง" & t)})
+            Using d As New Dialogs("Yes", "OK", "No")
+                FileDialogs.Answer(file)
+                f.Button1.PerformClick()
+                f.Button2.PerformClick()
+            End Using
+            Assert.Contains("จำนวนหลักสูตรที่โอนได้ :0 ข้อมูล" & vbCrLf & "จำนวนหลักสูตรที่โอนไม่ได้ :1 ข้อมูล", IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "Error.txt")).Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf))
             Import(f, "พนักงานและหลักสูตร", "P" & t & ",E" & t & ",1,,,A,ผ่าน" & t & ",เหตุผล")
             Import(f, "วิทยากรและหลักสูตร", "P" & t & ",PR" & t & ",อาจารย์" & t & ",x,02,ป.โท,03,ที่ปรึกษา,บริหาร")
 
