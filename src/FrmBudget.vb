@@ -114,26 +114,29 @@ Public Class FrmBudget
                 vallimit1 = "Cmb3ID"
                 checkcmbup()
                 unlockker()
-            ' Groups 4 to 6 are refused with a message and leave the grid and its binding as they
-            ' were.
+            ' Groups 4 to 6 are refused with a message. The grid keeps its rows but is locked, as
+            ' at Load, since cmbcombo now names no group that UpdateData saves.
             Case 4
                 If LangRe = "E" Then
                     MsgBox("Select data only 3 data!!!")
                 Else
                     MsgBox("เลือกได้3ลำดับแรกเท่านั้น!!!")
                 End If
+                lockker()
             Case 5
                 If LangRe = "E" Then
                     MsgBox("Select data only 3 data!!!")
                 Else
                     MsgBox("เลือกได้3ลำดับแรกเท่านั้น!!!")
                 End If
+                lockker()
             Case 6
                 If LangRe = "E" Then
                     MsgBox("Select data only 3 data!!!")
                 Else
                     MsgBox("เลือกได้3ลำดับแรกเท่านั้น!!!")
                 End If
+                lockker()
         End Select
     End Sub
 

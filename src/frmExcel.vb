@@ -241,7 +241,8 @@ Public Class frmExcel
         Dim n As Integer
         If ds_table.Tables("Excel").Rows.Count > 0 Then
             n = Me.BindingContext(ds_table, "Excel").Position
-            If n > -1 Then
+            ' A "-" row heads a group of columns and is no column, as btt1 skips it.
+            If n > -1 AndAlso Trim(ds_table.Tables("Excel").Rows(n)("Columns_Excel") & "") <> "-" Then
                 txtCase.Text = txtCase.Text & "  " & ds_table.Tables("Excel").Rows(n)("Columns_Excel")
                 Type_Columns = ds_table.Tables("Excel").Rows(n)("Type_Columns") & ""
 

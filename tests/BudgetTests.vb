@@ -41,6 +41,8 @@ Public Class BudgetTests
             Assert.Equal({"เลือกได้3ลำดับแรกเท่านั้น!!!"}, d.Messages.ToArray())
         End Using
         Assert.Equal(shown, f.GridEX1.RecordCount)
+        ' Edits would be saved under no group now, so the grid is locked until a group up to 3 is chosen.
+        Assert.False(f.GridEX1.Enabled)
         f.Close()
     End Sub
 

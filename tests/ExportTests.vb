@@ -102,8 +102,9 @@ Public Class ExportTests
                                             End Sub)
             f.Show()
             Pick(f, "PNT_Person.PersonCode")
-            ' The value list is still empty: a double-click on it adds nothing.
+            ' The value list is still empty: a double-click on it adds nothing, nor does one on a heading row.
             User.DoubleClick(f.GridEX3, New Drawing.Point(20, 30))
+            DoubleClickRow(f.gexCase, "Columns_Excel", "-")
             DoubleClickRow(f.gexCase, "Columns_Excel", "PNT_Person.FnameT")
             DoubleClickRow(f.GridEX1, "P_Name", "=", True)
             DoubleClickRow(f.GridEX3, "Data", "ส่งออก")
