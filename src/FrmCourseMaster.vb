@@ -81,6 +81,7 @@ Public Class FrmCourseMaster
             GetData()
 
         Catch ex As Exception
+            App.msgBoxNew.msgSaveUnComplete()
         End Try
 
     End Sub

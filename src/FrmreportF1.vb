@@ -280,7 +280,7 @@ Public Class FrmreportF1
         n = j.Year
         n = n + 1
 
-        sql = "select  distinct personid ,patern_hour ,TN_Type_PaternID" & _
+        sql = "select  distinct personid" & _
             " FROM TN_TrainPerson INNER JOIN TN_Patern__Course ON " & _
             "TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID" & _
             " where   datepart(year , patern_date) >= '" & CalendarCombo1.Value.Year & "'and datepart(year , patern_date) <='" & n & "' group by  Patern_Name , Personid , tmp_status,TN_Type_PaternID " & _
@@ -332,7 +332,7 @@ Public Class FrmreportF1
         n = n + 1
         If GraidstrToTal = "" Then
             ' Same reason as in getpatern: an empty id list cannot go inside "not in ()".
-            sql = "select  distinct personid ,patern_hour ,TN_Type_PaternID" & _
+            sql = "select  distinct personid" & _
          " FROM TN_TrainPerson INNER JOIN TN_Patern__Course ON " & _
          "TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID  " & _
          " where  datepart(year , patern_date) >= '" & CalendarCombo1.Value.Year & "'and datepart(year , patern_date) <='" & n & "' group by  Patern_Name , Personid , tmp_status,TN_Type_PaternID " & _
@@ -340,7 +340,7 @@ Public Class FrmreportF1
          " TN_Type_PaternID = 2 and ftfy1 = 1 and " & _
          "ftfy2 = 1 and companyid = " & CompanyID & "  "
         Else
-            sql = "select  distinct personid ,patern_hour ,TN_Type_PaternID" & _
+            sql = "select  distinct personid" & _
             " FROM TN_TrainPerson INNER JOIN TN_Patern__Course ON " & _
             "TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID  " & _
             " where   datepart(year , patern_date) >= '" & CalendarCombo1.Value.Year & "'and datepart(year , patern_date) <='" & n & "' and  personid not in (" & GraidstrToTal & ") group by  Patern_Name , Personid , tmp_status,TN_Type_PaternID " & _
@@ -368,7 +368,7 @@ Public Class FrmreportF1
         n = n + 1
         ' Type 3 needs at least 18 hours instead of 6. People with any qualifying training of
         ' another type are left out so nobody is counted twice.
-        sql = "select  distinct personid ,patern_hour ,TN_Type_PaternID" & _
+        sql = "select  distinct personid" & _
             " FROM TN_TrainPerson INNER JOIN TN_Patern__Course ON " & _
             "TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID" & _
             " where   datepart(year , patern_date) >= '" & CalendarCombo1.Value.Year & "'and datepart(year , patern_date) <='" & n & "' and  " & _

@@ -99,7 +99,7 @@ Partial Public Class FrmSearch
                 dv.RowFilter = "IdentityID " & sqlSearch
             Case 8
                 ' Age always uses an exact match, whichever radio button is checked.
-                dv.RowFilter = "Age='" & searchText & "'"
+                dv.RowFilter = "Age='" & Val(searchText) & "'"
             Case 9
                 dv.RowFilter = "AmphurT " & sqlSearch
         End Select

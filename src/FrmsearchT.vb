@@ -90,7 +90,7 @@ Public Class FrmsearchT
                 dv.RowFilter = "IdentityID " & sqlSearch
             Case 8
                 ' Age is always compared for equality, whichever match mode is chosen.
-                dv.RowFilter = "Age='" & Replace(txtSearch.Text, "'", "''") & "'"
+                dv.RowFilter = "Age='" & Val(txtSearch.Text) & "'"
             Case 9 'ที่อยู่ปัจจุบัน(อำเภอ)
                 dv.RowFilter = "AmphurT " & sqlSearch
         End Select

@@ -15,56 +15,56 @@ Partial Public Class Frmsuppatern
 
 
         Select Case mccSelect.Value
-            Case "มกราคม"
+            Case "มกราคม", "January"
                 h1 = 1
-            Case "กุมภาพันธ์"
+            Case "กุมภาพันธ์", "February"
                 h1 = 2
-            Case "มีนาคม"
+            Case "มีนาคม", "March"
                 h1 = 3
-            Case "เมษายน"
+            Case "เมษายน", "April"
                 h1 = 4
-            Case "พฤษภาคม"
+            Case "พฤษภาคม", "May"
                 h1 = 5
-            Case "มิถุนายน"
+            Case "มิถุนายน", "June"
                 h1 = 6
-            Case "กรกฎาคม"
+            Case "กรกฎาคม", "July"
                 h1 = 7
-            Case "สิงหาคม"
+            Case "สิงหาคม", "August"
                 h1 = 8
-            Case "กันยายน"
+            Case "กันยายน", "September"
                 h1 = 9
-            Case "ตุลาคม"
+            Case "ตุลาคม", "October"
                 h1 = 10
-            Case "พฤศจิกายน"
+            Case "พฤศจิกายน", "November"
                 h1 = 11
-            Case "ธันวาคม"
+            Case "ธันวาคม", "December"
                 h1 = 12
         End Select
 
         Select Case MultiColumnCombo1.Value
-            Case "มกราคม"
+            Case "มกราคม", "January"
                 h2 = 1
-            Case "กุมภาพันธ์"
+            Case "กุมภาพันธ์", "February"
                 h2 = 2
-            Case "มีนาคม"
+            Case "มีนาคม", "March"
                 h2 = 3
-            Case "เมษายน"
+            Case "เมษายน", "April"
                 h2 = 4
-            Case "พฤษภาคม"
+            Case "พฤษภาคม", "May"
                 h2 = 5
-            Case "มิถุนายน"
+            Case "มิถุนายน", "June"
                 h2 = 6
-            Case "กรกฎาคม"
+            Case "กรกฎาคม", "July"
                 h2 = 7
-            Case "สิงหาคม"
+            Case "สิงหาคม", "August"
                 h2 = 8
-            Case "กันยายน"
+            Case "กันยายน", "September"
                 h2 = 9
-            Case "ตุลาคม"
+            Case "ตุลาคม", "October"
                 h2 = 10
-            Case "พฤศจิกายน"
+            Case "พฤศจิกายน", "November"
                 h2 = 11
-            Case "ธันวาคม"
+            Case "ธันวาคม", "December"
                 h2 = 12
         End Select
 
@@ -221,56 +221,56 @@ Partial Public Class Frmsuppatern
         tf1 = tf1 + 1
 
         Select Case mccSelect.Value
-            Case "มกราคม"
+            Case "มกราคม", "January"
                 h1 = 1
-            Case "กุมภาพันธ์"
+            Case "กุมภาพันธ์", "February"
                 h1 = 2
-            Case "มีนาคม"
+            Case "มีนาคม", "March"
                 h1 = 3
-            Case "เมษายน"
+            Case "เมษายน", "April"
                 h1 = 4
-            Case "พฤษภาคม"
+            Case "พฤษภาคม", "May"
                 h1 = 5
-            Case "มิถุนายน"
+            Case "มิถุนายน", "June"
                 h1 = 6
-            Case "กรกฎาคม"
+            Case "กรกฎาคม", "July"
                 h1 = 7
-            Case "สิงหาคม"
+            Case "สิงหาคม", "August"
                 h1 = 8
-            Case "กันยายน"
+            Case "กันยายน", "September"
                 h1 = 9
-            Case "ตุลาคม"
+            Case "ตุลาคม", "October"
                 h1 = 10
-            Case "พฤศจิกายน"
+            Case "พฤศจิกายน", "November"
                 h1 = 11
-            Case "ธันวาคม"
+            Case "ธันวาคม", "December"
                 h1 = 12
         End Select
 
         Select Case MultiColumnCombo1.Value
-            Case "มกราคม"
+            Case "มกราคม", "January"
                 h2 = 1
-            Case "กุมภาพันธ์"
+            Case "กุมภาพันธ์", "February"
                 h2 = 2
-            Case "มีนาคม"
+            Case "มีนาคม", "March"
                 h2 = 3
-            Case "เมษายน"
+            Case "เมษายน", "April"
                 h2 = 4
-            Case "พฤษภาคม"
+            Case "พฤษภาคม", "May"
                 h2 = 5
-            Case "มิถุนายน"
+            Case "มิถุนายน", "June"
                 h2 = 6
-            Case "กรกฎาคม"
+            Case "กรกฎาคม", "July"
                 h2 = 7
-            Case "สิงหาคม"
+            Case "สิงหาคม", "August"
                 h2 = 8
-            Case "กันยายน"
+            Case "กันยายน", "September"
                 h2 = 9
-            Case "ตุลาคม"
+            Case "ตุลาคม", "October"
                 h2 = 10
-            Case "พฤศจิกายน"
+            Case "พฤศจิกายน", "November"
                 h2 = 11
-            Case "ธันวาคม"
+            Case "ธันวาคม", "December"
                 h2 = 12
         End Select
 

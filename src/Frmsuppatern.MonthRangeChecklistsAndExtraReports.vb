@@ -5,7 +5,7 @@
 Partial Public Class Frmsuppatern
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>The month list of both month combos (as frmf2_1 builds it): Thai names, or English ones for the start month only.</summary>
+    ''' <summary>The month list of both month combos (as frmf2_1 builds it): Thai names, or English ones.</summary>
     Private Sub getmccselect()
         Dim Rows As DataRow
         Dim dt As DataTable
@@ -29,6 +29,7 @@ Partial Public Class Frmsuppatern
                 ds_Find.Tables("Select").Rows.Add(Rows)
             Next
             mccSelect.SetDataBinding(ds_Find, "Select")
+            MultiColumnCombo1.SetDataBinding(ds_Find, "Select")
         Else
             For sq = 0 To datalan1.Length - 1
                 Rows = ds_Find.Tables("Select").NewRow
@@ -77,8 +78,8 @@ Partial Public Class Frmsuppatern
     ''' <summary>Whole year: the month range is cleared and locked, then the counts reload.</summary>
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
         If RadioButton1.Checked = False Then Exit Sub
-        mccSelect.Text = ""
         MultiColumnCombo1.Text = ""
+        mccSelect.Text = ""
         mccSelect.Enabled = False
         MultiColumnCombo1.Enabled = False
         ccmYear1_ValueChanged(ccmYear1, EventArgs.Empty)
@@ -92,8 +93,8 @@ Partial Public Class Frmsuppatern
         ccmYear1_ValueChanged(ccmYear1, EventArgs.Empty)
     End Sub
 
-    ''' <summary>Choosing the end month switches to the month range and reloads (as frmf2_1 does).</summary>
-    Private Sub MultiColumnCombo1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MultiColumnCombo1.ValueChanged
+    ''' <summary>Choosing the end month switches to the month range and reloads (as frmf2_1 does); so does a new start month once the end month is chosen.</summary>
+    Private Sub MultiColumnCombo1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MultiColumnCombo1.ValueChanged, mccSelect.ValueChanged
         If Trim(MultiColumnCombo1.Value & "") = "" Then Exit Sub
         If RadioButton2.Checked = True Then
             ccmYear1_ValueChanged(ccmYear1, EventArgs.Empty)

@@ -135,12 +135,12 @@ Partial Public Class Frmsuppatern
                           " and "
             End If
             ' Hours are summed per course, person and type, and a group counts only at 6 hours or
-            ' more, with tmp_status = 1, type 1 and both flags set.
-            sql = "select  distinct personid , sum(patern_hour) as ss ,TN_Type_PaternID FROM TN_TrainPerson INNER JOIN TN_Patern__Course ON TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID where " & sql & " datepart(year , patern_date) = '" & Me.ccmYear1.Value.Year & "' " & _
+            ' more, with tmp_status = 1, type 1 and both flags set. DISTINCT then keeps a person once.
+            sql = "select  distinct personid ,TN_Type_PaternID FROM TN_TrainPerson INNER JOIN TN_Patern__Course ON TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID where " & sql & " datepart(year , patern_date) = '" & Me.ccmYear1.Value.Year & "' " & _
                   " group by  Patern_Name , Personid , tmp_status,TN_Type_PaternID  ,ftfy1,ftfy2 , companyid      " & _
                   "having(sum(Patern_Hour) >= 6 And TN_TrainPerson.tmp_status = 1 And TN_Type_PaternID = 1 and ftfy1 = 1 and ftfy2 = 1 and companyid = " & CompanyID & ")"
         Else
-            sql = "select  distinct personid , sum(patern_hour) as ss ,TN_Type_PaternID FROM TN_TrainPerson INNER JOIN TN_Patern__Course ON TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID where " & sql & " datepart(year , patern_date) = '" & Me.ccmYear1.Value.Year & "' " & _
+            sql = "select  distinct personid ,TN_Type_PaternID FROM TN_TrainPerson INNER JOIN TN_Patern__Course ON TN_TrainPerson.Patern_ID = TN_Patern__Course.Patern_ID where " & sql & " datepart(year , patern_date) = '" & Me.ccmYear1.Value.Year & "' " & _
                  " group by  Patern_Name , Personid , tmp_status,TN_Type_PaternID  ,ftfy1,ftfy2 , companyid      " & _
                  "having(sum(Patern_Hour) >= 6 And TN_TrainPerson.tmp_status = 1 And TN_Type_PaternID = 1 and ftfy1 = 1 and ftfy2 = 1 and companyid = " & CompanyID & ")"
         End If
@@ -150,7 +150,7 @@ Partial Public Class Frmsuppatern
 
         End Try
         da.GetDataset(ds, sql, "Co1")
-        ' TextBox1 shows the number of qualifying rows, not a separate count of people.
+        ' TextBox1 shows the number of qualifying people.
         cc1 = ds.Tables("Co1").Rows.Count
         TextBox1.Text = cc1
         gridcount22()
@@ -164,56 +164,56 @@ Partial Public Class Frmsuppatern
         If Me.mccSelect.Text <> "" And Me.MultiColumnCombo1.Text <> "" Then
             '''''''''''''''''''''''''''''''''''''' set month 
             Select Case Me.mccSelect.Value
-                Case "มกราคม"
+                Case "มกราคม", "January"
                     Me.h1 = 1
-                Case "กุมภาพันธ์"
+                Case "กุมภาพันธ์", "February"
                     Me.h1 = 2
-                Case "มีนาคม"
+                Case "มีนาคม", "March"
                     Me.h1 = 3
-                Case "เมษายน"
+                Case "เมษายน", "April"
                     Me.h1 = 4
-                Case "พฤษภาคม"
+                Case "พฤษภาคม", "May"
                     Me.h1 = 5
-                Case "มิถุนายน"
+                Case "มิถุนายน", "June"
                     Me.h1 = 6
-                Case "กรกฎาคม"
+                Case "กรกฎาคม", "July"
                     Me.h1 = 7
-                Case "สิงหาคม"
+                Case "สิงหาคม", "August"
                     Me.h1 = 8
-                Case "กันยายน"
+                Case "กันยายน", "September"
                     Me.h1 = 9
-                Case "ตุลาคม"
+                Case "ตุลาคม", "October"
                     Me.h1 = 10
-                Case "พฤศจิกายน"
+                Case "พฤศจิกายน", "November"
                     Me.h1 = 11
-                Case "ธันวาคม"
+                Case "ธันวาคม", "December"
                     Me.h1 = 12
             End Select
             ' Same mapping for the end month into h2.
             Select Case Me.MultiColumnCombo1.Value
-                Case "มกราคม"
+                Case "มกราคม", "January"
                     Me.h2 = 1
-                Case "กุมภาพันธ์"
+                Case "กุมภาพันธ์", "February"
                     Me.h2 = 2
-                Case "มีนาคม"
+                Case "มีนาคม", "March"
                     Me.h2 = 3
-                Case "เมษายน"
+                Case "เมษายน", "April"
                     Me.h2 = 4
-                Case "พฤษภาคม"
+                Case "พฤษภาคม", "May"
                     Me.h2 = 5
-                Case "มิถุนายน"
+                Case "มิถุนายน", "June"
                     Me.h2 = 6
-                Case "กรกฎาคม"
+                Case "กรกฎาคม", "July"
                     Me.h2 = 7
-                Case "สิงหาคม"
+                Case "สิงหาคม", "August"
                     Me.h2 = 8
-                Case "กันยายน"
+                Case "กันยายน", "September"
                     Me.h2 = 9
-                Case "ตุลาคม"
+                Case "ตุลาคม", "October"
                     Me.h2 = 10
-                Case "พฤศจิกายน"
+                Case "พฤศจิกายน", "November"
                     Me.h2 = 11
-                Case "ธันวาคม"
+                Case "ธันวาคม", "December"
                     Me.h2 = 12
             End Select
 

@@ -15,33 +15,33 @@ Partial Public Class Frmsuppatern
         ' There is no Case Else, so text that is not a month name leaves h1 at its value from the
         ' last call.
         Select Case mccSelect.Value
-            Case "มกราคม" : h1 = 1
-            Case "กุมภาพันธ์" : h1 = 2
-            Case "มีนาคม" : h1 = 3
-            Case "เมษายน" : h1 = 4
-            Case "พฤษภาคม" : h1 = 5
-            Case "มิถุนายน" : h1 = 6
-            Case "กรกฎาคม" : h1 = 7
-            Case "สิงหาคม" : h1 = 8
-            Case "กันยายน" : h1 = 9
-            Case "ตุลาคม" : h1 = 10
-            Case "พฤศจิกายน" : h1 = 11
-            Case "ธันวาคม" : h1 = 12
+            Case "มกราคม", "January" : h1 = 1
+            Case "กุมภาพันธ์", "February" : h1 = 2
+            Case "มีนาคม", "March" : h1 = 3
+            Case "เมษายน", "April" : h1 = 4
+            Case "พฤษภาคม", "May" : h1 = 5
+            Case "มิถุนายน", "June" : h1 = 6
+            Case "กรกฎาคม", "July" : h1 = 7
+            Case "สิงหาคม", "August" : h1 = 8
+            Case "กันยายน", "September" : h1 = 9
+            Case "ตุลาคม", "October" : h1 = 10
+            Case "พฤศจิกายน", "November" : h1 = 11
+            Case "ธันวาคม", "December" : h1 = 12
         End Select
 
         Select Case MultiColumnCombo1.Value
-            Case "มกราคม" : h2 = 1
-            Case "กุมภาพันธ์" : h2 = 2
-            Case "มีนาคม" : h2 = 3
-            Case "เมษายน" : h2 = 4
-            Case "พฤษภาคม" : h2 = 5
-            Case "มิถุนายน" : h2 = 6
-            Case "กรกฎาคม" : h2 = 7
-            Case "สิงหาคม" : h2 = 8
-            Case "กันยายน" : h2 = 9
-            Case "ตุลาคม" : h2 = 10
-            Case "พฤศจิกายน" : h2 = 11
-            Case "ธันวาคม" : h2 = 12
+            Case "มกราคม", "January" : h2 = 1
+            Case "กุมภาพันธ์", "February" : h2 = 2
+            Case "มีนาคม", "March" : h2 = 3
+            Case "เมษายน", "April" : h2 = 4
+            Case "พฤษภาคม", "May" : h2 = 5
+            Case "มิถุนายน", "June" : h2 = 6
+            Case "กรกฎาคม", "July" : h2 = 7
+            Case "สิงหาคม", "August" : h2 = 8
+            Case "กันยายน", "September" : h2 = 9
+            Case "ตุลาคม", "October" : h2 = 10
+            Case "พฤศจิกายน", "November" : h2 = 11
+            Case "ธันวาคม", "December" : h2 = 12
         End Select
         ' The month range is applied only when both combos have text; otherwise the whole year is
         ' loaded.
@@ -102,33 +102,33 @@ Partial Public Class Frmsuppatern
     Private Sub patmw()
         Dim s = 1
         Select Case mccSelect.Value
-            Case "มกราคม" : h1 = 1
-            Case "กุมภาพันธ์" : h1 = 2
-            Case "มีนาคม" : h1 = 3
-            Case "เมษายน" : h1 = 4
-            Case "พฤษภาคม" : h1 = 5
-            Case "มิถุนายน" : h1 = 6
-            Case "กรกฎาคม" : h1 = 7
-            Case "สิงหาคม" : h1 = 8
-            Case "กันยายน" : h1 = 9
-            Case "ตุลาคม" : h1 = 10
-            Case "พฤศจิกายน" : h1 = 11
-            Case "ธันวาคม" : h1 = 12
+            Case "มกราคม", "January" : h1 = 1
+            Case "กุมภาพันธ์", "February" : h1 = 2
+            Case "มีนาคม", "March" : h1 = 3
+            Case "เมษายน", "April" : h1 = 4
+            Case "พฤษภาคม", "May" : h1 = 5
+            Case "มิถุนายน", "June" : h1 = 6
+            Case "กรกฎาคม", "July" : h1 = 7
+            Case "สิงหาคม", "August" : h1 = 8
+            Case "กันยายน", "September" : h1 = 9
+            Case "ตุลาคม", "October" : h1 = 10
+            Case "พฤศจิกายน", "November" : h1 = 11
+            Case "ธันวาคม", "December" : h1 = 12
         End Select
 
         Select Case MultiColumnCombo1.Value
-            Case "มกราคม" : h2 = 1
-            Case "กุมภาพันธ์" : h2 = 2
-            Case "มีนาคม" : h2 = 3
-            Case "เมษายน" : h2 = 4
-            Case "พฤษภาคม" : h2 = 5
-            Case "มิถุนายน" : h2 = 6
-            Case "กรกฎาคม" : h2 = 7
-            Case "สิงหาคม" : h2 = 8
-            Case "กันยายน" : h2 = 9
-            Case "ตุลาคม" : h2 = 10
-            Case "พฤศจิกายน" : h2 = 11
-            Case "ธันวาคม" : h2 = 12
+            Case "มกราคม", "January" : h2 = 1
+            Case "กุมภาพันธ์", "February" : h2 = 2
+            Case "มีนาคม", "March" : h2 = 3
+            Case "เมษายน", "April" : h2 = 4
+            Case "พฤษภาคม", "May" : h2 = 5
+            Case "มิถุนายน", "June" : h2 = 6
+            Case "กรกฎาคม", "July" : h2 = 7
+            Case "สิงหาคม", "August" : h2 = 8
+            Case "กันยายน", "September" : h2 = 9
+            Case "ตุลาคม", "October" : h2 = 10
+            Case "พฤศจิกายน", "November" : h2 = 11
+            Case "ธันวาคม", "December" : h2 = 12
         End Select
         If mccSelect.Text <> "" And MultiColumnCombo1.Text <> "" Then
             sql = "select distinct Patern_Name  from TN_Patern__Course where datepart(year , patern_date) = '" & ccmYear1.Value.Year & "'  and  datepart(month , patern_date) >= '" & h1 & "'and datepart(month , patern_date) <='" & h2 & "'  and  ftfy1 = 1 and ftfy2 = 1 and companyid = " & CompanyID & ""

@@ -74,8 +74,8 @@ Partial Public Class frmImportCheckup
                             Dim str As String
                             Dim a As Double
                             Dim strdate As String
-                            Dim dayStart As DateTime
-                            Dim dayEnd As DateTime
+                            Dim dayStart As DateTime = Nothing
+                            Dim dayEnd As DateTime = Nothing
                             Dim strArray As String()
                             Dim strdate1 As String
                             Try
@@ -154,7 +154,7 @@ Partial Public Class frmImportCheckup
                             da.GetDataset(ds, sqlStr, "ckH")
                             If ds.Tables("ckH").Rows.Count = 0 Then
                                 Cnt_Have = Cnt_Have + 1
-                                Dim strGroupID As Integer
+                                Dim strGroupID As Integer = 0
                                 sql = "SELECT   Group_id" & _
                                                               " FROM   TN_GroupCourse where group_Code = '" & CStr(delRow(2) & "").Replace("'", "''") & "' "
                                 Try
@@ -162,8 +162,8 @@ Partial Public Class frmImportCheckup
                                 Catch ex As Exception
 
                                 End Try
-                                ' A group code with no match is tolerated. The error is swallowed
-                                ' and the insert below still runs.
+                                ' A group code with no match is tolerated. The error is swallowed,
+                                ' the group stays 0 and the insert below still runs.
                                 Try
                                     da_Find.GetDataset(ds, sql, "gid")
                                     strGroupID = CInt(ds.Tables("gid").Rows(0)(0))
@@ -171,15 +171,15 @@ Partial Public Class frmImportCheckup
 
                                 End Try
 
-                                Dim CourseID As Integer
+                                Dim CourseID As Integer = 0
                                 sql = "select course_id from TN_Course where  Course_Code = '" & CStr(delRow(1) & "").Replace("'", "''") & "'"
                                 Try
                                     ds.Tables("ID_Company1").Clear()
                                 Catch ex As Exception
 
                                 End Try
-                                ' A course code with no match is tolerated in the same way, and
-                                ' the insert still runs.
+                                ' A course code with no match is tolerated in the same way (course
+                                ' 0), and the insert still runs.
                                 Try
                                     da_Find.GetDataset(ds, sql, "ID_Company1")
                                     CourseID = CInt(ds.Tables("ID_Company1").Rows(0)(0))

@@ -68,7 +68,7 @@ Partial Public Class frmImportCheckup
                 For Each dr As Object In result.Tables(0).Rows
                     If chkrow > 0 Then
                         If Val(GridEX1.RecordCount) > 0 Then
-                            Dim datetimp, datetimp2 As DateTime
+                            Dim datetimp As DateTime = Nothing, datetimp2 As DateTime = Nothing
                             Dim ddp As String
                             Dim patsperattime As String
                             Dim strError As String

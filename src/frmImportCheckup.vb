@@ -295,7 +295,7 @@ Partial Public Class frmImportCheckup
                                     If fromDate.Year > 2500 Then
                                         fromDate = fromDate.AddYears(-543)
                                     End If
-                                    r1(4) = fromDate.ToString("yyyy-MM-dd")
+                                    r1(4) = fromDate.ToString("dd/MM/yyyy")
                                 Else
                                     Try
                                         Dim fromDate As Date = Date.ParseExact(Trim(r1(4) & ""), "d MMMyy", Tdate)
@@ -311,7 +311,7 @@ Partial Public Class frmImportCheckup
                                     If fromDate.Year > 2500 Then
                                         fromDate = fromDate.AddYears(-543)
                                     End If
-                                    r1(6) = fromDate.ToString("yyyy-MM-dd")
+                                    r1(6) = fromDate.ToString("dd/MM/yyyy")
                                 Else
                                     Try
                                         Dim fromDate As Date = Date.ParseExact(Trim(r1(6) & ""), "d MMMyy", Tdate)

@@ -195,6 +195,11 @@ Public Class frmTimeURU
         Dim nTmpScore As Integer
         Dim sName As String
         Dim ghj As String
+        ' Lastgrid and Lastgridd load when a course is picked, so a scan before that is refused.
+        If Not ds.Tables.Contains("Lastgridd") Then
+            MsgBox("กรุณาเลือกข้อมูล!!!")
+            Return
+        End If
         ' RadioButton2 selects the after-training scan. Otherwise the scan is treated as an
         ' arrival.
         If RadioButton2.Checked = True Then

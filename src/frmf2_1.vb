@@ -125,65 +125,64 @@ Public Class frmf2_1
     End Sub
 
     ''' <summary>
-    ''' Turns the chosen start and end month names into h1 and h2 (1 to 12). Only the Thai names are
-    ''' matched. Any other value, including the English names, leaves h1 or h2 at its previous
-    ''' value, which is 0 before the first match.
+    ''' Turns the chosen start and end month names, Thai or English, into h1 and h2 (1 to 12). Any
+    ''' other value leaves h1 or h2 at its previous value, which is 0 before the first match.
     ''' </summary>
     Private Sub pat4()
         Dim sd As Integer = 1
         Select Case mccSelect.Value
-            Case "มกราคม"
+            Case "มกราคม", "January"
                 h1 = 1
-            Case "กุมภาพันธ์"
+            Case "กุมภาพันธ์", "February"
                 h1 = 2
-            Case "มีนาคม"
+            Case "มีนาคม", "March"
                 h1 = 3
-            Case "เมษายน"
+            Case "เมษายน", "April"
                 h1 = 4
-            Case "พฤษภาคม"
+            Case "พฤษภาคม", "May"
                 h1 = 5
-            Case "มิถุนายน"
+            Case "มิถุนายน", "June"
                 h1 = 6
-            Case "กรกฎาคม"
+            Case "กรกฎาคม", "July"
                 h1 = 7
-            Case "สิงหาคม"
+            Case "สิงหาคม", "August"
                 h1 = 8
 
-            Case "กันยายน"
+            Case "กันยายน", "September"
                 h1 = 9
-            Case "ตุลาคม"
+            Case "ตุลาคม", "October"
                 h1 = 10
-            Case "พฤศจิกายน"
+            Case "พฤศจิกายน", "November"
                 h1 = 11
-            Case "ธันวาคม"
+            Case "ธันวาคม", "December"
                 h1 = 12
         End Select
 
         Select Case MultiColumnCombo1.Value
-            Case "มกราคม"
+            Case "มกราคม", "January"
                 h2 = 1
-            Case "กุมภาพันธ์"
+            Case "กุมภาพันธ์", "February"
                 h2 = 2
-            Case "มีนาคม"
+            Case "มีนาคม", "March"
                 h2 = 3
-            Case "เมษายน"
+            Case "เมษายน", "April"
                 h2 = 4
-            Case "พฤษภาคม"
+            Case "พฤษภาคม", "May"
                 h2 = 5
-            Case "มิถุนายน"
+            Case "มิถุนายน", "June"
                 h2 = 6
-            Case "กรกฎาคม"
+            Case "กรกฎาคม", "July"
                 h2 = 7
-            Case "สิงหาคม"
+            Case "สิงหาคม", "August"
                 h2 = 8
 
-            Case "กันยายน"
+            Case "กันยายน", "September"
                 h2 = 9
-            Case "ตุลาคม"
+            Case "ตุลาคม", "October"
                 h2 = 10
-            Case "พฤศจิกายน"
+            Case "พฤศจิกายน", "November"
                 h2 = 11
-            Case "ธันวาคม"
+            Case "ธันวาคม", "December"
                 h2 = 12
         End Select
     End Sub
@@ -498,8 +497,6 @@ Public Class frmf2_1
         dt.Columns(0).AutoIncrementSeed = 1
         ds_Find.Tables.Add(dt)
 
-        ' MultiColumnCombo1 is bound only in the Thai branch. In the English branch it stays
-        ' without data.
         If LangRe = "E" Then
             For sq = 0 To datalan2.Length - 1
                 Rows = ds_Find.Tables("Select").NewRow
@@ -507,6 +504,7 @@ Public Class frmf2_1
                 ds_Find.Tables("Select").Rows.Add(Rows)
             Next
             mccSelect.SetDataBinding(ds_Find, "Select")
+            MultiColumnCombo1.SetDataBinding(ds_Find, "Select")
         Else
             For sq = 0 To datalan1.Length - 1
                 Rows = ds_Find.Tables("Select").NewRow
@@ -524,10 +522,10 @@ Public Class frmf2_1
     End Sub
 
     ''' <summary>
-    ''' Picking the end month switches to month mode and reloads the list. Choosing the start month
-    ''' alone does not reload.
+    ''' Picking the start or the end month switches to month mode and reloads the list, which waits
+    ''' for both months.
     ''' </summary>
-    Private Sub MultiColumnCombo1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MultiColumnCombo1.ValueChanged
+    Private Sub MultiColumnCombo1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MultiColumnCombo1.ValueChanged, mccSelect.ValueChanged
         RadioButton4.Checked = True
         Call getpatname()
     End Sub

@@ -115,6 +115,7 @@ Public Class DsdForm1Tests
         Person(921204, Co, 2, New Date(Y, 3, 1))
         Person(921301, Co + 1, 1)
         Run(Co, "H12 เตรียม", 1, 6, 2, True, 921201, 921202)
+        Run(Co, "H12 เตรียมยาว", 1, 8, 2, True, 921201)
         Run(Co, "H12 ยกระดับ", 2, 6, 3, True, 921201, 921203)
         Run(Co, "H12 เปลี่ยนสาขา", 3, 18, 4, True, 921202)
         Run(Co, "H12 ไม่ส่ง", 2, 6, 5, False, 921204)
@@ -195,6 +196,15 @@ Public Class DsdForm1Tests
             Assert.Equal("", f.MultiColumnCombo1.Text)
             Assert.Equal({"2", "1", "1", "4"}, {f.TextBox1.Text, f.TextBox2.Text, f.TextBox3.Text, f.TextBox6.Text})
         End Using
+        Module1.LangRe = "E"
+        Using f As New Frmsuppatern
+            f.Show()
+            f.RadioButton2.PerformClick()
+            f.MultiColumnCombo1.Text = "March"
+            ' The start month chosen last
+            f.mccSelect.Text = "March"
+            Assert.Equal({"0", "2", "0", "2"}, {f.TextBox1.Text, f.TextBox2.Text, f.TextBox3.Text, f.TextBox6.Text})
+        End Using
     End Sub
 
     ''' <summary>The type-3 cost adds each qualifying trainee's budgets once, however many qualifying runs list the trainee.</summary>
@@ -267,16 +277,27 @@ Public Class DsdForm21Tests
         Reset()
         Dim a = Run(Co, "H12 มีนา", 2, 6, 3, True)
         Run(Co, "H12 เมษา", 2, 6, 4, True)
+        Run(Co, "H12 กุมภา", 2, 6, 2, True)
         Using f As New frmf2_1
             f.Show()
-            f.mccSelect.Text = "มีนาคม"
+            f.mccSelect.Text = "มกราคม"
             f.MultiColumnCombo1.Text = "มีนาคม"
             Assert.True(f.RadioButton4.Checked)
+            Assert.Equal(2, f.MultiColumnCombo3.Items.Count)
+            ' A start month chosen after the end month
+            f.mccSelect.Text = "มีนาคม"
             Assert.Equal({"H12 มีนา"}, f.MultiColumnCombo3.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray())
             f.MultiColumnCombo3.Text = "H12 มีนา"
             Dim w = Reports(Sub() f.Button2.PerformClick()).Single()
             Assert.Equal({CStr(Y * 100 + 3), CStr(Y * 100 + 3)}, {Formula(w, "TestSM"), Formula(w, "TestEM")})
             Assert.Equal({CStr(a)}, Rows("TN_Patern__Course.Patern_ID", w))
+        End Using
+        Module1.LangRe = "E"
+        Using f As New frmf2_1
+            f.Show()
+            f.mccSelect.Text = "March"
+            f.MultiColumnCombo1.Text = "March"
+            Assert.Equal({"H12 มีนา"}, f.MultiColumnCombo3.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray())
         End Using
     End Sub
 

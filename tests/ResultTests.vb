@@ -261,6 +261,8 @@ Public Class FingerScanTests
         Using d As New Dialogs()
             Dim f As New frmTimeURU
             f.Show()
+            f.ZKFPEngX1.RaiseOnCapture(New IZKFPEngXEvents_OnCaptureEvent("TPL-H9S1"))
+            Assert.Equal("กรุณาเลือกข้อมูล!!!", d.Messages.Last())
             f.MultiColumnCombo3.Value = run
             CloseUp(f.MultiColumnCombo3)
             f.RadioButton1.Checked = True

@@ -96,6 +96,10 @@ Public Class SettingsTests
             Import(f, "หัวข้อ", "C" & t & ",หัวข้อ" & t & ",G" & t & ",รายละเอียด,CC" & t)
             Import(f, "หลักสูตร", run)
             Import(f, "หลักสูตร", run)
+            ' A row after another, with codes that match nothing and no dates, takes nothing from the row before
+            Import(f, "หลักสูตร", "PA" & run.Substring(1).Replace("หลักสูตร" & t, "ก่อน" & t),
+                   "PB" & run.Substring(1).Replace(",C" & t & ",G" & t & ",", ",CX,GX,").Replace("15/03/2024,", ",").Replace("16/03/2024,", ",").Replace("หลักสูตร" & t, "ไม่มีหมวด" & t))
+            Assert.Equal("0|0|0001|0001", Scalar("select Group_ID || '|' || Course_ID || '|' || to_char(Patern_Date, 'YYYY') || '|' || to_char(Patern_End, 'YYYY') from TN_Patern__Course where Patern_Code = ?", "PB" & t))
             ' A start date that is no date does not stop the import; a row whose insert fails, the import going on, is counted as not moved.
             Assert.Contains("บันทึกเสร็จเรียบร้อย", Import(f, "หลักสูตร", "PD" & run.Substring(1).Replace("15/03/2024,", "15/13/2024,").Replace("หลักสูตร" & t, "วันผิด" & t)))
             Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), "SettingsTests", "time" & t & ".csv")
