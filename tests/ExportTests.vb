@@ -17,7 +17,7 @@ Public Class ExportTests
             Catch ex As Exception
             End Try
         Next
-        For Each c As String() In {New String() {"PNT_Person.PersonCode", "รหัสพนักงาน", "Emp.Code"}, New String() {"PNT_Person.FnameT", "ชื่อ(ไทย)", "Name (Thai)"}}
+        For Each c As String() In {New String() {"PNT_Person.PersonCode", "รหัสพนักงาน", "Emp.Code"}, New String() {"PNT_Person.FnameT", "ชื่อ(ไทย)", "Name (Thai)"}, New String() {"-", "ข้อมูลพนักงาน", "Employee"}}
             If Scalar("select count(*) from ADM_ExcelTN where Code_L = 0 and Columns_Excel = ?", c(0)) = "0" Then
                 Exec("insert into ADM_ExcelTN (Code_L, Type_Columns, Columns_Excel, Columns_T, Join_Table, TN, PN, Columns_E) values (0, 'NV', ?, ?, '', true, true, ?)", c(0), c(1), c(2))
             End If
