@@ -467,8 +467,10 @@ Public Class St2Tests
             w = Reports(Sub() f.Button8.PerformClick()).Single()
             Assert.EndsWith("st2.rpt", w.ReportFileName)
             Assert.Equal({"5", "1", "บริษัท h12", "X", ""}, {"N1", "N2", "outh", "chk2", "chk3"}.Select(Function(n) Formula(w, n)).ToArray())
-            Assert.Empty(Reports(Sub() f.Button1.PerformClick()))
+            ' Refused with a message and no report (only this test's Dialogs answers it)
+            f.Button1.PerformClick()
             Assert.Equal("กรุณากำหนดข้อมูล", d.Messages.Last())
+            Assert.False(Dialogs.WaitFor(Function() Application.OpenForms.OfType(Of ReportWindow)().Any(), 2000))
         End Using
     End Sub
 
